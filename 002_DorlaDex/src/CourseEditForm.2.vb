@@ -1,0 +1,189 @@
+Imports SolroVia.Library
+Imports Csla
+
+Partial Public NotInheritable Class CourseEditForm
+	Inherits BaseUserControl
+
+#Region " Controls "
+
+#End Region
+
+#Region " Properties "
+
+	Private WithEvents currentCourse As Course
+	Private WithEvents currentCertificate As Certificate
+	Private WithEvents currentPayment As Payment
+
+	Public ReadOnly Property DataObject() As Course
+		Get
+			Return Me.currentCourse
+		End Get
+	End Property
+
+	Protected Overrides Function GetDataObject() As Object
+		Return Me.currentCourse
+	End Function
+
+#End Region
+
+#Region " Events "
+
+	Public Overrides Function ToString() As String
+		Return "Course - " & Me.currentCourse.CourseID & " - " & Me.currentCourse.FullName
+	End Function
+
+#End Region
+
+#Region " Form "
+
+	Private Sub CourseEditForm_ReadWriteAuthorizationChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+		Me.UpdateControlAuthorization()
+	End Sub
+
+	Private Sub UpdateControlAuthorization()
+		Me.AuthorizationRule.ResetControlAuthorization()
+
+		Dim isAuthorized As Boolean = Course.CanEditObject
+
+		Me.FirstButton.Enabled = isAuthorized
+		Me.EleventhButton.Enabled = isAuthorized
+		Me.TwelfthButton.Enabled = isAuthorized
+
+		Dim canEdit As Boolean = False
+
+		' These later assignments win, so FirstButton and EleventhButton end up following IsValid;
+		' TwelfthButton keeps the permission result.
+		canEdit = Me.currentCourse.IsValid
+
+		Me.FirstButton.Enabled = canEdit
+		Me.EleventhButton.Enabled = canEdit
+		Me.makePaymentButton.Enabled = canEdit
+	End Sub
+
+	Private Sub RunSave(ByVal showErrors As Boolean)
+
+		Using New WaitCursorScope(My.Resources.MessageRunSave)
+
+			' This is a local instance to break the bidning between the form control and the edit object
+			Me.PrimaryBindingSource.RaiseListChangedEvents = False
+			' Grids stop reacting while the object is swapped; the Finally block turns events back
+			' on even when the save throws.
+			Me.SecondBindingSource.RaiseListChangedEvents = False
+			Me.ThirdBindingSource.RaiseListChangedEvents = False
+			Me.FourthBindingSource.RaiseListChangedEvents = False
+
+			' Save works on a clone, so currentCourse is replaced only when Save succeeds; on
+			' failure the form keeps the original with its pending edits.
+			Dim courseEx As Course = Me.currentCourse.Clone
+
+
+			' Closes the clone's edit session before saving; the original's session stays open.
+			courseEx.ApplyEdit()
+
+			Try
+
+				' Save returns a new instance, so the reference must be replaced or the form keeps
+				' the unsaved copy.
+				Me.currentCourse = courseEx.Save
+
+				' Continue editing
+				Me.currentCourse.BeginEdit()
+
+				' Reload the data for the items form.
+				If showErrors Then
+
+					' Clearing the source first forces a full rebind to the new saved instance
+					' rather than the old one.
+					Me.PrimaryBindingSource.DataSource = Nothing
+					Me.PrimaryBindingSource.DataSource = Me.currentCourse
+
+					Me.courseIdEdit.Text = Me.currentCourse.CourseID
+
+					Me.SecondBindingSource.DataSource = Nothing
+					Me.SecondBindingSource.DataSource = Me.currentCourse.Lessons
+
+					Me.ThirdBindingSource.DataSource = Nothing
+					Me.ThirdBindingSource.DataSource = Me.currentCourse.Certificates
+
+					Me.FourthBindingSource.DataSource = Nothing
+					Me.FourthBindingSource.DataSource = Me.currentCourse.Payments
+
+					' Two decimals in the current culture, e.g. 150.5 shows as $150.50 under
+					' en-US.
+					Me.totalAmountEdit.Text = FormatCurrency(Me.currentCourse.TotalPayments, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+					Me.balanceEdit.Text = FormatCurrency(Me.currentCourse.Balance, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+
+					' Permissions and validity are re-evaluated against the saved instance.
+					Me.UpdateControlAuthorization()
+
+				End If
+
+
+			Catch ex As DataPortalException
+				' DataPortalException wraps the server-side error; BusinessException shows the
+				' underlying cause.
+				MessageBox.Show(ex.BusinessException.ToString, My.Resources.MessageTitleError, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+			Catch ex As Exception
+				MessageBox.Show(ex.ToString, My.Resources.MessageTitleError, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+			Finally
+				' Course Edits
+				Me.PrimaryBindingSource.RaiseListChangedEvents = True
+				' Lesson Edits
+				Me.SecondBindingSource.RaiseListChangedEvents = True
+				' Certificate Edits
+				Me.ThirdBindingSource.RaiseListChangedEvents = True
+				' Payment Edits
+				Me.FourthBindingSource.RaiseListChangedEvents = True
+			End Try
+
+		End Using
+
+	End Sub
+
+	Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+		' Rebinding is skipped because the form closes straight after.
+		Me.RunSave(False)
+		Me.CloseDialog()
+	End Sub
+
+	Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+		Me.RunSave(True)
+		' These buttons open only once the course has been stored and IsNew is False.
+		Me.NinthButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		Me.SixthButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		Me.ThirdButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		' An empty list disables its buttons; any count above zero enables them.
+		Me.EighthButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.FifthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.SecondButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.SeventhButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.FourthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.ThirteenthButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		' Lists reload so they show the saved instance's children.
+		Me.LoadLessons()
+		Me.LoadPayments()
+		Me.LoadCertificates()
+	End Sub
+
+	Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+		' Rolls back to the state at the last BeginEdit; the child counts may change, so the
+		' buttons are recomputed.
+		Me.currentCourse.CancelEdit()
+		Me.EighthButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.FifthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.SecondButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.SeventhButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.FourthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.ThirteenthButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+	End Sub
+
+	Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+		' Pending edits are discarded before the dialog closes.
+		Me.currentCourse.CancelEdit()
+		Me.CloseDialog()
+	End Sub
+
+
+#End Region
+
+End Class

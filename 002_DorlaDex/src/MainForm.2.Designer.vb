@@ -1,0 +1,56 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _lessonsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _perDateMenuItemTwo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _voidCertificatesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _voidCertificatesMenuItemTwo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _toolbarDropDownButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents _voidByDateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _usersMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editUsersMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _studentMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _courseMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _employeeMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _newStudentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editStudentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteStudentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _newCourseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editCourseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteCourseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _employeeNewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _employeeEditMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteEmployeeMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _trafficSchoolMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _newTrafficSchoolMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editTrafficSchoolMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteTrafficSchoolMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _dmvAppointmentMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _newDmvAppointmentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editDmvAppointmentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteDmvAppointmentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _voidCertificateMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _newVoidCertificateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editVoidCertificateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteVoidCertificateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _selectStudentMenuItemThree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _selectStudentMenuItemFour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _newStudentMenuItemThree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _wordReportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _reportViewerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _companyInformationMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _statusSeparator As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents _statusDateLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents _statusTimeLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents _courseTypesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _certificateTypesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editCourseTypesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _editCertificateTypesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _allMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _checkForUpdatesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _registerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _paymentsReportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _paymentsPerDateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _appointmentsReportMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

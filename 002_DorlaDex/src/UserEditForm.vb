@@ -1,0 +1,53 @@
+Imports SolroVia.Library
+
+Public Class UserEditForm
+    Inherits BaseUserControl
+
+    Private mList As Users
+
+    Private Sub UserEditForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Try
+            mList = Users.GetUsers
+        Catch ex As Csla.DataPortalException
+            MessageBox.Show(ex.BusinessException.ToString, "Failed to load list", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Failed to load list", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+        If Not mList Is Nothing Then
+            UsersBindingSource.DataSource = mList
+        End If
+    End Sub
+
+    Protected Overrides Function GetTitle() As Object
+        Return "Access to the menu items should only be given to users that you want to have access to this functionality provided by DSCommander"
+    End Function
+
+    Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+        UsersBindingSource.RaiseListChangedEvents = False
+        UsersBindingSource.EndEdit()
+        Try
+            Dim tempMList As Users = mList.Clone
+            mList = tempMList.Save
+            MyBase.UnhookEventHandler()
+        Catch ex As Csla.DataPortalException
+            MessageBox.Show(ex.BusinessException.ToString, "Failed to save", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Failed to save", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            UsersBindingSource.RaiseListChangedEvents = True
+            UsersBindingSource.ResetBindings(False)
+        End Try
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+        MyBase.UnhookEventHandler()
+    End Sub
+
+    Private Sub UserEditForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
+        If Not SolroVia.Library.Users.CanEditObject Then
+            MyBase.UnhookEventHandler()
+        End If
+    End Sub
+End Class
