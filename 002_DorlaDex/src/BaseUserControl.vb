@@ -3,9 +3,38 @@ Partial Public Class BaseUserControl
 
     Public Event Saved As EventHandler
     Public Event CloseRequested As EventHandler
+    Public Event Closed As EventHandler
+    Public Event CurrentPrincipalChanged As EventHandler
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' The pane's business object (or key); panes override it.
+    ''' </summary>
+    Protected Overridable Function GetIdValue() As Object
+        Return Nothing
+    End Function
+
+    Public Sub HookUpFrameEventhandlers(ByVal closedHandler As EventHandler)
+        AddHandler Closed, closedHandler
+    End Sub
+
+    ''' <summary>
+    ''' The frame calls this when the user changes; the pane re-checks its rights.
+    ''' </summary>
+    Public Sub AddFrameTitle(ByVal sender As Object, ByVal e As EventArgs)
+        RaiseEvent CurrentPrincipalChanged(sender, e)
+    End Sub
+
+    Protected Sub br(ByVal handler As EventHandler)
+        AddHandler CurrentPrincipalChanged, handler
+    End Sub
+
+    Public Sub Close()
+        RaiseEvent CloseRequested(Me, EventArgs.Empty)
+        RaiseEvent Closed(Me, EventArgs.Empty)
     End Sub
 
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
