@@ -7,3 +7,12 @@ Public Enum CasingType
     ProperCase = 2
     UpperCase = 3
 End Enum
+
+Namespace Global.Tags
+    Public Enum ValueCasingTypes
+        None = Global.SolroVia.Library.CasingType.None
+        Lower = Global.SolroVia.Library.CasingType.LowerCase
+        Proper = Global.SolroVia.Library.CasingType.ProperCase
+        Upper = Global.SolroVia.Library.CasingType.UpperCase
+    End Enum
+End Namespace

@@ -135,11 +135,11 @@ Public Class EmployeeList
                     Select Case criteria.EmployeeType
                         Case EmployeeType.All
                             .CommandText = "SELECT employeeID,rtrim(FirstName) + ' ' + rtrim(Lastname) FROM Employees"
-                        Case EmployeeType.Placer
+                        Case EmployeeType.Administrator
                             .CommandText = "SELECT employeeID,rtrim(FirstName) + ' ' + rtrim(Lastname) FROM Employees Where EmployeeTypeID=1001"
-                        Case EmployeeType.Counter
+                        Case EmployeeType.Instructor
                             .CommandText = "SELECT employeeID,rtrim(FirstName) + ' ' + rtrim(Lastname) FROM Employees  Where EmployeeTypeID=1000"
-                        Case EmployeeType.Setter
+                        Case EmployeeType.Receptionist
                             .CommandText = "SELECT employeeID,rtrim(FirstName) + ' ' + rtrim(Lastname) FROM Employees  Where EmployeeTypeID=999"
                         Case Else
                             .CommandText = "SELECT employeeID,rtrim(FirstName) + ' ' + rtrim(Lastname) FROM Employees"

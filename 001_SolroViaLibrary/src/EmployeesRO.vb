@@ -115,16 +115,16 @@ Public Class EmployeesRO
     Private Sub ExecuteFetch(ByVal cn As SqlCeConnection, ByVal criteria As EmployeeTypeCriteria)
 
         Using cmd As SqlCeCommand = cn.CreateCommand()
-            ' Uses the same EmployeeTypeID mapping as EmployeeList: Setter 999, Counter 1000,
-            ' Placer 1001. All, and any value not listed, loads everyone.
+            ' Uses the same EmployeeTypeID mapping as EmployeeList: Receptionist 999, Instructor 1000,
+            ' Administrator 1001. All, and any value not listed, loads everyone.
             Select Case criteria.EmployeeType
                 Case EmployeeType.All
                     cmd.CommandText = "SELECT EmployeeID FROM Employees;"
-                Case EmployeeType.Setter
+                Case EmployeeType.Receptionist
                     cmd.CommandText = "SELECT EmployeeID FROM Employees Where EmployeeTypeID=999;"
-                Case EmployeeType.Counter
+                Case EmployeeType.Instructor
                     cmd.CommandText = "SELECT EmployeeID FROM Employees Where EmployeeTypeID=1000;"
-                Case EmployeeType.Placer
+                Case EmployeeType.Administrator
                     cmd.CommandText = "SELECT EmployeeID FROM Employees Where EmployeeTypeID=1001;"
                 Case Else
                     cmd.CommandText = "SELECT EmployeeID FROM Employees;"
