@@ -137,7 +137,7 @@ Imports CSLA
                     Dim strSQL As String = String.Empty
                     strSQL = "SELECT Employees.EmployeeID, Employees.FirstName + ' ' + Employees.LastName AS InstructorName, " & _
                               "Appointments.StartDate, Appointments.Subject, Appointments.Location, Appointments.Description, " & _
-                              "Appointments.Label FROM  Appointments INNER JOIN Employees ON Appointments.ResourceID = Employees.EmployeeID order by convert(nvarchar(10), StartDate,101);"
+                              "Appointments.Label FROM  Appointments INNER JOIN Employees ON Appointments.ResourceID = Employees.EmployeeID order by StartDate;"
                     .CommandText = strSQL
                     Using dr As New CSLA.Data.SafeDataReader(.ExecuteReader)
                         Dim Notes As AppointmentInfo

@@ -136,7 +136,7 @@ Public Class Appointments
 
         'is user authorized to save this type of object?
         If Not CanEditObject() Then
-            Throw New Security.SecurityException("User not authorized to save Appointments")
+            Throw New System.Security.SecurityException("User not authorized to save Appointments")
         Else
 
             Return MyBase.Save()

@@ -18,12 +18,12 @@ Partial Public Class Certificate
     Private mStudentID As Integer
     Private mCertificateTypeID As Integer
     Private mCertificateStatusID As Integer
-    Private mStudentName As String
+    Private mStudentName As String = String.Empty
     Private mDateIssued As SmartDate
-    Private mCertificateNumber As String
-    Private mNote As String
+    Private mCertificateNumber As String = String.Empty
+    Private mNote As String = String.Empty
     Private mReplacedBy As Integer
-    Private mReplaceNumber As String
+    Private mReplaceNumber As String = String.Empty
 
     ''' <summary>
     ''' Marks CertificateID as primary key and identity for data-bound designers. It is set only by
@@ -287,6 +287,15 @@ Partial Public Class Certificate
 
     End Function
 
+    Private Sub New()
+        MarkAsChild()
+    End Sub
+
+    Private Sub New(ByVal dr As SafeDataReader)
+        MarkAsChild()
+        Fetch(dr)
+    End Sub
+
     ''' <summary>
     ''' MarkOld runs after loading so the object counts as existing and clean. The rules are then
     ''' checked so stored data over a length limit shows as broken at once.
@@ -351,7 +360,7 @@ Partial Public Class Certificate
 
     Private Sub AddInsertParameters(ByVal cm As SqlCeCommand, ByVal parent As Course)
 
-        cm.Parameters.AddWithValue("@CourseID", mCourseID)
+        cm.Parameters.AddWithValue("@CourseID", parent.CourseID)
         cm.Parameters.AddWithValue("@StudentID", mStudentID)
         cm.Parameters.AddWithValue("@CertificateTypeID", mCertificateTypeID)
         cm.Parameters.AddWithValue("@CertificateStatusID", mCertificateStatusID)
@@ -383,7 +392,7 @@ Partial Public Class Certificate
         Using cm As SqlCeCommand = cn.CreateCommand
             cm.CommandType = CommandType.Text
             cm.CommandText = "UPDATE Certificates " & _
-                            "Set CourseID=@CourseID,StudentID=@StudentId,CertificateStatusID=@CertificateStatusID,StudentName=@StudentName,DateIssued=@DateIssued," & _
+                            "Set CourseID=@CourseID,StudentID=@StudentId,CertificateTypeID=@CertificateTypeID,CertificateStatusID=@CertificateStatusID,StudentName=@StudentName,DateIssued=@DateIssued," & _
                             "CertificateNumber=@CertificateNumber,Note=@Note,ChangeDate=@ChangeDate " & _
                             "Where CertificateID=@CertificateID"
             AddUpdateParameters(cm, parent)
@@ -395,6 +404,7 @@ Partial Public Class Certificate
         cm.Parameters.AddWithValue("@CertificateID", mCertificateID)
         cm.Parameters.AddWithValue("@CourseID", mCourseID)
         cm.Parameters.AddWithValue("@StudentID", mStudentID)
+        cm.Parameters.AddWithValue("@CertificateTypeID", mCertificateTypeID)
         cm.Parameters.AddWithValue("@CertificateStatusID", mCertificateStatusID)
         cm.Parameters.AddWithValue("@StudentName", mStudentName)
         cm.Parameters.AddWithValue("@DateIssued", mDateIssued.DBValue)

@@ -11,8 +11,7 @@ Public Class CertificateTypeList
   Inherits NameValueListBase(Of Integer, String)
 
   ''' <summary>
-  ''' Shared by every caller until InvalidateCache is called. Edits through CertificateTypes do not
-  ''' clear it.
+  ''' Shared by every caller until InvalidateCache is called; saving CertificateTypes calls it.
   ''' </summary>
   Private Shared mList As CertificateTypeList
 

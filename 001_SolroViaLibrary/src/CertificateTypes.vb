@@ -70,6 +70,7 @@ Public Class CertificateTypes
     If Not CanEditObject() Then Throw New System.Security.SecurityException("User not authorized to save CertificateTypes")
     Dim result As CertificateTypes
     result = MyBase.Save()
+    CertificateTypeList.InvalidateCache()
     Return result
   End Function
 #End Region

@@ -8,18 +8,18 @@ Public Class Company
 #Region " Business Methods "
 
     Private mCompanyID As Integer
-    Private mCompanyName As String
-    Private mContactName As String
-    Private mAddress1 As String
-    Private mAddress2 As String
-    Private mCity As String
-    Private mState As String
-    Private mZipcode As String
-    Private mTelePhone1 As String
-    Private mTelephone2 As String
-    Private mFax As String
-    Private mEmail As String
-    Private mWebsite As String
+    Private mCompanyName As String = String.Empty
+    Private mContactName As String = String.Empty
+    Private mAddress1 As String = String.Empty
+    Private mAddress2 As String = String.Empty
+    Private mCity As String = String.Empty
+    Private mState As String = String.Empty
+    Private mZipcode As String = String.Empty
+    Private mTelePhone1 As String = String.Empty
+    Private mTelephone2 As String = String.Empty
+    Private mFax As String = String.Empty
+    Private mEmail As String = String.Empty
+    Private mWebsite As String = String.Empty
     Private mDrivingSchoolLicense As String = ""
     ''' <summary>
     ''' Created with emptyIsMin True, so an empty date compares as earlier than any real date.
@@ -809,9 +809,12 @@ Public Class Company
 
 
     Private Sub ExecuteDelete(ByVal cn As SqlCeConnection, ByVal criteria As Criteria)
-        'If this is business object with a related Child Object
-        'the deletion of child objects is done here, then
-        'the parent is deleted.
+        Using cm As SqlCeCommand = cn.CreateCommand
+            cm.CommandType = CommandType.Text
+            cm.CommandText = "DELETE FROM Company WHERE CompanyID=@CompanyID"
+            cm.Parameters.AddWithValue("@CompanyID", criteria.ID)
+            cm.ExecuteNonQuery()
+        End Using
     End Sub
 
 #End Region

@@ -333,7 +333,7 @@ Public Class Course
         Get
             Return (MyBase.IsDirty OrElse _
               mCertificates.IsDirty _
-              OrElse mPayments.IsValid)
+              OrElse mPayments.IsDirty OrElse mLessons.IsDirty)
         End Get
     End Property
 
@@ -525,7 +525,7 @@ Public Class Course
     ''' RunLocal keeps creation on the client, with no round trip to a remote portal.
     ''' </summary>
     <RunLocal()> _
-    Private Sub DataPortal_Create(ByVal crit As StudentCriteria)
+    Private Overloads Sub DataPortal_Create(ByVal crit As StudentCriteria)
         Dim stud As Student = Student.GetStudent(crit.StudentID)
         ' The ID is taken from the loaded student, not from the criteria value.
         Me.mStudentID = stud.StudentID
@@ -559,7 +559,7 @@ Public Class Course
                 ' address are built from several Students columns in SQL.
                 cm.CommandText = "SELECT Courses.CourseID, Courses.StudentID, " & _
                     "Students.FirstName + ' ' + Students.LastName as FullName, " & _
-                    "Students.Address1 + Case Students.Address2 When NULL then '' When '' then '' End as AddressA, " & _
+                    "Students.Address1 + Case Students.Address2 When NULL then '' When '' then '' Else ' ' + Students.Address2 End as AddressA, " & _
                     "Students.City + ' ' + Students.State + ' ' + Students.Zipcode as AddressB, " & _
                     "Students.HomePhone, Students.WorkPhone, Students.CellPhone, Courses.EmployeeID, Courses.StatusID, " & _
                     "Courses.CourseTypeID, Courses.EnrollmentDate, Courses.Price, Courses.Comments " & _
@@ -586,6 +586,7 @@ Public Class Course
 
                         mReceptionistID = .GetInt32("EmployeeID")
                         mCourseTypeID = .GetInt32("CourseTypeID")
+                        mCourseStatusID = .GetInt32("StatusID")
 
                         mPrice = .GetDecimal("Price")
 
@@ -694,6 +695,7 @@ Public Class Course
             ' The course row is inserted first, so mCourseID holds its identity before the
             ' children receive this object.
             ExecuteInsert(cn)
+            UpdateLessons(cn)
             UpdateCertificates(cn)
             UpdatePayments(cn)
         End Using
@@ -735,7 +737,7 @@ Public Class Course
         cm.Parameters.AddWithValue("@CourseID", mCourseID)
         cm.Parameters.AddWithValue("@EmployeeID", mReceptionistID)
         cm.Parameters.AddWithValue("@StudentID", mStudentID)
-        cm.Parameters.AddWithValue("@StatusID", 0)
+        cm.Parameters.AddWithValue("@StatusID", mCourseStatusID)
         cm.Parameters.AddWithValue("@CourseTypeID", mCourseTypeID)
         cm.Parameters.AddWithValue("@EnrollmentDate", mEnrollmentDate.DBValue)
         cm.Parameters.AddWithValue("@Price", mPrice)

@@ -155,6 +155,17 @@ Public Class CourseInfo
 
     End Function
 
+    Friend Sub New(ByVal courseID As Integer, ByVal enrollmentDate As Csla.SmartDate, ByVal studentID As Integer, ByVal name As String, _
+                   ByVal telephone As String, ByVal description As String, ByVal zipcode As String)
+        mCourseID = courseID
+        mEnrollmentDate = enrollmentDate
+        mStudentID = studentID
+        mName = name
+        mTelephone = telephone
+        mDescription = description
+        mZipcode = zipcode
+    End Sub
+
 #End Region
 
 End Class

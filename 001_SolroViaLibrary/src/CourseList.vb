@@ -319,20 +319,20 @@ Public Class CourseList
         ' "FirstName Like @FirstName", and both names are joined with AND. Len(Nothing) is 0, so
         ' Nothing behaves like an empty string.
         If Len(FirstName) > 0 Then
-            sqlwhere = " dbo.students.FirstName Like @FirstName "
+            sqlwhere = " Students.FirstName Like @FirstName "
         End If
         If Len(LastName) > 0 Then
             If Len(sqlwhere) > 0 Then
-                sqlwhere = sqlwhere & " AND dbo.students.LastName Like @LastName"
+                sqlwhere = sqlwhere & " AND Students.LastName Like @LastName"
             Else
-                sqlwhere = " dbo.students.LastName Like @LastName"
+                sqlwhere = " Students.LastName Like @LastName"
             End If
         End If
         ' Rows are ordered by CourseID whether or not a filter was added.
         If Len(sqlwhere) > 0 Then
-            sqlcommand = sqlcommand & " WHERE " & sqlwhere & " Order by dbo.courses.CourseID"
+            sqlcommand = sqlcommand & " WHERE " & sqlwhere & " Order by Courses.CourseID"
         Else
-            sqlcommand = sqlcommand & " Order by dbo.courses.CourseID"
+            sqlcommand = sqlcommand & " Order by Courses.CourseID"
         End If
         RaiseListChangedEvents = False
         Using connection As New SqlCeConnection(Database.SolroViaDBConnection)

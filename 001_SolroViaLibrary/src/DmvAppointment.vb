@@ -12,24 +12,24 @@ Public Class DmvAppointment
 
     Private mDMVAppointmentID As Integer
     Private mStudentID As Integer
-    Private mFirstName As String
-    Private mMiddleName As String
-    Private mLastName As String
-    Private mAddress1 As String
-    Private mAddress2 As String
-    Private mCity As String
-    Private mState As String
-    Private mZipcode As String
-    Private mXstreet As String
-    Private mHomePhone As String
-    Private mWorkPhone As String
-    Private mCellPhone As String
-    Private mPickupAddress1 As String
-    Private mPickupAddress2 As String
-    Private mPickupCity As String
-    Private mPickupState As String
-    Private mPickupZipcode As String
-    Private mPickupXstreet As String
+    Private mFirstName As String = String.Empty
+    Private mMiddleName As String = String.Empty
+    Private mLastName As String = String.Empty
+    Private mAddress1 As String = String.Empty
+    Private mAddress2 As String = String.Empty
+    Private mCity As String = String.Empty
+    Private mState As String = String.Empty
+    Private mZipcode As String = String.Empty
+    Private mXstreet As String = String.Empty
+    Private mHomePhone As String = String.Empty
+    Private mWorkPhone As String = String.Empty
+    Private mCellPhone As String = String.Empty
+    Private mPickupAddress1 As String = String.Empty
+    Private mPickupAddress2 As String = String.Empty
+    Private mPickupCity As String = String.Empty
+    Private mPickupState As String = String.Empty
+    Private mPickupZipcode As String = String.Empty
+    Private mPickupXstreet As String = String.Empty
     Private mInstructorID As Integer
     Private mAppointmentStatusID As Integer
     Private mReceptionistID As Integer
@@ -40,7 +40,7 @@ Public Class DmvAppointment
     Private mPaymentTypeID As Integer
     Private mDue As Decimal
     Private mPaid As Decimal
-    Private mComment As String
+    Private mComment As String = String.Empty
     Private mCasing As Int32
     Private xStudent As Student
 
@@ -224,7 +224,7 @@ Public Class DmvAppointment
                 If Me.mLastName <> Nothing Then x &= " " & Me.mLastName
                 Return x
             Else
-                Throw New Security.SecurityException("Property read not allowed")
+                Throw New System.Security.SecurityException("Property read not allowed")
             End If
         End Get
     End Property
@@ -249,7 +249,7 @@ Public Class DmvAppointment
                 x = x & vbNewLine & Me.mCity & ", " & Me.mState & " " & Me.mZipcode
                 Return x
             Else
-                Throw New Security.SecurityException("Property read not allowed")
+                Throw New System.Security.SecurityException("Property read not allowed")
             End If
         End Get
     End Property
@@ -449,7 +449,7 @@ Public Class DmvAppointment
                 x = x & vbNewLine & Me.mPickupCity & ", " & Me.mPickupState & " " & Me.mPickupZipcode
                 Return x
             Else
-                Throw New Security.SecurityException("Property read not allowed")
+                Throw New System.Security.SecurityException("Property read not allowed")
             End If
         End Get
     End Property
@@ -513,7 +513,7 @@ Public Class DmvAppointment
     Public Property AppointmentDate() As Date
         Get
             Me.CanReadProperty("AppointmentDate", True)
-            Return CDate(Me.mAppointmentDate.Text)
+            Return Me.mAppointmentDate.Date
         End Get
         Set(ByVal value As Date)
             Me.CanWriteProperty("AppointmentDate", True)
@@ -709,7 +709,7 @@ Public Class DmvAppointment
     Public Shared Function NewDmvAppointment() As DmvAppointment
 
         If Not CanAddObject() Then
-            Throw New Security.SecurityException("User not authorized to add a DmvAppointment")
+            Throw New System.Security.SecurityException("User not authorized to add a DmvAppointment")
         End If
         Return Csla.DataPortal.Create(Of DmvAppointment)()
     End Function
@@ -719,7 +719,7 @@ Public Class DmvAppointment
     ''' </summary>
     Public Shared Function NewDmvAppointment(ByVal StudentID As Integer) As DmvAppointment
         If Not CanAddObject() Then
-            Throw New Security.SecurityException("User not authorized to add a DMV appointment")
+            Throw New System.Security.SecurityException("User not authorized to add a DMV appointment")
         End If
         Return Csla.DataPortal.Create(Of DmvAppointment)(New StudentCriteria(StudentID))
     End Function
@@ -728,7 +728,7 @@ Public Class DmvAppointment
     Public Shared Function GetDmvAppointment(ByVal DMVAppointmentID As Integer) As DmvAppointment
 
         If Not CanGetObject() Then
-            Throw New Security.SecurityException("User not authorized to view a DmvAppointment")
+            Throw New System.Security.SecurityException("User not authorized to view a DmvAppointment")
         End If
         Return Csla.DataPortal.Fetch(Of DmvAppointment)(New Criteria(DMVAppointmentID))
 
@@ -737,7 +737,7 @@ Public Class DmvAppointment
     Public Shared Sub DeleteDmvAppointment(ByVal dMVAppointmentID As Integer)
 
         If Not CanDeleteObject() Then
-            Throw New Security.SecurityException("User not authorized to remove a DmvAppointment")
+            Throw New System.Security.SecurityException("User not authorized to remove a DmvAppointment")
         End If
         Csla.DataPortal.Delete(New Criteria(dMVAppointmentID))
 
@@ -748,11 +748,11 @@ Public Class DmvAppointment
         ' Each branch fails only when its own permission is missing. A permitted delete or add
         ' therefore still falls through to the edit check, so every save also needs CanEditObject.
         If Me.IsDeleted AndAlso Not CanDeleteObject() Then
-            Throw New Security.SecurityException("User not authorized to remove a DmvAppointment")
+            Throw New System.Security.SecurityException("User not authorized to remove a DmvAppointment")
         ElseIf Me.IsNew AndAlso Not CanAddObject() Then
-            Throw New Security.SecurityException("User not authorized to add a DmvAppointment")
+            Throw New System.Security.SecurityException("User not authorized to add a DmvAppointment")
         ElseIf Not CanEditObject() Then
-            Throw New Security.SecurityException("User not authorized to update a DmvAppointment")
+            Throw New System.Security.SecurityException("User not authorized to update a DmvAppointment")
         End If
         Return MyBase.Save()
 
@@ -801,7 +801,7 @@ Public Class DmvAppointment
 
 
     <Csla.RunLocalAttribute()> _
-    Private Sub DataPortal_Create(ByVal crit As StudentCriteria)
+    Private Overloads Sub DataPortal_Create(ByVal crit As StudentCriteria)
         ' Student details are copied into this object once, at creation. Later edits to the
         ' student row show up here only after a fetch, which joins Students again.
         Me.xStudent = Student.GetStudent(crit.StudentID)
@@ -946,10 +946,8 @@ Public Class DmvAppointment
             cm.Parameters.AddWithValue("@PickupZipcode", mPickupZipcode)
             cm.Parameters.AddWithValue("@PickupXStreet", mPickupXstreet)
             cm.Parameters.AddWithValue("@AppointmentDate", mAppointmentDate.DBValue)
-            ' The time columns receive text, not a full date. For example, 14:30 on any day is
-            ' sent as "2:30 PM" and the date part is dropped.
-            cm.Parameters.AddWithValue("@AppointmentTime", Csla.SmartDate.DateToString(CDate(mAppointmentTime.DBValue), "h:mm tt"))
-            cm.Parameters.AddWithValue("@ArrivingTime", Csla.SmartDate.DateToString(CDate(mArrivingTime.DBValue), "h:mm tt"))
+            cm.Parameters.AddWithValue("@AppointmentTime", mAppointmentTime.DBValue)
+            cm.Parameters.AddWithValue("@ArrivingTime", mArrivingTime.DBValue)
             cm.Parameters.AddWithValue("@PaymentTypeID", mPaymentTypeID)
             cm.Parameters.AddWithValue("@Due", mDue)
             cm.Parameters.AddWithValue("@Paid", mPaid)

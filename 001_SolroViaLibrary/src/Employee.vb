@@ -15,26 +15,26 @@ Public Class Employee
     Private mEmployeeID As Integer
     Private mEmployeeTypeID As Integer
     Private mEmployeeStatusID As Integer
-    Private mFirstName As String
-    Private mMiddleName As String
-    Private mLastName As String
-    Private mAddress1 As String
-    Private mAddress2 As String
-    Private mCity As String
-    Private mState As String
-    Private mZipcode As String
-    Private mHomePhone As String
-    Private mCellPhone As String
-    Private mOtherPhone As String
-    Private mEmail As String
+    Private mFirstName As String = String.Empty
+    Private mMiddleName As String = String.Empty
+    Private mLastName As String = String.Empty
+    Private mAddress1 As String = String.Empty
+    Private mAddress2 As String = String.Empty
+    Private mCity As String = String.Empty
+    Private mState As String = String.Empty
+    Private mZipcode As String = String.Empty
+    Private mHomePhone As String = String.Empty
+    Private mCellPhone As String = String.Empty
+    Private mOtherPhone As String = String.Empty
+    Private mEmail As String = String.Empty
     Private mDob As SmartDate
-    Private mSsn As String
-    Private mDriverLicense As String
+    Private mSsn As String = String.Empty
+    Private mDriverLicense As String = String.Empty
     Private mDateHired As SmartDate
     Private mDateLeft As SmartDate
-    Private mEmergencyContact As String
-    Private mEmergencyTelephone As String
-    Private mNotes As String
+    Private mEmergencyContact As String = String.Empty
+    Private mEmergencyTelephone As String = String.Empty
+    Private mNotes As String = String.Empty
 
     ''' <summary>
     ''' Defaults to 0, so names and addresses are kept as typed unless Casing is set.

@@ -649,7 +649,7 @@ Public Class Lesson
         If DateTime.Compare(target.mStartTime, target.mEndTime) > 0 Then
             e.Description = "Start date can't be after " & "end date"
             Return False
-        ElseIf DateTime.Compare(target.mEndTime, target.mEndTime) < 0 Then
+        ElseIf DateTime.Compare(target.mEndTime, target.mStartTime) < 0 Then
             e.Description = "End date can't be before " & "start date"
             Return False
         Else

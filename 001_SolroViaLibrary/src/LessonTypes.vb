@@ -101,7 +101,10 @@ Public Class LessonTypes
         ' CanEditObject always returns True, so this throws only if that rule changes.
         If Not CanEditObject() Then _
            Throw New System.Security.SecurityException("User not authorized to save LessonTypes")
-        Return MyBase.Save()
+        Dim result As LessonTypes = MyBase.Save()
+        AppointmentTypes.InvalidateCache()
+        LessonTypeList.InvalidateCache()
+        Return result
     End Function
 
 #If Not SILVERLIGHT Then

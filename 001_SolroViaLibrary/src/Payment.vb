@@ -24,7 +24,7 @@ Partial Public Class Payment
     Private mPaymentTypeID As Integer
     Private mPaymentDate As SmartDate
     Private mPaymentAmount As Decimal
-    Private mNote As String
+    Private mNote As String = String.Empty
 
     ''' <summary>
     ''' Gets the Id.
@@ -316,6 +316,15 @@ Partial Public Class Payment
         Return New Payment(dr)
     End Function
 
+    Private Sub New()
+        MarkAsChild()
+    End Sub
+
+    Private Sub New(ByVal dr As SafeDataReader)
+        MarkAsChild()
+        Fetch(dr)
+    End Sub
+
 #End If
 
 #If Not SILVERLIGHT Then
@@ -399,7 +408,7 @@ Partial Public Class Payment
     Private Sub AddInsertParameters(ByVal cm As SqlCeCommand,
       ByVal parent As Course)
         ' parameters
-        cm.Parameters.AddWithValue("@CourseID", mCourseID)
+        cm.Parameters.AddWithValue("@CourseID", parent.CourseID)
         cm.Parameters.AddWithValue("@StudentID", mStudentID)
         cm.Parameters.AddWithValue("@EmployeeID", mEmployeeID)
         cm.Parameters.AddWithValue("@PaymentTypeID", mPaymentTypeID)

@@ -329,6 +329,31 @@ Public Class PaymentList
     End Sub
 
     ''' <summary>
+    ''' Loads the payments whose student name contains NameFilter; "" loads them all.
+    ''' </summary>
+    Private Sub Fetch(ByVal NameFilter As String)
+
+        RaiseListChangedEvents = False
+        Using cn As New SqlCeConnection(Database.SolroViaDBConnection)
+            cn.Open()
+            Using cm As SqlCeCommand = cn.CreateCommand
+                cm.CommandType = CommandType.Text
+                cm.CommandText = "SELECT Payments.PaymentID, Payments.PaymentDate, Students.FirstName + ' ' + Students.LastName AS StudentName, PaymentTypes.Name, Payments.PaymentAmount AS Amount, Payments.Note FROM PaymentTypes INNER JOIN Payments ON PaymentTypes.PaymentTypeID = Payments.PaymentTypeID INNER JOIN Students ON Payments.StudentID = Students.StudentID WHERE Students.FirstName + ' ' + Students.LastName LIKE @Name"
+                cm.Parameters.AddWithValue("@Name", "%" & NameFilter & "%")
+                Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader)
+                    IsReadOnly = False
+                    Do While dr.Read
+                        Add(New PaymentInfo(dr.GetInt32(0), dr.GetDateTime(1), dr.GetString(2), dr.GetString(3), dr.GetDecimal(4), dr.GetString(5)))
+                    Loop
+                    IsReadOnly = True
+                End Using
+            End Using
+        End Using
+        RaiseListChangedEvents = True
+
+    End Sub
+
+    ''' <summary>
     ''' Loads by payment ID; the ID is an Integer, so the text added to the query is a plain
     ''' number.
     ''' </summary>
@@ -348,9 +373,7 @@ Public Class PaymentList
                         Do While dr.Read
                             Dim theInfo As New PaymentInfo( _
                           dr.GetInt32(0), dr.GetDateTime(1), dr.GetString(2), dr.GetString(3), dr.GetDecimal(4), dr.GetString(5))
-                            If Len(NumberFilter) = 0 Then
-                                Me.Add(theInfo)
-                            End If
+                            Me.Add(theInfo)
                         Loop
 
                         IsReadOnly = True

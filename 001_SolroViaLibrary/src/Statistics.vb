@@ -19,7 +19,7 @@ Imports Csla
 
     Public ReadOnly Property TodayStudents() As Long
         Get
-            CanReadProperty("TodayLessons", True)
+            CanReadProperty("TodayStudents", True)
             Return mTodayStudents
         End Get
     End Property
@@ -122,7 +122,7 @@ Imports Csla
                     End With
                 End Using
 
-                cm.CommandText = "Select convert(money, sum(Paid)) as TodayPayments from Lessons Where Convert(nvarchar(8), Lessons.StartTime) = convert(nvarChar(8), Getdate())"
+                cm.CommandText = "Select convert(money, sum(PaymentAmount)) as TodayPayments from Payments Where Convert(nvarchar(8), Payments.PaymentDate) = convert(nvarChar(8), Getdate())"
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader)
                     dr.Read()
                     With dr

@@ -8,27 +8,27 @@ Public Class Student
 #Region ""
 
     Private mStudentID As Integer
-    Private mMatchcode As String
-    Private mFirstName As String
-    Private mMiddleName As String
-    Private mLastName As String
-    Private mHomePhone As String
-    Private mWorkPhone As String
-    Private mCellPhone As String
-    Private mAddress1 As String
-    Private mAddress2 As String
-    Private mCity As String
-    Private mState As String
-    Private mZipcode As String
-    Private mXStreet As String
-    Private mPermit As String
+    Private mMatchcode As String = String.Empty
+    Private mFirstName As String = String.Empty
+    Private mMiddleName As String = String.Empty
+    Private mLastName As String = String.Empty
+    Private mHomePhone As String = String.Empty
+    Private mWorkPhone As String = String.Empty
+    Private mCellPhone As String = String.Empty
+    Private mAddress1 As String = String.Empty
+    Private mAddress2 As String = String.Empty
+    Private mCity As String = String.Empty
+    Private mState As String = String.Empty
+    Private mZipcode As String = String.Empty
+    Private mXStreet As String = String.Empty
+    Private mPermit As String = String.Empty
     Private mExpireDate As SmartDate
     Private mDOB As SmartDate
     Private mStudentTypeID As Integer
     Private mEyeGlasses As Boolean
-    Private mStudentSource As String
-    Private mEmail As String
-    Private mNotes As String
+    Private mStudentSource As String = String.Empty
+    Private mEmail As String = String.Empty
+    Private mNotes As String = String.Empty
     Private mFullAddress As String
 
     ''' <summary>
@@ -38,7 +38,7 @@ Public Class Student
     ''' Example: Zipcode "12345", LastName "Ab Cd", FirstName "Ef", Address1 "Gh Ij" and HomePhone
     ''' "5550001234" give "12345ABXCDEGHXIJXX555000".
     ''' </summary>
-    Private sMatchcode As Text.StringBuilder
+    Private sMatchcode As New Text.StringBuilder
 
 #End Region
 
@@ -366,7 +366,7 @@ Public Class Student
             Return sOriginalCode
         End Get
         Set(ByVal Value As String)
-            CanReadProperty("Matchcode", True)
+            CanWriteProperty("Matchcode", True)
             If (Value Is Nothing) Then Value = String.Empty
             If Not mMatchcode.Equals(Value) Then
                 mMatchcode = Value
@@ -830,6 +830,7 @@ Public Class Student
     <RunLocal()> _
     Protected Overrides Sub DataPortal_Create()
         mFullAddress = ""
+        sMatchcode.Append("X"c, 24)
         ' Checking rules here marks the required fields broken from the start, so a blank new
         ' record is invalid.
         ValidationRules.CheckRules()

@@ -232,6 +232,41 @@ Public Class StudentList
         ZipcodeFetch(criteria.Zipcode)
     End Sub
 
+    Private Sub DataPortal_Fetch(ByVal criteria As FullCriteria)
+        FullFetch(criteria.FirstName, criteria.LastName, criteria.Telephone)
+    End Sub
+
+    ''' <summary>
+    ''' Substring match on first name, last name and home phone together; an empty value matches
+    ''' every student.
+    ''' </summary>
+    Private Sub FullFetch(ByVal FirstName As String, ByVal LastName As String, ByVal Telephone As String)
+
+        Dim sql As String = "Select StudentID, rtrim(FirstName) + ' ' + rtrim(LastName), HomePhone, City, Zipcode From Students " & _
+            "Where FirstName Like @FirstName And LastName Like @LastName And HomePhone Like @HomePhone Order By StudentID"
+
+        RaiseListChangedEvents = False
+        Using cn As SqlCeConnection = New SqlCeConnection(Database.SolroViaDBConnection)
+            Using cm As SqlCeCommand = cn.CreateCommand
+                cn.Open()
+                cm.CommandText = sql
+                cm.CommandType = CommandType.Text
+                cm.Parameters.AddWithValue("@FirstName", "%" & FirstName & "%")
+                cm.Parameters.AddWithValue("@LastName", "%" & LastName & "%")
+                cm.Parameters.AddWithValue("@HomePhone", "%" & Telephone & "%")
+                Using dr As SafeDataReader = New SafeDataReader(cm.ExecuteReader)
+                    IsReadOnly = False
+                    Do While dr.Read
+                        MyBase.Add(New StudentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetString(2), dr.GetString(3), dr.GetString(4)))
+                    Loop
+                    IsReadOnly = True
+                End Using
+            End Using
+        End Using
+        RaiseListChangedEvents = True
+
+    End Sub
+
 
     Private Sub Fetch()
 

@@ -19,20 +19,20 @@ Imports Csla.Validation
     Private mTrafficSchoolID As Integer
     Private mInstructorID As Integer
     Private mReceptionistID As Integer
-    Private mFirstName As String
-    Private mMiddleName As String
-    Private mLastName As String
-    Private mHomePhone As String
-    Private mWorkPhone As String
-    Private mCellPhone As String
-    Private mEmail As String
-    Private mAddress1 As String
-    Private mAddress2 As String
-    Private mCity As String
-    Private mState As String
-    Private mZipcode As String
-    Private mXStreet As String
-    Private mPermitNumber As String
+    Private mFirstName As String = String.Empty
+    Private mMiddleName As String = String.Empty
+    Private mLastName As String = String.Empty
+    Private mHomePhone As String = String.Empty
+    Private mWorkPhone As String = String.Empty
+    Private mCellPhone As String = String.Empty
+    Private mEmail As String = String.Empty
+    Private mAddress1 As String = String.Empty
+    Private mAddress2 As String = String.Empty
+    Private mCity As String = String.Empty
+    Private mState As String = String.Empty
+    Private mZipcode As String = String.Empty
+    Private mXStreet As String = String.Empty
+    Private mPermitNumber As String = String.Empty
     Private mExpirationDate As SmartDate
     Private mFirstClassDate As Csla.SmartDate
     Private mSecondClassDate As Csla.SmartDate
@@ -42,9 +42,9 @@ Imports Csla.Validation
     ''' </summary>
     Private mBeginTime As Csla.SmartDate
     Private mEndTime As Csla.SmartDate
-    Private mDriverLicense As String
-    Private mCertificateNumber As String 'TraffciSchool Certificate number '
-    Private mCaseNumber As String
+    Private mDriverLicense As String = String.Empty
+    Private mCertificateNumber As String = String.Empty 'TraffciSchool Certificate number '
+    Private mCaseNumber As String = String.Empty
     Private mDateIssued As Csla.SmartDate
     Private mDOB As Csla.SmartDate
     ''' <summary>
@@ -52,11 +52,11 @@ Imports Csla.Validation
     ''' </summary>
     Private mFeeAmount As Decimal
     Private mPaidAmount As Decimal
-    Private mDocketCaseNumber As String
-    Private mCourt As String
-    Private mTestScore As String
-    Private mHoursCompleted As String
-    Private mComment As String
+    Private mDocketCaseNumber As String = String.Empty
+    Private mCourt As String = String.Empty
+    Private mTestScore As String = String.Empty
+    Private mHoursCompleted As String = String.Empty
+    Private mComment As String = String.Empty
 
 
 #End Region
@@ -542,9 +542,7 @@ Imports Csla.Validation
     Public Property DateIssuedString() As String
         Get
             CanReadProperty("DateIssuedString", True)
-            ' Unlike FirstClassDateString, this returns the date reformatted in short-date
-            ' form, not the stored text.
-            Return FormatDateTime(mDateIssued.Text, DateFormat.ShortDate)
+            Return mDateIssued.Text
         End Get
 
         Set(ByVal value As String)
@@ -925,6 +923,8 @@ Imports Csla.Validation
         ' re-checked only on a full CheckRules or when the Date property itself is set.
         ValidationRules.AddRule(Of TrafficSchool)(AddressOf ValidDate, "DOB")
         ValidationRules.AddRule(Of TrafficSchool)(AddressOf ValidDate, "FirstClassDate")
+        ValidationRules.AddDependantProperty("DOBString", "DOB", False)
+        ValidationRules.AddDependantProperty("FirstClassDateString", "FirstClassDate", False)
 
     End Sub
 

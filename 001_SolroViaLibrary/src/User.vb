@@ -20,6 +20,13 @@ Public Class User
         End Set
     End Property
 
+    Public ReadOnly Property UserName() As String
+        Get
+            Return mUser
+        End Get
+    End Property
+
+    Private mOldUser As String = String.Empty
     Private mPassword As String
     Public Property Password() As String
         Get
@@ -84,6 +91,7 @@ Public Class User
             mUser = dr.GetString("UserName")
             mPassword = dr.GetString("Password")
         End With
+        mOldUser = mUser
         MarkOld()
     End Sub
 
@@ -102,6 +110,7 @@ Public Class User
             cmd.Parameters.AddWithValue("@Password", mPassword)
 
             cmd.ExecuteNonQuery()
+            mOldUser = mUser
 
             'Commits the changes
             MarkOld()
@@ -114,12 +123,14 @@ Public Class User
         Using cmd As SqlCeCommand = cn.CreateCommand
 
             cmd.CommandType = CommandType.Text
-            cmd.CommandText = "Update Users Set UserName=@UserName, Password=@Password where UserName=@UserName"
+            cmd.CommandText = "Update Users Set UserName=@UserName, Password=@Password where UserName=@OldUserName"
 
             cmd.Parameters.AddWithValue("@UserName", mUser)
             cmd.Parameters.AddWithValue("@Password", mPassword)
+            cmd.Parameters.AddWithValue("@OldUserName", mOldUser)
 
             cmd.ExecuteNonQuery()
+            mOldUser = mUser
             MarkOld()
         End Using
     End Sub
@@ -128,7 +139,7 @@ Public Class User
         If Not IsDirty Then Exit Sub
         'Check if New object
         If IsNew Then Exit Sub
-        DeleteAppointment(cn, mUser)
+        DeleteAppointment(cn, mOldUser)
         MarkNew()
     End Sub
 

@@ -53,6 +53,7 @@ Public Class UserRoot
         End Set
     End Property
 
+    Private mOldUserName As String = String.Empty
     Private mPasswordConfirmation As String = String.Empty
     Public Property PasswordConfirmation() As String
         Get
@@ -262,6 +263,7 @@ Public Class UserRoot
         dr.Read()
         mUserName = dr.GetString("username")
         mPassword = dr.GetString("password")
+        mOldUserName = mUserName
         MarkOld()
     End Sub
 
@@ -279,6 +281,7 @@ Public Class UserRoot
                 cmd.Parameters.AddWithValue("@UserName", mUserName)
                 cmd.Parameters.AddWithValue("@Password", mPassword)
                 cmd.ExecuteNonQuery()
+                mOldUserName = mUserName
             End Using
         End Using
     End Sub
@@ -289,12 +292,14 @@ Public Class UserRoot
             If MyBase.IsDirty Then
                 Using cmd As SqlCeCommand = cn.CreateCommand
                     Dim updateSql As String = String.Empty
-                    updateSql = "Update Users set UserName=@UserName, Password=@Password Where UserName=@UserName;"
+                    updateSql = "Update Users set UserName=@UserName, Password=@Password Where UserName=@OldUserName;"
                     cmd.CommandType = CommandType.Text
                     cmd.CommandText = updateSql
                     cmd.Parameters.AddWithValue("@UserName", mUserName)
                     cmd.Parameters.AddWithValue("@Password", mPassword)
+                    cmd.Parameters.AddWithValue("@OldUserName", mOldUserName)
                     cmd.ExecuteNonQuery()
+                    mOldUserName = mUserName
                 End Using
             End If
         End Using

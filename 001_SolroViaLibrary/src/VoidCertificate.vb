@@ -67,7 +67,7 @@ Public Class VoidCertificate
     Public Property DateVoid() As DateTime
         Get
             CanReadProperty("DateVoid", True)
-            Return CDate(mDateVoid.Text)
+            Return mDateVoid.Date
         End Get
         Set(ByVal value As DateTime)
             CanWriteProperty("DateVoid", True)
