@@ -83,7 +83,9 @@ Public Class CourseTypes
 
         End If
 
-        Return MyBase.Save()
+        Dim result As CourseTypes = MyBase.Save()
+        CourseTypeList.InvalidateCache()
+        Return result
 
     End Function
     Private Sub DataPortal_Fetch(ByVal criteria As Criteria)

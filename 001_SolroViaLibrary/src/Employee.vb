@@ -704,7 +704,9 @@ Public Class Employee
         ElseIf Not CanEditObject() Then
             Throw New System.Security.SecurityException("User not authorized to update a Employee")
         End If
-        Return MyBase.Save()
+        Dim result As Employee = MyBase.Save()
+        Employees.InvalidateCache()
+        Return result
     End Function
 
 #End Region

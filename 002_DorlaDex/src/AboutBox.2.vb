@@ -1,11 +1,12 @@
-Public Class AboutBox
+Partial Public Class AboutBox
 
 #Region "Public Methods"
 	''' <summary>
-	''' Only runs the base constructor; the box sets nothing up itself.
+	''' Runs the base constructor and builds the designer's controls.
 	''' </summary>
 	Public Sub New()
 		MyBase.New()
+		InitializeComponent()
 
 	End Sub
 

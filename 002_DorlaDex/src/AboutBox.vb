@@ -1,6 +1,6 @@
 Imports System.IO
 
-Public NotInheritable Class AboutBox
+Partial Public NotInheritable Class AboutBox
 
     Private Sub AboutBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim appName As String

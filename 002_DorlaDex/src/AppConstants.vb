@@ -22,4 +22,40 @@ Public Module AppConstants
         End Sub
     End Class
 
+    Public Const gUSAPhoneFormat As String = "\(\d{3}\) \d{3}-\d{4}"
+    Public Const gUSAZipformat As String = "\d{5}(-\d{4})?"
+    Public Const gUKPoscode As String = "[A-Za-z]{1,2}\d[A-Za-z\d]? \d[A-Za-z]{2}"
+    Public Const gWaitMessage As String = "Please wait..."
+    Public Const gApplicationName As String = "DS Commander"
+
+    ''' <summary>
+    ''' A key is a marker file; the empty key stands for no key, which is always free.
+    ''' </summary>
+    Public Function KeyExists(ByVal key As String) As Boolean
+        Return System.IO.File.Exists(key)
+    End Function
+
+    Public Function DeleteKey(ByVal key As String) As Boolean
+        System.IO.File.Delete(key)
+        Return Not KeyExists(key)
+    End Function
+
+    Public Function IsAvailable(ByVal key As String) As Boolean
+        Return key = String.Empty OrElse KeyExists(key)
+    End Function
+
+    Public Function Release(ByVal key As String) As Boolean
+        Return key = String.Empty OrElse DeleteKey(key)
+    End Function
+
 End Module
+
+Namespace BsConstantes
+    Public Class Mensaje
+        Public Const UpdateInfoMsg As String = "Updates are offered to licensed copies only."
+        Public Shared ReadOnly SoftKeyCorrupta As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\DrivingSchoolCommander.bad"
+        Public Const KeyCorruptaPregunta As String = "The licence key is damaged. Remove it and close the program?"
+        Public Const AttributeCaptionMsg As String = "DS Commander"
+        Public Const MessageOfProceso As String = "No update is available."
+    End Class
+End Namespace

@@ -6,7 +6,7 @@ Public Class AppointmentWeekSelect
         Dim count As Integer = 0
         Dim towork As EmployeesRO
 
-        towork = EmployeesRO.GetEmployeesRO(EmployeeType.Instructors)
+        towork = EmployeesRO.GetEmployeesRO(EmployeeType.Instructor)
 
         ' cargarmos el listBox con los instructores disponibles.
         For count = 0 To (towork.Count - 1)

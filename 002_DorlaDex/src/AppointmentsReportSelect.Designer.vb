@@ -79,7 +79,7 @@ Partial Class AppointmentsReportSelect
         Me.InstructorLabel.Name = "lblInstructor"
         Me.InstructorLabel.Size = New System.Drawing.Size(54, 13)
         Me.InstructorLabel.TabIndex = 10
-        Me.InstructorLabel.Text = "Location: "
+        Me.InstructorLabel.Text = "Instructor: "
         '
         'InstructorComboBox
         '
@@ -126,7 +126,7 @@ Partial Class AppointmentsReportSelect
         Me.MinimizeBox = False
         Me.Name = "AppointmentsReportSelect"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Reports - Appointments by Location"
+        Me.Text = "Reports - Traffic School Roster"
         CType(Me.InstructorComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EndRosterDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EndRosterDateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()

@@ -13,4 +13,44 @@ Public NotInheritable Class CertificateTypeEditor
         AddHandler Me.CloseRequested, AddressOf CertificateTypeEditor_CloseRequested
     End Sub
 
+    Protected Overrides Function GetIdValue() As Object
+        Return "Certificate Type"
+    End Function
+
+    Private Sub CertificateTypeEditor_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            workingObjectMy = CertificateTypes.GetCertificateTypes()
+            CertificateTypesBindingSource.DataSource = workingObjectMy
+        Catch ex As Csla.DataPortalException
+            MessageBox.Show(ex.BusinessException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    Private Sub CertificateTypeEditor_CloseRequested(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Drops a grid row still being edited; only Save All writes to the database.
+        CertificateTypesBindingSource.CancelEdit()
+    End Sub
+
+    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+        CertificateTypesBindingSource.RaiseListChangedEvents = False
+        CertificateTypesBindingSource.EndEdit()
+        Try
+            workingObjectMy = workingObjectMy.Clone().Save()
+            Close()
+        Catch ex As Csla.DataPortalException
+            MessageBox.Show(ex.BusinessException.ToString, "Error saving", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Error saving", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Finally
+            CertificateTypesBindingSource.RaiseListChangedEvents = True
+            CertificateTypesBindingSource.ResetBindings(False)
+        End Try
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+        Close()
+    End Sub
+
 End Class

@@ -416,7 +416,7 @@ Partial Class CompanyEditForm
         'drivingSchoolExpireDateEdit
         '
         Me.readWriteAuthorization.SetApplyAuthorization(Me.drivingSchoolExpireDateEdit, False)
-        Me.drivingSchoolExpireDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.companyBindingSource, "DrivingSchoolLicenseExpire", True))
+        Me.drivingSchoolExpireDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.companyBindingSource, "DSExpireDate", True))
         Me.drivingSchoolExpireDateEdit.EditValue = Nothing
         Me.drivingSchoolExpireDateEdit.Location = New System.Drawing.Point(159, 343)
         Me.drivingSchoolExpireDateEdit.Name = "dtpDSExpire"
@@ -437,7 +437,7 @@ Partial Class CompanyEditForm
         'trafficSchoolExpireDateEdit
         '
         Me.readWriteAuthorization.SetApplyAuthorization(Me.trafficSchoolExpireDateEdit, False)
-        Me.trafficSchoolExpireDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.companyBindingSource, "TrafficSchoolLicenseExpire", True))
+        Me.trafficSchoolExpireDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.companyBindingSource, "TSExpireDate", True))
         Me.trafficSchoolExpireDateEdit.EditValue = Nothing
         Me.trafficSchoolExpireDateEdit.Location = New System.Drawing.Point(159, 387)
         Me.trafficSchoolExpireDateEdit.Name = "dtpTSExpire"

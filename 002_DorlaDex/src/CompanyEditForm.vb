@@ -74,7 +74,7 @@ Public NotInheritable Class CompanyEditForm
 
         Me.mCompany = Company
 
-        Me.mCompany.Casing = Casing.Upper
+        Me.mCompany.Casing = CasingType.UpperCase
 
         ' Bound only after the culture-specific masks are set, so the first displayed values
         ' already use them.
@@ -95,7 +95,7 @@ Public NotInheritable Class CompanyEditForm
     ''' </summary>
     Private WithEvents mCompany As SolroVia.Library.Company
 
-    Protected Overloads Overrides Function GetBusinessObject() As Object
+    Protected Overrides Function GetIdValue() As Object
         Return Me.mCompany
     End Function
 
@@ -196,7 +196,7 @@ Public NotInheritable Class CompanyEditForm
         ' The parent form closes whether or not the save succeeded; a failure is only reported by
         ' the message box.
         SaveChanges(False)
-        CloseParentForm()
+        Close()
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal Sender As Object, ByVal e As System.EventArgs) _
@@ -212,7 +212,7 @@ Public NotInheritable Class CompanyEditForm
 
         ' Roll back to the state at the last BeginEdit before leaving.
         mCompany.CancelEdit()
-        CloseParentForm()
+        Close()
 
     End Sub
 

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class CourseEditForm
 		End Get
 	End Property
 
-	Protected Overrides Function GetDataObject() As Object
+	Protected Overrides Function GetIdValue() As Object
 		Return Me.currentCourse
 	End Function
 
@@ -41,22 +41,22 @@ Partial Public NotInheritable Class CourseEditForm
 	End Sub
 
 	Private Sub UpdateControlAuthorization()
-		Me.AuthorizationRule.ResetControlAuthorization()
+		Me.ReadWriteAuthorization.ResetControlAuthorization()
 
 		Dim isAuthorized As Boolean = Course.CanEditObject
 
-		Me.FirstButton.Enabled = isAuthorized
-		Me.EleventhButton.Enabled = isAuthorized
-		Me.TwelfthButton.Enabled = isAuthorized
+		Me.OkButton.Enabled = isAuthorized
+		Me.ApplyButton.Enabled = isAuthorized
+		Me.CancelButton.Enabled = isAuthorized
 
 		Dim canEdit As Boolean = False
 
-		' These later assignments win, so FirstButton and EleventhButton end up following IsValid;
-		' TwelfthButton keeps the permission result.
+		' These later assignments win, so OkButton and ApplyButton end up following IsValid;
+		' CancelButton keeps the permission result.
 		canEdit = Me.currentCourse.IsValid
 
-		Me.FirstButton.Enabled = canEdit
-		Me.EleventhButton.Enabled = canEdit
+		Me.OkButton.Enabled = canEdit
+		Me.ApplyButton.Enabled = canEdit
 		Me.makePaymentButton.Enabled = canEdit
 	End Sub
 
@@ -140,47 +140,47 @@ Partial Public NotInheritable Class CourseEditForm
 
 	End Sub
 
-	Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
 		' Rebinding is skipped because the form closes straight after.
 		Me.RunSave(False)
-		Me.CloseDialog()
+		Me.Close()
 	End Sub
 
-	Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
 		Me.RunSave(True)
 		' These buttons open only once the course has been stored and IsNew is False.
-		Me.NinthButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
-		Me.SixthButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
-		Me.ThirdButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		Me.AddLessonButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		Me.AddPaymentButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		Me.AddCertificateButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
 		' An empty list disables its buttons; any count above zero enables them.
-		Me.EighthButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.FifthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.SecondButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
-		Me.SeventhButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.FourthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.ThirteenthButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.EditLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.RemovePaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.RemoveCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.RemoveLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.EditPaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.EditCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
 		' Lists reload so they show the saved instance's children.
 		Me.LoadLessons()
 		Me.LoadPayments()
 		Me.LoadCertificates()
 	End Sub
 
-	Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
 		' Rolls back to the state at the last BeginEdit; the child counts may change, so the
 		' buttons are recomputed.
 		Me.currentCourse.CancelEdit()
-		Me.EighthButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.FifthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.SecondButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
-		Me.SeventhButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.FourthButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.ThirteenthButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.EditLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.RemovePaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.RemoveCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.RemoveLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
+		Me.EditPaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
+		Me.EditCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
 	End Sub
 
-	Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
 		' Pending edits are discarded before the dialog closes.
 		Me.currentCourse.CancelEdit()
-		Me.CloseDialog()
+		Me.Close()
 	End Sub
 
 

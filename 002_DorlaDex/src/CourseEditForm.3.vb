@@ -15,33 +15,33 @@ Partial Public NotInheritable Class CourseEditForm
             Case "Canada"
             Case Else
                 ' Clearing both the mask type and the edit mask lets any phone format be typed.
-                Me.ctlHomePhone.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
-                Me.ctlHomePhone.Properties.Mask.EditMask = String.Empty
-                Me.ctlHomePhone.Properties.MaxLength = 20
+                Me.HomePhoneEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
+                Me.HomePhoneEdit.Properties.Mask.EditMask = String.Empty
+                Me.HomePhoneEdit.Properties.MaxLength = 20
 
-                Me.ctlWorkPhone.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
-                Me.ctlWorkPhone.Properties.Mask.EditMask = String.Empty
-                Me.ctlWorkPhone.Properties.MaxLength = 20
+                Me.WorkPhoneEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
+                Me.WorkPhoneEdit.Properties.Mask.EditMask = String.Empty
+                Me.WorkPhoneEdit.Properties.MaxLength = 20
 
-                Me.ctlStudentCell.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
-                Me.ctlStudentCell.Properties.Mask.EditMask = String.Empty
-                Me.ctlStudentCell.Properties.MaxLength = 20
+                Me.CellPhoneEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
+                Me.CellPhoneEdit.Properties.Mask.EditMask = String.Empty
+                Me.CellPhoneEdit.Properties.MaxLength = 20
         End Select
         ' Until the course has been saved once, these buttons stay disabled.
-        Me.NinthButton.Enabled = IIf(Not mCourse.IsNew, True, False)
-        Me.SixthButton.Enabled = IIf(Not mCourse.IsNew, True, False)
-        Me.ThirdButton.Enabled = IIf(Not mCourse.IsNew, True, False)
+        Me.AddLessonButton.Enabled = IIf(Not currentCourse.IsNew, True, False)
+        Me.AddPaymentButton.Enabled = IIf(Not currentCourse.IsNew, True, False)
+        Me.AddCertificateButton.Enabled = IIf(Not currentCourse.IsNew, True, False)
 
         'Lessons Control Variables
-        Me.EighthButton.Enabled = IIf(mCourse.Lessons.Count <= 0, False, True)
-        Me.FifthButton.Enabled = IIf(mCourse.Payments.Count <= 0, False, True)
-        Me.SecondButton.Enabled = IIf(mCourse.Certificates.Count <= 0, False, True)
+        Me.EditLessonButton.Enabled = IIf(currentCourse.Lessons.Count <= 0, False, True)
+        Me.RemovePaymentButton.Enabled = IIf(currentCourse.Payments.Count <= 0, False, True)
+        Me.RemoveCertificateButton.Enabled = IIf(currentCourse.Certificates.Count <= 0, False, True)
 
         ' Edit and delete buttons need at least one row in their list, so an empty collection
         ' disables them.
-        Me.SeventhButton.Enabled = IIf(mCourse.Lessons.Count <= 0, False, True)
-        Me.FourthButton.Enabled = IIf(mCourse.Payments.Count <= 0, False, True)
-        Me.TwelfthButton.Enabled = IIf(mCourse.Certificates.Count <= 0, False, True)
+        Me.RemoveLessonButton.Enabled = IIf(currentCourse.Lessons.Count <= 0, False, True)
+        Me.EditPaymentButton.Enabled = IIf(currentCourse.Payments.Count <= 0, False, True)
+        Me.EditCertificateButton.Enabled = IIf(currentCourse.Certificates.Count <= 0, False, True)
 
         ' The lists are filled before their columns are resized, because resizing measures the
         ' rows that are present.
@@ -50,29 +50,35 @@ Partial Public NotInheritable Class CourseEditForm
         LoadPayments()
 
         'This section is to make sure that the listview text is visible.
-        If Me.FirstListView.Items.Count > 0 Then
-            Me.FirstListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+        If Me.LessonsListView.Items.Count > 0 Then
+            Me.LessonsListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
         Else
             ' Sizing an empty list by content would shrink the columns to nothing, so header width
             ' keeps the titles readable.
-            Me.FirstListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
+            Me.LessonsListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
         End If
 
-        If Me.SecondListView.Items.Count > 0 Then
-            Me.SecondListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+        If Me.CertificatesListView.Items.Count > 0 Then
+            Me.CertificatesListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
         Else
-            Me.SecondListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
+            Me.CertificatesListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
         End If
 
-        If Me.ThirdListView.Items.Count > 0 Then
-            Me.ThirdListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+        If Me.PaymentsListView.Items.Count > 0 Then
+            Me.PaymentsListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
         Else
-            Me.ThirdListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
+            Me.PaymentsListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
         End If
 
     End Sub
 
 #Region " Public Methods and Subs "
+
+    Private Sub InitializeCourseLists()
+        LoadLessons()
+        LoadCertificates()
+        LoadPayments()
+    End Sub
 
     ''' <summary>
     ''' Rows are added in collection order, so a row's list index equals its index in the
@@ -83,8 +89,8 @@ Partial Public NotInheritable Class CourseEditForm
         Dim FirstCycle As Boolean = True
 
 
-        Me.FirstListView.Items.Clear()
-        For i As Integer = 0 To mCourse.Lessons.Count - 1
+        Me.LessonsListView.Items.Clear()
+        For i As Integer = 0 To currentCourse.Lessons.Count - 1
 
             Dim LsnItem As New ListViewItem
 
@@ -98,11 +104,11 @@ Partial Public NotInheritable Class CourseEditForm
                 FirstCycle = True
             End If
 
-            With mCourse.Lessons(i)
+            With currentCourse.Lessons(i)
 
                 LsnItem.Text = .LessonID
                 LsnItem.SubItems.Add(.Instructor)
-                LsnItem.SubItems.Add(.LessonType.Trim)
+                LsnItem.SubItems.Add(Trim(.LessonType))
 
                 LsnItem.SubItems.Add(Format(.StartTime.ToString, "Short Date"))
                 LsnItem.SubItems.Add(Format(.StartTime.ToString, "Medium Time"))
@@ -115,7 +121,7 @@ Partial Public NotInheritable Class CourseEditForm
                 LsnItem.SubItems.Add(.Comment.Trim)
 
 
-                Me.FirstListView.Items.Add(LsnItem)
+                Me.LessonsListView.Items.Add(LsnItem)
 
             End With
             LsnItem = Nothing
@@ -123,14 +129,14 @@ Partial Public NotInheritable Class CourseEditForm
         Next
 
         ' The total comes from the collection, not from the visible rows.
-        Me.FirstLabel.Text = "Total Hours: " & mCourse.Lessons.TotalHours
+        Me.TotalHoursLabel.Text = "Total Hours: " & currentCourse.Lessons.TotalHours
     End Sub
 
     Private Sub LoadCertificates()
         Dim FirstCycle As Boolean = True
 
 
-        Me.SecondListView.Items.Clear()
+        Me.CertificatesListView.Items.Clear()
         For i As Integer = 0 To CurrentCourse.Certificates.Count - 1
 
             Dim LsnItem As New ListViewItem
@@ -154,7 +160,7 @@ Partial Public NotInheritable Class CourseEditForm
                 LsnItem.SubItems.Add(.CertificateNumber.ToString)
 
 
-                Me.SecondListView.Items.Add(LsnItem)
+                Me.CertificatesListView.Items.Add(LsnItem)
 
 
             End With
@@ -170,7 +176,7 @@ Partial Public NotInheritable Class CourseEditForm
 
         Dim FirstCycle As Boolean = True
 
-        Me.ThirdListView.Items.Clear()
+        Me.PaymentsListView.Items.Clear()
 
         For i As Integer = 0 To CurrentCourse.Payments.Count - 1
 
@@ -194,7 +200,7 @@ Partial Public NotInheritable Class CourseEditForm
                 LsnItem.SubItems.Add(.Note)
 
 
-                Me.ThirdListView.Items.Add(LsnItem)
+                Me.PaymentsListView.Items.Add(LsnItem)
 
 
             End With
@@ -207,22 +213,40 @@ Partial Public NotInheritable Class CourseEditForm
 #End Region
 
 #Region " Lessons Control Event Handlers "
-    Private Sub AddLessonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddLessonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddLessonButton.Click
 
         Dim LsnEdit As LessonEditForm
         Dim newLesson As Lesson
 
         ' AddNew puts the lesson in the collection before the dialog opens. It then gets the
         ' course and student IDs the dialog needs.
-        newLesson = mCourse.Lessons.AddNew
+        newLesson = currentCourse.Lessons.AddNew
 
-        newLesson.CourseID = mCourse.CourseID
-        newLesson.StudentID = mCourse.StudentID
+        newLesson.CourseID = currentCourse.CourseID
+        newLesson.StudentID = currentCourse.StudentID
         LsnEdit = New LessonEditForm(newLesson)
 
         If LsnEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             LoadLessons()
+        Else
+            currentCourse.Lessons.Remove(newLesson)
         End If
+
+    End Sub
+
+    Private Sub RemoveLessonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveLessonButton.Click
+
+        If Me.LessonsListView.SelectedIndices.Count <= 0 Then
+            MsgBox("No lesson selected.", MsgBoxStyle.Exclamation, "Error")
+            Return
+        End If
+
+        If MsgBox("Are you sure you would like to delete lesson " & Me.LessonsListView.SelectedItems(0).Text & "?", _
+            MsgBoxStyle.YesNo, "Delete Lesson") = MsgBoxResult.Yes Then
+            currentCourse.Lessons.Remove(currentCourse.Lessons(Me.LessonsListView.SelectedIndices.Item(0)))
+        End If
+
+        LoadLessons()
 
     End Sub
 
@@ -231,17 +255,17 @@ Partial Public NotInheritable Class CourseEditForm
     End Sub
 
 
-    Private Sub EditLessonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditLessonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditLessonButton.Click
 
         Dim LsnEdit As LessonEditForm
         Dim sl As Long
 
-        If Me.FirstListView.SelectedIndices.Count > 0 Then
+        If Me.LessonsListView.SelectedIndices.Count > 0 Then
 
             ' The selected row index is used directly as the collection index. This works only
             ' while the list mirrors the collection order.
-            sl = Me.FirstListView.SelectedIndices.Item(0)
-            Dim selLesson As Lesson = mCourse.Lessons(sl)
+            sl = Me.LessonsListView.SelectedIndices.Item(0)
+            Dim selLesson As Lesson = currentCourse.Lessons(sl)
 
             LsnEdit = New LessonEditForm(selLesson)
 
@@ -269,25 +293,25 @@ Partial Public NotInheritable Class CourseEditForm
 
 #Region " Certificates Control Handlers "
 
-    Private Sub AddCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCertificateButton.Click
 
         Dim csertEdit As New CertificateEdit
 
         csertEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
-        ' The new certificate is added to the collection here. The panel's name and IDs are filled
-        ' from the course after AssignChild and before the dialog opens.
-        AssignChild(mCourse.Certificates.AddNew())
+        ' The new certificate is added to the collection here. Its name and IDs are filled from
+        ' the course before the dialog opens.
+        currentCertificate = currentCourse.Certificates.AddNew()
 
-        CertificatePanel.StudentName = mCourse.FullName
-        CertificatePanel.StudentID = mCourse.StudentID
-        CertificatePanel.CourseID = mCourse.CourseID
-        csertEdit.Child = CertificatePanel
+        currentCertificate.StudentName = currentCourse.FullName
+        currentCertificate.StudentID = currentCourse.StudentID
+        currentCertificate.CourseID = currentCourse.CourseID
+        csertEdit.Child = currentCertificate
         ' OK commits the edit on the whole course, and any other result cancels it.
         If csertEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            mCourse.ApplyEdit()
+            currentCourse.ApplyEdit()
         Else
-            mCourse.CancelEdit()
+            currentCourse.CancelEdit()
         End If
 
         ' The list is reloaded after either result, so it matches the collection again.
@@ -295,11 +319,11 @@ Partial Public NotInheritable Class CourseEditForm
 
     End Sub
 
-    Private Sub EditCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditCertificateButton.Click
 
 
         ' Without a selection, SelectedIndices.Item(0) would throw, so the handler returns early.
-        If Me.SecondListView.SelectedIndices.Count <= 0 Then
+        If Me.CertificatesListView.SelectedIndices.Count <= 0 Then
 
             MsgBox("No certificate selected", MsgBoxStyle.Exclamation, "Error")
             Return
@@ -308,17 +332,17 @@ Partial Public NotInheritable Class CourseEditForm
         Dim csertEdit As New CertificateEdit
         csertEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
-        Dim sl As Long = Me.SecondListView.SelectedIndices.Item(0)
-        csertEdit.Child = mCourse.Certificates(sl)
+        Dim sl As Long = Me.CertificatesListView.SelectedIndices.Item(0)
+        csertEdit.Child = currentCourse.Certificates(sl)
         csertEdit.ShowDialog()
         LoadCertificates()
 
     End Sub
 
-    Private Sub DeleteCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveCertificateButton.Click
 
 
-        If Me.SecondListView.SelectedIndices.Count <= 0 Then
+        If Me.CertificatesListView.SelectedIndices.Count <= 0 Then
 
             MsgBox("No certificate selected", MsgBoxStyle.Exclamation, "Error")
             Return
@@ -330,16 +354,16 @@ Partial Public NotInheritable Class CourseEditForm
 
         ' The row text is converted implicitly to Long, so a non-numeric ID raises a conversion
         ' error here.
-        CertificateID = Me.SecondListView.FocusedItem.Text
+        CertificateID = Me.CertificatesListView.FocusedItem.Text
 
         If MsgBox("Are you sure you would like to delete certificate " & CertificateID & "?", _
             MsgBoxStyle.YesNo, "Delete Certificate") = MsgBoxResult.Yes Then
 
             Dim crt As Certificate = _
-            mCourse.Certificates(Me.SecondListView.SelectedIndices.Item(0))
+            currentCourse.Certificates(Me.CertificatesListView.SelectedIndices.Item(0))
             ' Removal uses the selected row's index in the collection. The ID shown in the prompt
             ' comes from the focused row.
-            mCourse.Certificates.Remove(crt)
+            currentCourse.Certificates.Remove(crt)
 
         End If
 
@@ -352,7 +376,7 @@ Partial Public NotInheritable Class CourseEditForm
 
 #Region " Payments Control Event Handlers "
 
-    Private Sub AddPaymentClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddPaymentClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddPaymentButton.Click
 
 
         Dim PmtEdit As New PaymentEdit
@@ -361,16 +385,16 @@ Partial Public NotInheritable Class CourseEditForm
 
         ' As with certificates, AddNew adds the payment before the dialog opens, and the panel
         ' gets the course and student IDs.
-        AssignChild(mCourse.Payments.AddNew())
+        currentPayment = currentCourse.Payments.AddNew()
 
-        PaymentPanel.CourseID = mCourse.CourseID
-        PaymentPanel.StudentID = mCourse.StudentID
-        PmtEdit.Child = PaymentPanel
+        currentPayment.CourseID = currentCourse.CourseID
+        currentPayment.StudentID = currentCourse.StudentID
+        PmtEdit.Child = currentPayment
 
         If PmtEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            mCourse.ApplyEdit()
+            currentCourse.ApplyEdit()
         Else
-            mCourse.CancelEdit()
+            currentCourse.CancelEdit()
         End If
 
 
@@ -380,9 +404,9 @@ Partial Public NotInheritable Class CourseEditForm
     End Sub
 
 
-    Private Sub EditPaymentClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditPaymentClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditPaymentButton.Click
 
-        If Me.ThirdListView.SelectedIndices.Count <= 0 Then
+        If Me.PaymentsListView.SelectedIndices.Count <= 0 Then
             MsgBox("No payment selected.", MsgBoxStyle.Exclamation, "Error")
             Return
         End If
@@ -391,18 +415,18 @@ Partial Public NotInheritable Class CourseEditForm
 
         PayEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
-        Dim sl As Long = Me.ThirdListView.SelectedIndices.Item(0)
+        Dim sl As Long = Me.PaymentsListView.SelectedIndices.Item(0)
 
-        PayEdit.Child = mCourse.Payments(sl)
+        PayEdit.Child = currentCourse.Payments(sl)
         PayEdit.ShowDialog()
         LoadPayments()
 
 
     End Sub
 
-    Private Sub DeletePaymentClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeletePaymentClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemovePaymentButton.Click
 
-        If Me.ThirdListView.SelectedIndices.Count <= 0 Then
+        If Me.PaymentsListView.SelectedIndices.Count <= 0 Then
 
             MsgBox("No payment selected.", MsgBoxStyle.Exclamation, "Error")
             Return
@@ -412,14 +436,14 @@ Partial Public NotInheritable Class CourseEditForm
 
 
         ' As with certificates, the focused row's text must convert to Long.
-        PaymentId = Me.ThirdListView.FocusedItem.Text
+        PaymentId = Me.PaymentsListView.FocusedItem.Text
 
         If MsgBox("Are you surre you would like to delete the payment " & _
             PaymentId & "?", MsgBoxStyle.YesNo, "Delete Payment") = MsgBoxResult.Yes Then
 
             Dim pmt As Payment = _
-                mCourse.Payments(Me.ThirdListView.SelectedIndices.Item(0))
-            mCourse.Payments.Remove(pmt)
+                currentCourse.Payments(Me.PaymentsListView.SelectedIndices.Item(0))
+            currentCourse.Payments.Remove(pmt)
 
 
         End If
@@ -438,15 +462,15 @@ Partial Public NotInheritable Class CourseEditForm
     Private Sub UpdateButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim bv As Boolean = False
-        bv = mCourse.IsValid
+        bv = currentCourse.IsValid
 
-        Me.FirstButton.Enabled = bv
-        Me.EleventhButton.Enabled = bv
-        Me.TenthButton.Enabled = bv
+        Me.OkButton.Enabled = bv
+        Me.ApplyButton.Enabled = bv
+        Me.CancelButton.Enabled = bv
 
     End Sub
 
-    Private Sub SelectStudentClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectStudentClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectStudentButton.Click
 
         Dim StdDlg As New AssociatedStudentSelect
 
@@ -455,15 +479,15 @@ Partial Public NotInheritable Class CourseEditForm
             Try
 
 
-                With mCourse
+                With currentCourse
                     ' Only StudentID is written to the course. The name, address and phone values
                     ' go into the editors for display.
                     .StudentID = StdDlg.StudentID
-                    Me.ctlStudentName.EditValue = StdDlg.AssociatedStudent.Name
-                    Me.ctlStudentAddress.EditValue = StdDlg.AssociatedStudent.FullAddress.Trim
-                    Me.ctlHomePhone.EditValue = StdDlg.AssociatedStudent.HomePhone
-                    Me.ctlWorkPhone.EditValue = StdDlg.AssociatedStudent.WorkPhone
-                    Me.ctlStudentCell.EditValue = StdDlg.AssociatedStudent.CellPhone
+                    Me.StudentNameEdit.EditValue = StdDlg.AssociatedStudent.Name
+                    Me.FullAddressMemo.EditValue = StdDlg.AssociatedStudent.FullAddress.Trim
+                    Me.HomePhoneEdit.EditValue = StdDlg.AssociatedStudent.HomePhone
+                    Me.WorkPhoneEdit.EditValue = StdDlg.AssociatedStudent.WorkPhone
+                    Me.CellPhoneEdit.EditValue = StdDlg.AssociatedStudent.CellPhone
                 End With
 
 
@@ -481,7 +505,7 @@ Partial Public NotInheritable Class CourseEditForm
 
     End Sub
 
-    Private Sub AddPaymentEntryClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddPaymentEntryClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MakePaymentButton.Click
 
         Dim PmtEdit As New PaymentEdit
 
@@ -489,15 +513,15 @@ Partial Public NotInheritable Class CourseEditForm
 
         ' This handler repeats AddPaymentClick step for step, including committing or cancelling
         ' the edit on the whole course.
-        AssignChild(mCourse.Payments.AddNew())
-        PaymentPanel.CourseID = mCourse.CourseID
-        PaymentPanel.StudentID = mCourse.StudentID
-        PmtEdit.Child = PaymentPanel
+        currentPayment = currentCourse.Payments.AddNew()
+        currentPayment.CourseID = currentCourse.CourseID
+        currentPayment.StudentID = currentCourse.StudentID
+        PmtEdit.Child = currentPayment
 
         If PmtEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            mCourse.ApplyEdit()
+            currentCourse.ApplyEdit()
         Else
-            mCourse.CancelEdit()
+            currentCourse.CancelEdit()
         End If
 
         LoadPayments()

@@ -7,1078 +7,1073 @@ Partial Public NotInheritable Class CourseEditForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container
-        Me.MainTabCtrl = New DevExpress.XtraTab.XtraTabControl
-        Me.FourthTabPage = New DevExpress.XtraTab.XtraTabPage
-        Me.CourseTasksLV = New SortableListViewLib.SortableListView
-        Me.Column1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column31 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column32 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column4 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column33 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column5 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column6 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column34 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.FirstLabel = New System.Windows.Forms.Label
-        Me.SeventhButton = New System.Windows.Forms.Button
-        Me.EighthButton = New System.Windows.Forms.Button
-        Me.NinthButton = New System.Windows.Forms.Button
-        Me.StudentGroupTasksPg = New DevExpress.XtraTab.XtraTabPage
-        Me.SecondListView = New SortableListViewLib.SortableListView
-        Me.Column7 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column8 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column9 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column10 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column11 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.RENAME_STUDENT_TASK_BTN = New System.Windows.Forms.Button
-        Me.SecondButton = New System.Windows.Forms.Button
-        Me.ThirdButton = New System.Windows.Forms.Button
-        Me.AttendanceTasksPg = New DevExpress.XtraTab.XtraTabPage
-        Me.ThirdListView = New SortableListViewLib.SortableListView
-        Me.Column28 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column29 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column30 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column35 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column36 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column37 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.FourthButton = New System.Windows.Forms.Button
-        Me.FifthButton = New System.Windows.Forms.Button
-        Me.SixthButton = New System.Windows.Forms.Button
-        Me.SecondTabPage = New DevExpress.XtraTab.XtraTabPage
-        Me.SecondLabel = New System.Windows.Forms.Label
-        Me.NotesMemo = New DevExpress.XtraEditors.MemoEdit
+        Me.TabControl = New DevExpress.XtraTab.XtraTabControl
+        Me.LessonsTab = New DevExpress.XtraTab.XtraTabPage
+        Me.LessonsListView = New SortableListViewLib.SortableListView
+        Me.LessonIdColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.InstructorColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.LessonTypeColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.FromColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.StartColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ToColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.EndColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.TotalColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.LessonPaidColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.CommentColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.TotalHoursLabel = New System.Windows.Forms.Label
+        Me.RemoveLessonButton = New System.Windows.Forms.Button
+        Me.EditLessonButton = New System.Windows.Forms.Button
+        Me.AddLessonButton = New System.Windows.Forms.Button
+        Me.CertificatesTab = New DevExpress.XtraTab.XtraTabPage
+        Me.CertificatesListView = New SortableListViewLib.SortableListView
+        Me.CertificateColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.CourseColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DateColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.TypeColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.NumberColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.EditCertificateButton = New System.Windows.Forms.Button
+        Me.RemoveCertificateButton = New System.Windows.Forms.Button
+        Me.AddCertificateButton = New System.Windows.Forms.Button
+        Me.PaymentsTab = New DevExpress.XtraTab.XtraTabPage
+        Me.PaymentsListView = New SortableListViewLib.SortableListView
+        Me.PaymentColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.EmployeeColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.PaymentTypeColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.PaymentDateColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.PaymentAmountColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.NoteColumn = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.EditPaymentButton = New System.Windows.Forms.Button
+        Me.RemovePaymentButton = New System.Windows.Forms.Button
+        Me.AddPaymentButton = New System.Windows.Forms.Button
+        Me.CommentsTab = New DevExpress.XtraTab.XtraTabPage
+        Me.FreeFormCommentsLabel = New System.Windows.Forms.Label
+        Me.CommentsMemo = New DevExpress.XtraEditors.MemoEdit
         Me.PrimaryBindingSource = New System.Windows.Forms.BindingSource(Me._components)
-        Me.DataRefresher = New Csla.Windows.BindingSourceRefresh(Me._components)
+        Me.BindingSourceRefresh = New Csla.Windows.BindingSourceRefresh(Me._components)
         Me.SecondBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.ThirdBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.FourthBindingSource = New System.Windows.Forms.BindingSource(Me._components)
-        Me.AuthorizationRule = New Csla.Windows.ReadWriteAuthorization(Me._components)
-        Me.ThirdLabel = New System.Windows.Forms.Label
-        Me.TenthButton = New System.Windows.Forms.Button
-        Me.EleventhButton = New System.Windows.Forms.Button
-        Me.TwelfthButton = New System.Windows.Forms.Button
-        Me.CANCEL_COURSE_BTN = New System.Windows.Forms.Button
-        Me.GroupBox3 = New System.Windows.Forms.GroupBox
-        Me.BlockET = New DevExpress.XtraEditors.TextEdit
-        Me.CitzTxt = New DevExpress.XtraEditors.TextEdit
-        Me.MathTxt = New System.Windows.Forms.Label
-        Me.Label19 = New System.Windows.Forms.Button
-        Me.ChangeTextBtn = New DevExpress.XtraEditors.TextEdit
-        Me.FullCourseLengthET = New DevExpress.XtraEditors.TextEdit
-        Me.TextEdit1 = New DevExpress.XtraEditors.TextEdit
-        Me.FirstSemesterET = New DevExpress.XtraEditors.MemoEdit
-        Me.SecondSemesterET = New DevExpress.XtraEditors.TextEdit
-        Me.SyllubusET = New System.Windows.Forms.Label
-        Me.DepartmentET = New System.Windows.Forms.Label
-        Me.Label11 = New System.Windows.Forms.Label
-        Me.Label8 = New System.Windows.Forms.Label
-        Me.Label7 = New System.Windows.Forms.Label
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox
-        Me.Button6 = New System.Windows.Forms.Button
-        Me.TermLUE = New DevExpress.XtraEditors.LookUpEdit
-        Me.DepartmentLUE = New DevExpress.XtraEditors.LookUpEdit
-        Me.CourseFullNameET = New DevExpress.XtraEditors.TextEdit
-        Me.CourseNumberET = New DevExpress.XtraEditors.TextEdit
-        Me.CourseNameET = New DevExpress.XtraEditors.TextEdit
-        Me.CourseStartDateET = New DevExpress.XtraEditors.DateEdit
-        Me.Label14 = New System.Windows.Forms.Label
-        Me.Label13 = New System.Windows.Forms.Label
-        Me.Label12 = New System.Windows.Forms.Label
-        Me.Label10 = New System.Windows.Forms.Label
-        Me.Label2 = New System.Windows.Forms.Label
-        Me.Label1 = New System.Windows.Forms.Label
-        Me.Column12 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column13 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column14 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column15 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column16 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column17 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column18 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column19 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column20 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column21 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column22 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column23 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column24 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column25 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column26 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.Column27 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.CourseErrorProvider = New System.Windows.Forms.ErrorProvider(Me._components)
-        CType(Me.MainTabCtrl, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.MainTabCtrl.SuspendLayout()
-        Me.FourthTabPage.SuspendLayout()
-        Me.StudentGroupTasksPg.SuspendLayout()
-        Me.AttendanceTasksPg.SuspendLayout()
-        Me.SecondTabPage.SuspendLayout()
-        CType(Me.NotesMemo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ReadWriteAuthorization = New Csla.Windows.ReadWriteAuthorization(Me._components)
+        Me.ScreenLabel = New System.Windows.Forms.Label
+        Me.CloseButton = New System.Windows.Forms.Button
+        Me.ApplyButton = New System.Windows.Forms.Button
+        Me.CancelButton = New System.Windows.Forms.Button
+        Me.OkButton = New System.Windows.Forms.Button
+        Me.CourseGroupBox = New System.Windows.Forms.GroupBox
+        Me.StudentIdEdit = New DevExpress.XtraEditors.TextEdit
+        Me.CourseIdEdit = New DevExpress.XtraEditors.TextEdit
+        Me.CourseIdLabel = New System.Windows.Forms.Label
+        Me.SelectStudentButton = New System.Windows.Forms.Button
+        Me.CellPhoneEdit = New DevExpress.XtraEditors.TextEdit
+        Me.WorkPhoneEdit = New DevExpress.XtraEditors.TextEdit
+        Me.HomePhoneEdit = New DevExpress.XtraEditors.TextEdit
+        Me.FullAddressMemo = New DevExpress.XtraEditors.MemoEdit
+        Me.StudentNameEdit = New DevExpress.XtraEditors.TextEdit
+        Me.CellPhoneLabel = New System.Windows.Forms.Label
+        Me.WorkPhoneLabel = New System.Windows.Forms.Label
+        Me.HomePhoneLabel = New System.Windows.Forms.Label
+        Me.StudentAddressLabel = New System.Windows.Forms.Label
+        Me.NameLabel = New System.Windows.Forms.Label
+        Me.PaymentGroupBox = New System.Windows.Forms.GroupBox
+        Me.MakePaymentButton = New System.Windows.Forms.Button
+        Me.EmployeeLookUp = New DevExpress.XtraEditors.LookUpEdit
+        Me.CourseTypeLookUp = New DevExpress.XtraEditors.LookUpEdit
+        Me.BalanceEdit = New DevExpress.XtraEditors.TextEdit
+        Me.TotalAmountEdit = New DevExpress.XtraEditors.TextEdit
+        Me.AmountEdit = New DevExpress.XtraEditors.TextEdit
+        Me.EnrollmentDateEdit = New DevExpress.XtraEditors.DateEdit
+        Me.InfoLabel7 = New System.Windows.Forms.Label
+        Me.InfoLabel6 = New System.Windows.Forms.Label
+        Me.InfoLabel5 = New System.Windows.Forms.Label
+        Me.InfoLabel4 = New System.Windows.Forms.Label
+        Me.EndDateLabel = New System.Windows.Forms.Label
+        Me.InfoLabel3 = New System.Windows.Forms.Label
+        Me.DetailColumn1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn4 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn5 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn6 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn7 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn8 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn9 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn10 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn11 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn12 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn13 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn14 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn15 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.DetailColumn16 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ValidationProvider = New System.Windows.Forms.ErrorProvider(Me._components)
+        CType(Me.TabControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabControl.SuspendLayout()
+        Me.LessonsTab.SuspendLayout()
+        Me.CertificatesTab.SuspendLayout()
+        Me.PaymentsTab.SuspendLayout()
+        Me.CommentsTab.SuspendLayout()
+        CType(Me.CommentsMemo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PrimaryBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ThirdBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.FourthBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox3.SuspendLayout()
-        CType(Me.BlockET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CitzTxt.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ChangeTextBtn.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.FullCourseLengthET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TextEdit1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.FirstSemesterET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.SecondSemesterET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox2.SuspendLayout()
-        CType(Me.TermLUE.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DepartmentLUE.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CourseFullNameET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CourseNumberET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CourseNameET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CourseStartDateET.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CourseStartDateET.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CourseErrorProvider, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.CourseGroupBox.SuspendLayout()
+        CType(Me.StudentIdEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CourseIdEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CellPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.WorkPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.HomePhoneEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.FullAddressMemo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.StudentNameEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PaymentGroupBox.SuspendLayout()
+        CType(Me.EmployeeLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CourseTypeLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BalanceEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TotalAmountEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AmountEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EnrollmentDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EnrollmentDateEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ValidationProvider, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'MainTabCtrl
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.MainTabCtrl, False)
-        Me.MainTabCtrl.Location = New System.Drawing.Point(28, 243)
-        Me.MainTabCtrl.Name = "MainTabCtrl"
-        Me.MainTabCtrl.SelectedTabPage = Me.FourthTabPage
-        Me.MainTabCtrl.Size = New System.Drawing.Size(699, 304)
-        Me.MainTabCtrl.TabIndex = 17
-        Me.MainTabCtrl.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.FourthTabPage, Me.StudentGroupTasksPg, Me.AttendanceTasksPg, Me.SecondTabPage})
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.TabControl, False)
+        Me.TabControl.Location = New System.Drawing.Point(28, 243)
+        Me.TabControl.Name = "MainTabCtrl"
+        Me.TabControl.SelectedTabPage = Me.LessonsTab
+        Me.TabControl.Size = New System.Drawing.Size(699, 304)
+        Me.TabControl.TabIndex = 17
+        Me.TabControl.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.LessonsTab, Me.CertificatesTab, Me.PaymentsTab, Me.CommentsTab})
         '
         'FourthTabPage
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.FourthTabPage, False)
-        Me.FourthTabPage.Controls.Add(Me.CourseTasksLV)
-        Me.FourthTabPage.Controls.Add(Me.FirstLabel)
-        Me.FourthTabPage.Controls.Add(Me.SeventhButton)
-        Me.FourthTabPage.Controls.Add(Me.EighthButton)
-        Me.FourthTabPage.Controls.Add(Me.NinthButton)
-        Me.FourthTabPage.Name = "CourseTasksPage"
-        Me.FourthTabPage.Size = New System.Drawing.Size(690, 273)
-        Me.FourthTabPage.Text = "Tasks & Category Weights"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.LessonsTab, False)
+        Me.LessonsTab.Controls.Add(Me.LessonsListView)
+        Me.LessonsTab.Controls.Add(Me.TotalHoursLabel)
+        Me.LessonsTab.Controls.Add(Me.RemoveLessonButton)
+        Me.LessonsTab.Controls.Add(Me.EditLessonButton)
+        Me.LessonsTab.Controls.Add(Me.AddLessonButton)
+        Me.LessonsTab.Name = "CourseTasksPage"
+        Me.LessonsTab.Size = New System.Drawing.Size(690, 273)
+        Me.LessonsTab.Text = "Lessons"
         '
         'CourseTasksLV
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CourseTasksLV, False)
-        Me.CourseTasksLV.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.Column1, Me.Column2, Me.Column3, Me.Column31, Me.Column32, Me.Column4, Me.Column33, Me.Column5, Me.Column6, Me.Column34})
-        Me.CourseTasksLV.FullRowSelect = True
-        Me.CourseTasksLV.Location = New System.Drawing.Point(12, 11)
-        Me.CourseTasksLV.MultiSelect = False
-        Me.CourseTasksLV.Name = "CourseTasksLV"
-        Me.CourseTasksLV.Size = New System.Drawing.Size(665, 227)
-        Me.CourseTasksLV.SortStyle = SortableListViewLib.SortableListView.SortStyles.mSortInitNumCol
-        Me.CourseTasksLV.TabIndex = 11
-        Me.CourseTasksLV.UseCompatibleStateImageBehavior = False
-        Me.CourseTasksLV.View = System.Windows.Forms.View.Details
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.LessonsListView, False)
+        Me.LessonsListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.LessonIdColumn, Me.InstructorColumn, Me.LessonTypeColumn, Me.FromColumn, Me.StartColumn, Me.ToColumn, Me.EndColumn, Me.TotalColumn, Me.LessonPaidColumn, Me.CommentColumn})
+        Me.LessonsListView.FullRowSelect = True
+        Me.LessonsListView.Location = New System.Drawing.Point(12, 11)
+        Me.LessonsListView.MultiSelect = False
+        Me.LessonsListView.Name = "CourseTasksLV"
+        Me.LessonsListView.Size = New System.Drawing.Size(665, 227)
+        Me.LessonsListView.SortStyle = SortableListViewLib.SortableListView.SortStyles.mSortInitNumCol
+        Me.LessonsListView.TabIndex = 11
+        Me.LessonsListView.UseCompatibleStateImageBehavior = False
+        Me.LessonsListView.View = System.Windows.Forms.View.Details
         '
         'Column1
         '
-        Me.Column1.Text = ""
-        Me.Column1.Width = 34
+        Me.LessonIdColumn.Text = ""
+        Me.LessonIdColumn.Width = 34
         '
         'Column2
         '
-        Me.Column2.Text = "Task Name"
-        Me.Column2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column2.Width = 80
+        Me.InstructorColumn.Text = "Task Name"
+        Me.InstructorColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.InstructorColumn.Width = 80
         '
         'Column3
         '
-        Me.Column3.Text = "Category"
-        Me.Column3.Width = 87
+        Me.LessonTypeColumn.Text = "Category"
+        Me.LessonTypeColumn.Width = 87
         '
         'Column31
         '
-        Me.Column31.Text = "Points"
-        Me.Column31.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column31.Width = 71
+        Me.FromColumn.Text = "Points"
+        Me.FromColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.FromColumn.Width = 71
         '
         'Column32
         '
-        Me.Column32.Text = "Percentage"
-        Me.Column32.Width = 62
+        Me.StartColumn.Text = "Percentage"
+        Me.StartColumn.Width = 62
         '
         'Column4
         '
-        Me.Column4.Text = "Cat. Weight"
-        Me.Column4.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column4.Width = 75
+        Me.ToColumn.Text = "Cat. Weight"
+        Me.ToColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToColumn.Width = 75
         '
         'Column33
         '
-        Me.Column33.Text = "Color"
-        Me.Column33.Width = 57
+        Me.EndColumn.Text = "Color"
+        Me.EndColumn.Width = 57
         '
         'Column5
         '
-        Me.Column5.Text = "Task"
-        Me.Column5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column5.Width = 44
+        Me.TotalColumn.Text = "Task"
+        Me.TotalColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TotalColumn.Width = 44
         '
         'Column6
         '
-        Me.Column6.Text = "Cat"
-        Me.Column6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column6.Width = 40
+        Me.LessonPaidColumn.Text = "Cat"
+        Me.LessonPaidColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.LessonPaidColumn.Width = 40
         '
         'Column34
         '
-        Me.Column34.Text = "Rounding"
-        Me.Column34.Width = 101
+        Me.CommentColumn.Text = "Rounding"
+        Me.CommentColumn.Width = 101
         '
         'FirstLabel
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.FirstLabel, False)
-        Me.FirstLabel.AutoSize = True
-        Me.FirstLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FirstLabel.Location = New System.Drawing.Point(475, 250)
-        Me.FirstLabel.Name = "NEW_TASK_NAME_LBL"
-        Me.FirstLabel.Size = New System.Drawing.Size(75, 13)
-        Me.FirstLabel.TabIndex = 9
-        Me.FirstLabel.Text = "Add Task - Edit"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.TotalHoursLabel, False)
+        Me.TotalHoursLabel.AutoSize = True
+        Me.TotalHoursLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TotalHoursLabel.Location = New System.Drawing.Point(475, 250)
+        Me.TotalHoursLabel.Name = "NEW_TASK_NAME_LBL"
+        Me.TotalHoursLabel.Size = New System.Drawing.Size(75, 13)
+        Me.TotalHoursLabel.TabIndex = 9
+        Me.TotalHoursLabel.Text = "Add Task - Edit"
         '
         'SeventhButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SeventhButton, False)
-        Me.SeventhButton.Image = CType(ImageResources.GetBitmap007(), System.Drawing.Image)
-        Me.SeventhButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.SeventhButton.Location = New System.Drawing.Point(302, 244)
-        Me.SeventhButton.Name = "DELETE_TASK_BTN"
-        Me.SeventhButton.Size = New System.Drawing.Size(139, 24)
-        Me.SeventhButton.TabIndex = 8
-        Me.SeventhButton.Text = "Delete Selected Task"
-        Me.SeventhButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.RemoveLessonButton, False)
+        Me.RemoveLessonButton.Image = CType(ImageResources.GetBitmap007(), System.Drawing.Image)
+        Me.RemoveLessonButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.RemoveLessonButton.Location = New System.Drawing.Point(302, 244)
+        Me.RemoveLessonButton.Name = "DELETE_TASK_BTN"
+        Me.RemoveLessonButton.Size = New System.Drawing.Size(139, 24)
+        Me.RemoveLessonButton.TabIndex = 8
+        Me.RemoveLessonButton.Text = "Delete Selected Task"
+        Me.RemoveLessonButton.UseVisualStyleBackColor = True
         '
         'EighthButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.EighthButton, False)
-        Me.EighthButton.Image = CType(ImageResources.GetBitmap008(), System.Drawing.Image)
-        Me.EighthButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.EighthButton.Location = New System.Drawing.Point(157, 244)
-        Me.EighthButton.Name = "RENAME_TASK_BTN"
-        Me.EighthButton.Size = New System.Drawing.Size(139, 24)
-        Me.EighthButton.TabIndex = 7
-        Me.EighthButton.Text = "Edit Selected Task"
-        Me.EighthButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EditLessonButton, False)
+        Me.EditLessonButton.Image = CType(ImageResources.GetBitmap008(), System.Drawing.Image)
+        Me.EditLessonButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.EditLessonButton.Location = New System.Drawing.Point(157, 244)
+        Me.EditLessonButton.Name = "RENAME_TASK_BTN"
+        Me.EditLessonButton.Size = New System.Drawing.Size(139, 24)
+        Me.EditLessonButton.TabIndex = 7
+        Me.EditLessonButton.Text = "Edit Selected Task"
+        Me.EditLessonButton.UseVisualStyleBackColor = True
         '
         'NinthButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.NinthButton, False)
-        Me.NinthButton.Image = CType(ImageResources.GetBitmap006(), System.Drawing.Image)
-        Me.NinthButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.NinthButton.Location = New System.Drawing.Point(12, 244)
-        Me.NinthButton.Name = "ADD_TASK_BTN"
-        Me.NinthButton.Size = New System.Drawing.Size(139, 24)
-        Me.NinthButton.TabIndex = 6
-        Me.NinthButton.Text = "Add New Task"
-        Me.NinthButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.AddLessonButton, False)
+        Me.AddLessonButton.Image = CType(ImageResources.GetBitmap006(), System.Drawing.Image)
+        Me.AddLessonButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.AddLessonButton.Location = New System.Drawing.Point(12, 244)
+        Me.AddLessonButton.Name = "ADD_TASK_BTN"
+        Me.AddLessonButton.Size = New System.Drawing.Size(139, 24)
+        Me.AddLessonButton.TabIndex = 6
+        Me.AddLessonButton.Text = "Add New Task"
+        Me.AddLessonButton.UseVisualStyleBackColor = True
         '
         'StudentGroupTasksPg
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.StudentGroupTasksPg, False)
-        Me.StudentGroupTasksPg.Controls.Add(Me.SecondListView)
-        Me.StudentGroupTasksPg.Controls.Add(Me.RENAME_STUDENT_TASK_BTN)
-        Me.StudentGroupTasksPg.Controls.Add(Me.SecondButton)
-        Me.StudentGroupTasksPg.Controls.Add(Me.ThirdButton)
-        Me.StudentGroupTasksPg.Name = "StudentGroupTasksPg"
-        Me.StudentGroupTasksPg.Size = New System.Drawing.Size(690, 273)
-        Me.StudentGroupTasksPg.Text = "Student Groups"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CertificatesTab, False)
+        Me.CertificatesTab.Controls.Add(Me.CertificatesListView)
+        Me.CertificatesTab.Controls.Add(Me.EditCertificateButton)
+        Me.CertificatesTab.Controls.Add(Me.RemoveCertificateButton)
+        Me.CertificatesTab.Controls.Add(Me.AddCertificateButton)
+        Me.CertificatesTab.Name = "StudentGroupTasksPg"
+        Me.CertificatesTab.Size = New System.Drawing.Size(690, 273)
+        Me.CertificatesTab.Text = "Certificates"
         '
         'SecondListView
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SecondListView, False)
-        Me.SecondListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.Column7, Me.Column8, Me.Column9, Me.Column10, Me.Column11})
-        Me.SecondListView.FullRowSelect = True
-        Me.SecondListView.Location = New System.Drawing.Point(11, 11)
-        Me.SecondListView.Name = "StudentTaskLV"
-        Me.SecondListView.Size = New System.Drawing.Size(651, 227)
-        Me.SecondListView.SortStyle = SortableListViewLib.SortableListView.SortStyles.mSortInitNumCol
-        Me.SecondListView.TabIndex = 9
-        Me.SecondListView.UseCompatibleStateImageBehavior = False
-        Me.SecondListView.View = System.Windows.Forms.View.Details
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CertificatesListView, False)
+        Me.CertificatesListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.CertificateColumn, Me.CourseColumn, Me.DateColumn, Me.TypeColumn, Me.NumberColumn})
+        Me.CertificatesListView.FullRowSelect = True
+        Me.CertificatesListView.Location = New System.Drawing.Point(11, 11)
+        Me.CertificatesListView.Name = "StudentTaskLV"
+        Me.CertificatesListView.Size = New System.Drawing.Size(651, 227)
+        Me.CertificatesListView.SortStyle = SortableListViewLib.SortableListView.SortStyles.mSortInitNumCol
+        Me.CertificatesListView.TabIndex = 9
+        Me.CertificatesListView.UseCompatibleStateImageBehavior = False
+        Me.CertificatesListView.View = System.Windows.Forms.View.Details
         '
         'Column7
         '
-        Me.Column7.Text = "Task Name"
-        Me.Column7.Width = 90
+        Me.CertificateColumn.Text = "Task Name"
+        Me.CertificateColumn.Width = 90
         '
         'Column8
         '
-        Me.Column8.Text = "Category"
-        Me.Column8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column8.Width = 93
+        Me.CourseColumn.Text = "Category"
+        Me.CourseColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.CourseColumn.Width = 93
         '
         'Column9
         '
-        Me.Column9.Text = "Student Group"
-        Me.Column9.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column9.Width = 100
+        Me.DateColumn.Text = "Student Group"
+        Me.DateColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DateColumn.Width = 100
         '
         'Column10
         '
-        Me.Column10.Text = "Status Weight"
-        Me.Column10.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column10.Width = 162
+        Me.TypeColumn.Text = "Status Weight"
+        Me.TypeColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TypeColumn.Width = 162
         '
         'Column11
         '
-        Me.Column11.Text = "Color"
-        Me.Column11.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column11.Width = 163
+        Me.NumberColumn.Text = "Color"
+        Me.NumberColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.NumberColumn.Width = 163
         '
         'RENAME_STUDENT_TASK_BTN
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.RENAME_STUDENT_TASK_BTN, False)
-        Me.RENAME_STUDENT_TASK_BTN.Image = CType(ImageResources.GetBitmap074(), System.Drawing.Image)
-        Me.RENAME_STUDENT_TASK_BTN.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.RENAME_STUDENT_TASK_BTN.Location = New System.Drawing.Point(300, 244)
-        Me.RENAME_STUDENT_TASK_BTN.Name = "RENAME_STUDENT_TASK_BTN"
-        Me.RENAME_STUDENT_TASK_BTN.Size = New System.Drawing.Size(139, 24)
-        Me.RENAME_STUDENT_TASK_BTN.TabIndex = 6
-        Me.RENAME_STUDENT_TASK_BTN.Text = "Edit Selected Task"
-        Me.RENAME_STUDENT_TASK_BTN.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EditCertificateButton, False)
+        Me.EditCertificateButton.Image = CType(ImageResources.GetBitmap074(), System.Drawing.Image)
+        Me.EditCertificateButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.EditCertificateButton.Location = New System.Drawing.Point(300, 244)
+        Me.EditCertificateButton.Name = "RENAME_STUDENT_TASK_BTN"
+        Me.EditCertificateButton.Size = New System.Drawing.Size(139, 24)
+        Me.EditCertificateButton.TabIndex = 6
+        Me.EditCertificateButton.Text = "Edit Selected Task"
+        Me.EditCertificateButton.UseVisualStyleBackColor = True
         '
         'SecondButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SecondButton, False)
-        Me.SecondButton.Image = CType(ImageResources.GetBitmap075(), System.Drawing.Image)
-        Me.SecondButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.SecondButton.Location = New System.Drawing.Point(155, 244)
-        Me.SecondButton.Name = "DELETE_STUDENT_TASK_BTN"
-        Me.SecondButton.Size = New System.Drawing.Size(139, 24)
-        Me.SecondButton.TabIndex = 5
-        Me.SecondButton.Text = "Delete Selected Task"
-        Me.SecondButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.RemoveCertificateButton, False)
+        Me.RemoveCertificateButton.Image = CType(ImageResources.GetBitmap075(), System.Drawing.Image)
+        Me.RemoveCertificateButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.RemoveCertificateButton.Location = New System.Drawing.Point(155, 244)
+        Me.RemoveCertificateButton.Name = "DELETE_STUDENT_TASK_BTN"
+        Me.RemoveCertificateButton.Size = New System.Drawing.Size(139, 24)
+        Me.RemoveCertificateButton.TabIndex = 5
+        Me.RemoveCertificateButton.Text = "Delete Selected Task"
+        Me.RemoveCertificateButton.UseVisualStyleBackColor = True
         '
         'ThirdButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.ThirdButton, False)
-        Me.ThirdButton.Image = CType(ImageResources.GetBitmap073(), System.Drawing.Image)
-        Me.ThirdButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.ThirdButton.Location = New System.Drawing.Point(10, 244)
-        Me.ThirdButton.Name = "ADD_STUDENT_TASK_BTN"
-        Me.ThirdButton.Size = New System.Drawing.Size(139, 24)
-        Me.ThirdButton.TabIndex = 4
-        Me.ThirdButton.Text = "Add New Task"
-        Me.ThirdButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.AddCertificateButton, False)
+        Me.AddCertificateButton.Image = CType(ImageResources.GetBitmap073(), System.Drawing.Image)
+        Me.AddCertificateButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.AddCertificateButton.Location = New System.Drawing.Point(10, 244)
+        Me.AddCertificateButton.Name = "ADD_STUDENT_TASK_BTN"
+        Me.AddCertificateButton.Size = New System.Drawing.Size(139, 24)
+        Me.AddCertificateButton.TabIndex = 4
+        Me.AddCertificateButton.Text = "Add New Task"
+        Me.AddCertificateButton.UseVisualStyleBackColor = True
         '
         'AttendanceTasksPg
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.AttendanceTasksPg, False)
-        Me.AttendanceTasksPg.Controls.Add(Me.ThirdListView)
-        Me.AttendanceTasksPg.Controls.Add(Me.FourthButton)
-        Me.AttendanceTasksPg.Controls.Add(Me.FifthButton)
-        Me.AttendanceTasksPg.Controls.Add(Me.SixthButton)
-        Me.AttendanceTasksPg.Name = "AttendanceTasksPg"
-        Me.AttendanceTasksPg.Size = New System.Drawing.Size(690, 273)
-        Me.AttendanceTasksPg.Text = "Attendance"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.PaymentsTab, False)
+        Me.PaymentsTab.Controls.Add(Me.PaymentsListView)
+        Me.PaymentsTab.Controls.Add(Me.EditPaymentButton)
+        Me.PaymentsTab.Controls.Add(Me.RemovePaymentButton)
+        Me.PaymentsTab.Controls.Add(Me.AddPaymentButton)
+        Me.PaymentsTab.Name = "AttendanceTasksPg"
+        Me.PaymentsTab.Size = New System.Drawing.Size(690, 273)
+        Me.PaymentsTab.Text = "Payments"
         '
         'ThirdListView
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.ThirdListView, False)
-        Me.ThirdListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.Column28, Me.Column29, Me.Column30, Me.Column35, Me.Column36, Me.Column37})
-        Me.ThirdListView.FullRowSelect = True
-        Me.ThirdListView.Location = New System.Drawing.Point(11, 11)
-        Me.ThirdListView.Name = "AttendanceTaskLV"
-        Me.ThirdListView.Size = New System.Drawing.Size(651, 227)
-        Me.ThirdListView.SortStyle = SortableListViewLib.SortableListView.SortStyles.mSortInitStringCol
-        Me.ThirdListView.TabIndex = 13
-        Me.ThirdListView.UseCompatibleStateImageBehavior = False
-        Me.ThirdListView.View = System.Windows.Forms.View.Details
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.PaymentsListView, False)
+        Me.PaymentsListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.PaymentColumn, Me.EmployeeColumn, Me.PaymentTypeColumn, Me.PaymentDateColumn, Me.PaymentAmountColumn, Me.NoteColumn})
+        Me.PaymentsListView.FullRowSelect = True
+        Me.PaymentsListView.Location = New System.Drawing.Point(11, 11)
+        Me.PaymentsListView.Name = "AttendanceTaskLV"
+        Me.PaymentsListView.Size = New System.Drawing.Size(651, 227)
+        Me.PaymentsListView.SortStyle = SortableListViewLib.SortableListView.SortStyles.mSortInitStringCol
+        Me.PaymentsListView.TabIndex = 13
+        Me.PaymentsListView.UseCompatibleStateImageBehavior = False
+        Me.PaymentsListView.View = System.Windows.Forms.View.Details
         '
         'Column28
         '
-        Me.Column28.Text = "Task Name"
-        Me.Column28.Width = 67
+        Me.PaymentColumn.Text = "Task Name"
+        Me.PaymentColumn.Width = 67
         '
         'Column29
         '
-        Me.Column29.Text = "Category"
-        Me.Column29.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column29.Width = 107
+        Me.EmployeeColumn.Text = "Category"
+        Me.EmployeeColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.EmployeeColumn.Width = 107
         '
         'Column30
         '
-        Me.Column30.Text = "Status Options"
-        Me.Column30.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column30.Width = 99
+        Me.PaymentTypeColumn.Text = "Status Options"
+        Me.PaymentTypeColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.PaymentTypeColumn.Width = 99
         '
         'Column35
         '
-        Me.Column35.Text = "Status Weight"
-        Me.Column35.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column35.Width = 91
+        Me.PaymentDateColumn.Text = "Status Weight"
+        Me.PaymentDateColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.PaymentDateColumn.Width = 91
         '
         'Column36
         '
-        Me.Column36.Text = "Color"
-        Me.Column36.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column36.Width = 97
+        Me.PaymentAmountColumn.Text = "Color"
+        Me.PaymentAmountColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PaymentAmountColumn.Width = 97
         '
         'Column37
         '
-        Me.Column37.Text = "Rounding"
-        Me.Column37.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column37.Width = 186
+        Me.NoteColumn.Text = "Rounding"
+        Me.NoteColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.NoteColumn.Width = 186
         '
         'FourthButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.FourthButton, False)
-        Me.FourthButton.Image = CType(ImageResources.GetBitmap066(), System.Drawing.Image)
-        Me.FourthButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.FourthButton.Location = New System.Drawing.Point(301, 244)
-        Me.FourthButton.Name = "RENAME_ATTENDANCE_TASK_BTN"
-        Me.FourthButton.Size = New System.Drawing.Size(139, 24)
-        Me.FourthButton.TabIndex = 11
-        Me.FourthButton.Text = "Edit Selected Task"
-        Me.FourthButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EditPaymentButton, False)
+        Me.EditPaymentButton.Image = CType(ImageResources.GetBitmap066(), System.Drawing.Image)
+        Me.EditPaymentButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.EditPaymentButton.Location = New System.Drawing.Point(301, 244)
+        Me.EditPaymentButton.Name = "RENAME_ATTENDANCE_TASK_BTN"
+        Me.EditPaymentButton.Size = New System.Drawing.Size(139, 24)
+        Me.EditPaymentButton.TabIndex = 11
+        Me.EditPaymentButton.Text = "Edit Selected Task"
+        Me.EditPaymentButton.UseVisualStyleBackColor = True
         '
         'FifthButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.FifthButton, False)
-        Me.FifthButton.Image = CType(ImageResources.GetBitmap064(), System.Drawing.Image)
-        Me.FifthButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.FifthButton.Location = New System.Drawing.Point(156, 244)
-        Me.FifthButton.Name = "DELETE_ATTENDANCE_TASK_BTN"
-        Me.FifthButton.Size = New System.Drawing.Size(139, 24)
-        Me.FifthButton.TabIndex = 10
-        Me.FifthButton.Text = "Delete Selected Task"
-        Me.FifthButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.RemovePaymentButton, False)
+        Me.RemovePaymentButton.Image = CType(ImageResources.GetBitmap064(), System.Drawing.Image)
+        Me.RemovePaymentButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.RemovePaymentButton.Location = New System.Drawing.Point(156, 244)
+        Me.RemovePaymentButton.Name = "DELETE_ATTENDANCE_TASK_BTN"
+        Me.RemovePaymentButton.Size = New System.Drawing.Size(139, 24)
+        Me.RemovePaymentButton.TabIndex = 10
+        Me.RemovePaymentButton.Text = "Delete Selected Task"
+        Me.RemovePaymentButton.UseVisualStyleBackColor = True
         '
         'SixthButton
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SixthButton, False)
-        Me.SixthButton.Image = CType(ImageResources.GetBitmap065(), System.Drawing.Image)
-        Me.SixthButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.SixthButton.Location = New System.Drawing.Point(11, 244)
-        Me.SixthButton.Name = "ADD_ATTENDANCE_TASK_BTN"
-        Me.SixthButton.Size = New System.Drawing.Size(139, 24)
-        Me.SixthButton.TabIndex = 9
-        Me.SixthButton.Text = "Add New Task"
-        Me.SixthButton.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.AddPaymentButton, False)
+        Me.AddPaymentButton.Image = CType(ImageResources.GetBitmap065(), System.Drawing.Image)
+        Me.AddPaymentButton.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.AddPaymentButton.Location = New System.Drawing.Point(11, 244)
+        Me.AddPaymentButton.Name = "ADD_ATTENDANCE_TASK_BTN"
+        Me.AddPaymentButton.Size = New System.Drawing.Size(139, 24)
+        Me.AddPaymentButton.TabIndex = 9
+        Me.AddPaymentButton.Text = "Add New Task"
+        Me.AddPaymentButton.UseVisualStyleBackColor = True
         '
         'SecondTabPage
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SecondTabPage, False)
-        Me.SecondTabPage.Controls.Add(Me.SecondLabel)
-        Me.SecondTabPage.Controls.Add(Me.NotesMemo)
-        Me.SecondTabPage.Name = "DatesPage"
-        Me.SecondTabPage.Size = New System.Drawing.Size(690, 273)
-        Me.SecondTabPage.Text = "Description"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CommentsTab, False)
+        Me.CommentsTab.Controls.Add(Me.FreeFormCommentsLabel)
+        Me.CommentsTab.Controls.Add(Me.CommentsMemo)
+        Me.CommentsTab.Name = "DatesPage"
+        Me.CommentsTab.Size = New System.Drawing.Size(690, 273)
+        Me.CommentsTab.Text = "Comments"
         '
         'SecondLabel
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SecondLabel, False)
-        Me.SecondLabel.AutoSize = True
-        Me.SecondLabel.ForeColor = System.Drawing.Color.Gray
-        Me.SecondLabel.Location = New System.Drawing.Point(7, 11)
-        Me.SecondLabel.Name = "DescriptionLbl"
-        Me.SecondLabel.Size = New System.Drawing.Size(109, 13)
-        Me.SecondLabel.TabIndex = 1
-        Me.SecondLabel.Text = "Course Description"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.FreeFormCommentsLabel, False)
+        Me.FreeFormCommentsLabel.AutoSize = True
+        Me.FreeFormCommentsLabel.ForeColor = System.Drawing.Color.Gray
+        Me.FreeFormCommentsLabel.Location = New System.Drawing.Point(7, 11)
+        Me.FreeFormCommentsLabel.Name = "DescriptionLbl"
+        Me.FreeFormCommentsLabel.Size = New System.Drawing.Size(109, 13)
+        Me.FreeFormCommentsLabel.TabIndex = 1
+        Me.FreeFormCommentsLabel.Text = "Course Description"
         '
         'NotesMemo
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.NotesMemo, False)
-        Me.NotesMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Description", True))
-        Me.NotesMemo.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "Description", True))
-        Me.NotesMemo.Location = New System.Drawing.Point(9, 27)
-        Me.NotesMemo.Name = "DescriptionET"
-        Me.NotesMemo.Size = New System.Drawing.Size(653, 228)
-        Me.NotesMemo.TabIndex = 0
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CommentsMemo, False)
+        Me.CommentsMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Comments", True))
+        Me.CommentsMemo.Location = New System.Drawing.Point(9, 27)
+        Me.CommentsMemo.Name = "DescriptionET"
+        Me.CommentsMemo.Size = New System.Drawing.Size(653, 228)
+        Me.CommentsMemo.TabIndex = 0
         '
         'PrimaryBindingSource
         '
         Me.PrimaryBindingSource.DataSource = GetType(SolroVia.Library.Course)
-        Me.DataRefresher.SetReadValuesOnChange(Me.PrimaryBindingSource, True)
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.PrimaryBindingSource, True)
         '
         'SecondBindingSource
         '
-        Me.SecondBindingSource.DataMember = "Tasks & Category Weights"
         Me.SecondBindingSource.DataSource = Me.PrimaryBindingSource
-        Me.DataRefresher.SetReadValuesOnChange(Me.SecondBindingSource, True)
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.SecondBindingSource, True)
         '
         'ThirdBindingSource
         '
-        Me.ThirdBindingSource.DataMember = "Student Groups"
         Me.ThirdBindingSource.DataSource = Me.PrimaryBindingSource
-        Me.DataRefresher.SetReadValuesOnChange(Me.ThirdBindingSource, True)
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.ThirdBindingSource, True)
         '
         'FourthBindingSource
         '
-        Me.FourthBindingSource.DataMember = "Attendance"
         Me.FourthBindingSource.DataSource = Me.PrimaryBindingSource
-        Me.DataRefresher.SetReadValuesOnChange(Me.FourthBindingSource, True)
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.FourthBindingSource, True)
         '
         'ThirdLabel
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.ThirdLabel, False)
-        Me.ThirdLabel.AutoSize = True
-        Me.ThirdLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ThirdLabel.Location = New System.Drawing.Point(24, 11)
-        Me.ThirdLabel.Name = "CourseDatesLbl"
-        Me.ThirdLabel.Size = New System.Drawing.Size(146, 23)
-        Me.ThirdLabel.TabIndex = 218
-        Me.ThirdLabel.Text = "Course Edit Mode"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.ScreenLabel, False)
+        Me.ScreenLabel.AutoSize = True
+        Me.ScreenLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ScreenLabel.Location = New System.Drawing.Point(24, 11)
+        Me.ScreenLabel.Name = "CourseDatesLbl"
+        Me.ScreenLabel.Size = New System.Drawing.Size(146, 23)
+        Me.ScreenLabel.TabIndex = 218
+        Me.ScreenLabel.Text = "Course Edit Mode"
         '
         'TenthButton
         '
-        Me.TenthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.AuthorizationRule.SetApplyAuthorization(Me.TenthButton, False)
-        Me.TenthButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.TenthButton.Image = CType(ImageResources.GetBitmap002(), System.Drawing.Image)
-        Me.TenthButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.TenthButton.Location = New System.Drawing.Point(787, 112)
-        Me.TenthButton.Name = "CANCEL_DATES_BTN"
-        Me.TenthButton.Size = New System.Drawing.Size(88, 24)
-        Me.TenthButton.TabIndex = 223
-        Me.TenthButton.Text = "Cancel"
-        Me.TenthButton.UseVisualStyleBackColor = True
+        Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CloseButton, False)
+        Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CloseButton.Image = CType(ImageResources.GetBitmap002(), System.Drawing.Image)
+        Me.CloseButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.CloseButton.Location = New System.Drawing.Point(787, 112)
+        Me.CloseButton.Name = "CANCEL_DATES_BTN"
+        Me.CloseButton.Size = New System.Drawing.Size(88, 24)
+        Me.CloseButton.TabIndex = 223
+        Me.CloseButton.Text = "Close"
+        Me.CloseButton.UseVisualStyleBackColor = True
         '
         'EleventhButton
         '
-        Me.EleventhButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.AuthorizationRule.SetApplyAuthorization(Me.EleventhButton, False)
-        Me.EleventhButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.EleventhButton.Image = CType(ImageResources.GetBitmap004(), System.Drawing.Image)
-        Me.EleventhButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.EleventhButton.Location = New System.Drawing.Point(787, 54)
-        Me.EleventhButton.Name = "SAVE_DATES_BTN"
-        Me.EleventhButton.Size = New System.Drawing.Size(88, 24)
-        Me.EleventhButton.TabIndex = 221
-        Me.EleventhButton.Text = "Save"
-        Me.EleventhButton.UseVisualStyleBackColor = True
+        Me.ApplyButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.ApplyButton, False)
+        Me.ApplyButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.ApplyButton.Image = CType(ImageResources.GetBitmap004(), System.Drawing.Image)
+        Me.ApplyButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ApplyButton.Location = New System.Drawing.Point(787, 54)
+        Me.ApplyButton.Name = "SAVE_DATES_BTN"
+        Me.ApplyButton.Size = New System.Drawing.Size(88, 24)
+        Me.ApplyButton.TabIndex = 221
+        Me.ApplyButton.Text = "Apply"
+        Me.ApplyButton.UseVisualStyleBackColor = True
         '
         'TwelfthButton
         '
-        Me.TwelfthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.AuthorizationRule.SetApplyAuthorization(Me.TwelfthButton, False)
-        Me.TwelfthButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.TwelfthButton.Image = CType(ImageResources.GetBitmap020(), System.Drawing.Image)
-        Me.TwelfthButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.TwelfthButton.Location = New System.Drawing.Point(787, 83)
-        Me.TwelfthButton.Name = "SAVE_COURSE_BTN"
-        Me.TwelfthButton.Size = New System.Drawing.Size(88, 24)
-        Me.TwelfthButton.TabIndex = 222
-        Me.TwelfthButton.Text = "Save and Exit"
-        Me.TwelfthButton.UseVisualStyleBackColor = True
+        Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CancelButton, False)
+        Me.CancelButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CancelButton.Image = CType(ImageResources.GetBitmap020(), System.Drawing.Image)
+        Me.CancelButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.CancelButton.Location = New System.Drawing.Point(787, 83)
+        Me.CancelButton.Name = "SAVE_COURSE_BTN"
+        Me.CancelButton.Size = New System.Drawing.Size(88, 24)
+        Me.CancelButton.TabIndex = 222
+        Me.CancelButton.Text = "Cancel"
+        Me.CancelButton.UseVisualStyleBackColor = True
         '
         'CANCEL_COURSE_BTN
         '
-        Me.CANCEL_COURSE_BTN.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CANCEL_COURSE_BTN, False)
-        Me.CANCEL_COURSE_BTN.Image = CType(ImageResources.GetBitmap003(), System.Drawing.Image)
-        Me.CANCEL_COURSE_BTN.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.CANCEL_COURSE_BTN.Location = New System.Drawing.Point(787, 25)
-        Me.CANCEL_COURSE_BTN.Name = "CANCEL_COURSE_BTN"
-        Me.CANCEL_COURSE_BTN.Size = New System.Drawing.Size(88, 24)
-        Me.CANCEL_COURSE_BTN.TabIndex = 220
-        Me.CANCEL_COURSE_BTN.Text = "Cancel"
-        Me.CANCEL_COURSE_BTN.UseVisualStyleBackColor = True
+        Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.OkButton, False)
+        Me.OkButton.Image = CType(ImageResources.GetBitmap003(), System.Drawing.Image)
+        Me.OkButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.OkButton.Location = New System.Drawing.Point(787, 25)
+        Me.OkButton.Name = "CANCEL_COURSE_BTN"
+        Me.OkButton.Size = New System.Drawing.Size(88, 24)
+        Me.OkButton.TabIndex = 220
+        Me.OkButton.Text = "OK"
+        Me.OkButton.UseVisualStyleBackColor = True
         '
         'GroupBox3
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.GroupBox3, False)
-        Me.GroupBox3.Controls.Add(Me.BlockET)
-        Me.GroupBox3.Controls.Add(Me.CitzTxt)
-        Me.GroupBox3.Controls.Add(Me.MathTxt)
-        Me.GroupBox3.Controls.Add(Me.Label19)
-        Me.GroupBox3.Controls.Add(Me.ChangeTextBtn)
-        Me.GroupBox3.Controls.Add(Me.FullCourseLengthET)
-        Me.GroupBox3.Controls.Add(Me.TextEdit1)
-        Me.GroupBox3.Controls.Add(Me.FirstSemesterET)
-        Me.GroupBox3.Controls.Add(Me.SecondSemesterET)
-        Me.GroupBox3.Controls.Add(Me.SyllubusET)
-        Me.GroupBox3.Controls.Add(Me.DepartmentET)
-        Me.GroupBox3.Controls.Add(Me.Label11)
-        Me.GroupBox3.Controls.Add(Me.Label8)
-        Me.GroupBox3.Controls.Add(Me.Label7)
-        Me.GroupBox3.Location = New System.Drawing.Point(26, 37)
-        Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(343, 194)
-        Me.GroupBox3.TabIndex = 235
-        Me.GroupBox3.TabStop = False
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CourseGroupBox, False)
+        Me.CourseGroupBox.Controls.Add(Me.StudentIdEdit)
+        Me.CourseGroupBox.Controls.Add(Me.CourseIdEdit)
+        Me.CourseGroupBox.Controls.Add(Me.CourseIdLabel)
+        Me.CourseGroupBox.Controls.Add(Me.SelectStudentButton)
+        Me.CourseGroupBox.Controls.Add(Me.CellPhoneEdit)
+        Me.CourseGroupBox.Controls.Add(Me.WorkPhoneEdit)
+        Me.CourseGroupBox.Controls.Add(Me.HomePhoneEdit)
+        Me.CourseGroupBox.Controls.Add(Me.FullAddressMemo)
+        Me.CourseGroupBox.Controls.Add(Me.StudentNameEdit)
+        Me.CourseGroupBox.Controls.Add(Me.CellPhoneLabel)
+        Me.CourseGroupBox.Controls.Add(Me.WorkPhoneLabel)
+        Me.CourseGroupBox.Controls.Add(Me.HomePhoneLabel)
+        Me.CourseGroupBox.Controls.Add(Me.StudentAddressLabel)
+        Me.CourseGroupBox.Controls.Add(Me.NameLabel)
+        Me.CourseGroupBox.Location = New System.Drawing.Point(26, 37)
+        Me.CourseGroupBox.Name = "GroupBox3"
+        Me.CourseGroupBox.Size = New System.Drawing.Size(343, 194)
+        Me.CourseGroupBox.TabIndex = 235
+        Me.CourseGroupBox.TabStop = False
         '
         'BlockET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.BlockET, False)
-        Me.BlockET.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Block", True))
-        Me.BlockET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "Block", True))
-        Me.BlockET.Location = New System.Drawing.Point(193, 19)
-        Me.BlockET.Name = "BlockET"
-        Me.BlockET.Size = New System.Drawing.Size(98, 20)
-        Me.BlockET.TabIndex = 206
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.StudentIdEdit, False)
+        Me.StudentIdEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "StudentID", True))
+        Me.StudentIdEdit.Location = New System.Drawing.Point(193, 19)
+        Me.StudentIdEdit.Name = "BlockET"
+        Me.StudentIdEdit.Size = New System.Drawing.Size(98, 20)
+        Me.StudentIdEdit.TabIndex = 206
         '
         'CitzTxt
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CitzTxt, False)
-        Me.CitzTxt.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "Citizenship", True))
-        Me.CitzTxt.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Citizenship", True))
-        Me.CitzTxt.Location = New System.Drawing.Point(92, 19)
-        Me.CitzTxt.Name = "CitzTxt"
-        Me.CitzTxt.Size = New System.Drawing.Size(98, 20)
-        Me.CitzTxt.TabIndex = 205
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CourseIdEdit, False)
+        Me.CourseIdEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "CourseID", True))
+        Me.CourseIdEdit.Location = New System.Drawing.Point(92, 19)
+        Me.CourseIdEdit.Name = "CitzTxt"
+        Me.CourseIdEdit.Size = New System.Drawing.Size(98, 20)
+        Me.CourseIdEdit.TabIndex = 205
         '
         'MathTxt
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.MathTxt, False)
-        Me.MathTxt.AutoSize = True
-        Me.MathTxt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MathTxt.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.MathTxt.Location = New System.Drawing.Point(16, 22)
-        Me.MathTxt.Name = "MathTxt"
-        Me.MathTxt.Size = New System.Drawing.Size(56, 13)
-        Me.MathTxt.TabIndex = 204
-        Me.MathTxt.Text = "Citizenship"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CourseIdLabel, False)
+        Me.CourseIdLabel.AutoSize = True
+        Me.CourseIdLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CourseIdLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.CourseIdLabel.Location = New System.Drawing.Point(16, 22)
+        Me.CourseIdLabel.Name = "MathTxt"
+        Me.CourseIdLabel.Size = New System.Drawing.Size(56, 13)
+        Me.CourseIdLabel.TabIndex = 204
+        Me.CourseIdLabel.Text = "Citizenship"
         '
         'Label19
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label19, False)
-        Me.Label19.Location = New System.Drawing.Point(295, 42)
-        Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(37, 21)
-        Me.Label19.TabIndex = 0
-        Me.Label19.Text = "..."
-        Me.Label19.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.SelectStudentButton, False)
+        Me.SelectStudentButton.Location = New System.Drawing.Point(295, 42)
+        Me.SelectStudentButton.Name = "Label19"
+        Me.SelectStudentButton.Size = New System.Drawing.Size(37, 21)
+        Me.SelectStudentButton.TabIndex = 0
+        Me.SelectStudentButton.Text = "..."
+        Me.SelectStudentButton.UseVisualStyleBackColor = True
         '
         'ChangeTextBtn
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.ChangeTextBtn, False)
-        Me.ChangeTextBtn.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, ResourceStrings.abp(-1516745718), True))
-        Me.ChangeTextBtn.Location = New System.Drawing.Point(92, 158)
-        Me.ChangeTextBtn.Name = "ChangeTextBtn"
-        Me.ChangeTextBtn.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.ChangeTextBtn.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
-        Me.ChangeTextBtn.Properties.Mask.SaveLiteral = False
-        Me.ChangeTextBtn.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.ChangeTextBtn.Properties.ReadOnly = True
-        Me.ChangeTextBtn.Size = New System.Drawing.Size(109, 20)
-        Me.ChangeTextBtn.TabIndex = 25
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CellPhoneEdit, False)
+        Me.CellPhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "CellPhone", True))
+        Me.CellPhoneEdit.Location = New System.Drawing.Point(92, 158)
+        Me.CellPhoneEdit.Name = "ChangeTextBtn"
+        Me.CellPhoneEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.CellPhoneEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
+        Me.CellPhoneEdit.Properties.Mask.SaveLiteral = False
+        Me.CellPhoneEdit.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.CellPhoneEdit.Properties.ReadOnly = True
+        Me.CellPhoneEdit.Size = New System.Drawing.Size(109, 20)
+        Me.CellPhoneEdit.TabIndex = 25
         '
         'FullCourseLengthET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.FullCourseLengthET, False)
-        Me.FullCourseLengthET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, ResourceStrings.abp(-1516745661), True))
-        Me.FullCourseLengthET.Location = New System.Drawing.Point(92, 134)
-        Me.FullCourseLengthET.Name = "FullCourseLengthET"
-        Me.FullCourseLengthET.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.FullCourseLengthET.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
-        Me.FullCourseLengthET.Properties.Mask.SaveLiteral = False
-        Me.FullCourseLengthET.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.FullCourseLengthET.Properties.ReadOnly = True
-        Me.FullCourseLengthET.Size = New System.Drawing.Size(109, 20)
-        Me.FullCourseLengthET.TabIndex = 24
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.WorkPhoneEdit, False)
+        Me.WorkPhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "WorkPhone", True))
+        Me.WorkPhoneEdit.Location = New System.Drawing.Point(92, 134)
+        Me.WorkPhoneEdit.Name = "FullCourseLengthET"
+        Me.WorkPhoneEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.WorkPhoneEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
+        Me.WorkPhoneEdit.Properties.Mask.SaveLiteral = False
+        Me.WorkPhoneEdit.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.WorkPhoneEdit.Properties.ReadOnly = True
+        Me.WorkPhoneEdit.Size = New System.Drawing.Size(109, 20)
+        Me.WorkPhoneEdit.TabIndex = 24
         '
         'TextEdit1
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.TextEdit1, False)
-        Me.TextEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, ResourceStrings.abp(-1516745562), True))
-        Me.TextEdit1.Location = New System.Drawing.Point(92, 110)
-        Me.TextEdit1.Name = "TextEdit1"
-        Me.TextEdit1.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.TextEdit1.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
-        Me.TextEdit1.Properties.Mask.SaveLiteral = False
-        Me.TextEdit1.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.TextEdit1.Properties.ReadOnly = True
-        Me.TextEdit1.Size = New System.Drawing.Size(109, 20)
-        Me.TextEdit1.TabIndex = 23
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.HomePhoneEdit, False)
+        Me.HomePhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "HomePhone", True))
+        Me.HomePhoneEdit.Location = New System.Drawing.Point(92, 110)
+        Me.HomePhoneEdit.Name = "TextEdit1"
+        Me.HomePhoneEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.HomePhoneEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
+        Me.HomePhoneEdit.Properties.Mask.SaveLiteral = False
+        Me.HomePhoneEdit.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.HomePhoneEdit.Properties.ReadOnly = True
+        Me.HomePhoneEdit.Size = New System.Drawing.Size(109, 20)
+        Me.HomePhoneEdit.TabIndex = 23
         '
         'FirstSemesterET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.FirstSemesterET, False)
-        Me.FirstSemesterET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, ResourceStrings.abp(-1516745595), True))
-        Me.FirstSemesterET.Location = New System.Drawing.Point(92, 67)
-        Me.FirstSemesterET.Name = "FirstSemesterET"
-        Me.FirstSemesterET.Properties.ReadOnly = True
-        Me.FirstSemesterET.Size = New System.Drawing.Size(240, 39)
-        Me.FirstSemesterET.TabIndex = 22
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.FullAddressMemo, False)
+        Me.FullAddressMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "FullAddress", True))
+        Me.FullAddressMemo.Location = New System.Drawing.Point(92, 67)
+        Me.FullAddressMemo.Name = "FirstSemesterET"
+        Me.FullAddressMemo.Properties.ReadOnly = True
+        Me.FullAddressMemo.Size = New System.Drawing.Size(240, 39)
+        Me.FullAddressMemo.TabIndex = 22
         '
         'SecondSemesterET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SecondSemesterET, False)
-        Me.SecondSemesterET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, ResourceStrings.abp(-1516745491), True))
-        Me.SecondSemesterET.Location = New System.Drawing.Point(92, 43)
-        Me.SecondSemesterET.Name = "SecondSemesterET"
-        Me.SecondSemesterET.Properties.ReadOnly = True
-        Me.SecondSemesterET.Size = New System.Drawing.Size(199, 20)
-        Me.SecondSemesterET.TabIndex = 21
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.StudentNameEdit, False)
+        Me.StudentNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "FullName", True))
+        Me.StudentNameEdit.Location = New System.Drawing.Point(92, 43)
+        Me.StudentNameEdit.Name = "SecondSemesterET"
+        Me.StudentNameEdit.Properties.ReadOnly = True
+        Me.StudentNameEdit.Size = New System.Drawing.Size(199, 20)
+        Me.StudentNameEdit.TabIndex = 21
         '
         'SyllubusET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.SyllubusET, False)
-        Me.SyllubusET.AutoSize = True
-        Me.SyllubusET.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SyllubusET.Location = New System.Drawing.Point(16, 161)
-        Me.SyllubusET.Name = "SyllubusET"
-        Me.SyllubusET.Size = New System.Drawing.Size(61, 13)
-        Me.SyllubusET.TabIndex = 20
-        Me.SyllubusET.Text = "Full Length"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CellPhoneLabel, False)
+        Me.CellPhoneLabel.AutoSize = True
+        Me.CellPhoneLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.CellPhoneLabel.Location = New System.Drawing.Point(16, 161)
+        Me.CellPhoneLabel.Name = "SyllubusET"
+        Me.CellPhoneLabel.Size = New System.Drawing.Size(61, 13)
+        Me.CellPhoneLabel.TabIndex = 20
+        Me.CellPhoneLabel.Text = "Full Length"
         '
         'DepartmentET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.DepartmentET, False)
-        Me.DepartmentET.AutoSize = True
-        Me.DepartmentET.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.DepartmentET.Location = New System.Drawing.Point(16, 137)
-        Me.DepartmentET.Name = "DepartmentET"
-        Me.DepartmentET.Size = New System.Drawing.Size(70, 13)
-        Me.DepartmentET.TabIndex = 19
-        Me.DepartmentET.Text = "First Semester"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.WorkPhoneLabel, False)
+        Me.WorkPhoneLabel.AutoSize = True
+        Me.WorkPhoneLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.WorkPhoneLabel.Location = New System.Drawing.Point(16, 137)
+        Me.WorkPhoneLabel.Name = "DepartmentET"
+        Me.WorkPhoneLabel.Size = New System.Drawing.Size(70, 13)
+        Me.WorkPhoneLabel.TabIndex = 19
+        Me.WorkPhoneLabel.Text = "First Semester"
         '
         'Label11
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label11, False)
-        Me.Label11.AutoSize = True
-        Me.Label11.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label11.Location = New System.Drawing.Point(16, 113)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(72, 13)
-        Me.Label11.TabIndex = 18
-        Me.Label11.Text = "Second Semester"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.HomePhoneLabel, False)
+        Me.HomePhoneLabel.AutoSize = True
+        Me.HomePhoneLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.HomePhoneLabel.Location = New System.Drawing.Point(16, 113)
+        Me.HomePhoneLabel.Name = "Label11"
+        Me.HomePhoneLabel.Size = New System.Drawing.Size(72, 13)
+        Me.HomePhoneLabel.TabIndex = 18
+        Me.HomePhoneLabel.Text = "Second Semester"
         '
         'Label8
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label8, False)
-        Me.Label8.AutoSize = True
-        Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label8.Location = New System.Drawing.Point(16, 72)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(48, 13)
-        Me.Label8.TabIndex = 17
-        Me.Label8.Text = "Syllubus"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.StudentAddressLabel, False)
+        Me.StudentAddressLabel.AutoSize = True
+        Me.StudentAddressLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.StudentAddressLabel.Location = New System.Drawing.Point(16, 72)
+        Me.StudentAddressLabel.Name = "Label8"
+        Me.StudentAddressLabel.Size = New System.Drawing.Size(48, 13)
+        Me.StudentAddressLabel.TabIndex = 17
+        Me.StudentAddressLabel.Text = "Syllubus"
         '
         'Label7
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label7, False)
-        Me.Label7.AutoSize = True
-        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label7.Location = New System.Drawing.Point(16, 49)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(38, 13)
-        Me.Label7.TabIndex = 16
-        Me.Label7.Text = "Block"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.NameLabel, False)
+        Me.NameLabel.AutoSize = True
+        Me.NameLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.NameLabel.Location = New System.Drawing.Point(16, 49)
+        Me.NameLabel.Name = "Label7"
+        Me.NameLabel.Size = New System.Drawing.Size(38, 13)
+        Me.NameLabel.TabIndex = 16
+        Me.NameLabel.Text = "Block"
         '
         'GroupBox2
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.GroupBox2, False)
-        Me.GroupBox2.Controls.Add(Me.Button6)
-        Me.GroupBox2.Controls.Add(Me.TermLUE)
-        Me.GroupBox2.Controls.Add(Me.DepartmentLUE)
-        Me.GroupBox2.Controls.Add(Me.CourseFullNameET)
-        Me.GroupBox2.Controls.Add(Me.CourseNumberET)
-        Me.GroupBox2.Controls.Add(Me.CourseNameET)
-        Me.GroupBox2.Controls.Add(Me.CourseStartDateET)
-        Me.GroupBox2.Controls.Add(Me.Label14)
-        Me.GroupBox2.Controls.Add(Me.Label13)
-        Me.GroupBox2.Controls.Add(Me.Label12)
-        Me.GroupBox2.Controls.Add(Me.Label10)
-        Me.GroupBox2.Controls.Add(Me.Label2)
-        Me.GroupBox2.Controls.Add(Me.Label1)
-        Me.GroupBox2.Location = New System.Drawing.Point(384, 37)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(343, 194)
-        Me.GroupBox2.TabIndex = 236
-        Me.GroupBox2.TabStop = False
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.PaymentGroupBox, False)
+        Me.PaymentGroupBox.Controls.Add(Me.MakePaymentButton)
+        Me.PaymentGroupBox.Controls.Add(Me.EmployeeLookUp)
+        Me.PaymentGroupBox.Controls.Add(Me.CourseTypeLookUp)
+        Me.PaymentGroupBox.Controls.Add(Me.BalanceEdit)
+        Me.PaymentGroupBox.Controls.Add(Me.TotalAmountEdit)
+        Me.PaymentGroupBox.Controls.Add(Me.AmountEdit)
+        Me.PaymentGroupBox.Controls.Add(Me.EnrollmentDateEdit)
+        Me.PaymentGroupBox.Controls.Add(Me.InfoLabel7)
+        Me.PaymentGroupBox.Controls.Add(Me.InfoLabel6)
+        Me.PaymentGroupBox.Controls.Add(Me.InfoLabel5)
+        Me.PaymentGroupBox.Controls.Add(Me.InfoLabel4)
+        Me.PaymentGroupBox.Controls.Add(Me.EndDateLabel)
+        Me.PaymentGroupBox.Controls.Add(Me.InfoLabel3)
+        Me.PaymentGroupBox.Location = New System.Drawing.Point(384, 37)
+        Me.PaymentGroupBox.Name = "GroupBox2"
+        Me.PaymentGroupBox.Size = New System.Drawing.Size(343, 194)
+        Me.PaymentGroupBox.TabIndex = 236
+        Me.PaymentGroupBox.TabStop = False
         '
         'Button6
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Button6, False)
-        Me.Button6.Location = New System.Drawing.Point(222, 117)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(30, 21)
-        Me.Button6.TabIndex = 250
-        Me.Button6.Text = "..."
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.MakePaymentButton, False)
+        Me.MakePaymentButton.Location = New System.Drawing.Point(222, 117)
+        Me.MakePaymentButton.Name = "Button6"
+        Me.MakePaymentButton.Size = New System.Drawing.Size(30, 21)
+        Me.MakePaymentButton.TabIndex = 250
+        Me.MakePaymentButton.Text = "..."
+        Me.MakePaymentButton.UseVisualStyleBackColor = True
         '
         'TermLUE
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.TermLUE, False)
-        Me.TermLUE.Location = New System.Drawing.Point(131, 68)
-        Me.TermLUE.Name = "TermLUE"
-        Me.TermLUE.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.TermLUE.Size = New System.Drawing.Size(124, 20)
-        Me.TermLUE.TabIndex = 249
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EmployeeLookUp, False)
+        Me.EmployeeLookUp.Location = New System.Drawing.Point(131, 68)
+        Me.EmployeeLookUp.Name = "TermLUE"
+        Me.EmployeeLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.EmployeeLookUp.Size = New System.Drawing.Size(124, 20)
+        Me.EmployeeLookUp.TabIndex = 249
         '
         'DepartmentLUE
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.DepartmentLUE, False)
-        Me.DepartmentLUE.Location = New System.Drawing.Point(131, 18)
-        Me.DepartmentLUE.Name = "DepartmentLUE"
-        Me.DepartmentLUE.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.False
-        Me.DepartmentLUE.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.DepartmentLUE.Size = New System.Drawing.Size(124, 20)
-        Me.DepartmentLUE.TabIndex = 248
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CourseTypeLookUp, False)
+        Me.CourseTypeLookUp.Location = New System.Drawing.Point(131, 18)
+        Me.CourseTypeLookUp.Name = "DepartmentLUE"
+        Me.CourseTypeLookUp.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.False
+        Me.CourseTypeLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.CourseTypeLookUp.Size = New System.Drawing.Size(124, 20)
+        Me.CourseTypeLookUp.TabIndex = 248
         '
         'CourseFullNameET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CourseFullNameET, False)
-        Me.CourseFullNameET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "CourseFullName", True))
-        Me.CourseFullNameET.Location = New System.Drawing.Point(131, 143)
-        Me.CourseFullNameET.Name = "CourseFullNameET"
-        Me.CourseFullNameET.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.CourseFullNameET.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.CourseFullNameET.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.CourseFullNameET.Size = New System.Drawing.Size(88, 20)
-        Me.CourseFullNameET.TabIndex = 244
-        Me.CourseFullNameET.Tag = String.Empty
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.BalanceEdit, False)
+        Me.BalanceEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Balance", True))
+        Me.BalanceEdit.Location = New System.Drawing.Point(131, 143)
+        Me.BalanceEdit.Name = "CourseFullNameET"
+        Me.BalanceEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.BalanceEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.BalanceEdit.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.BalanceEdit.Size = New System.Drawing.Size(88, 20)
+        Me.BalanceEdit.TabIndex = 244
+        Me.BalanceEdit.Tag = String.Empty
         '
         'CourseNumberET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CourseNumberET, False)
-        Me.CourseNumberET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "CourseNumber", True))
-        Me.CourseNumberET.Location = New System.Drawing.Point(131, 118)
-        Me.CourseNumberET.Name = "CourseNumberET"
-        Me.CourseNumberET.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
-        Me.CourseNumberET.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.CourseNumberET.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.CourseNumberET.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.CourseNumberET.Size = New System.Drawing.Size(88, 20)
-        Me.CourseNumberET.TabIndex = 243
-        Me.CourseNumberET.Tag = String.Empty
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.TotalAmountEdit, False)
+        Me.TotalAmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "TotalPayments", True))
+        Me.TotalAmountEdit.Location = New System.Drawing.Point(131, 118)
+        Me.TotalAmountEdit.Name = "CourseNumberET"
+        Me.TotalAmountEdit.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
+        Me.TotalAmountEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TotalAmountEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.TotalAmountEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TotalAmountEdit.Size = New System.Drawing.Size(88, 20)
+        Me.TotalAmountEdit.TabIndex = 243
+        Me.TotalAmountEdit.Tag = String.Empty
         '
         'CourseNameET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CourseNameET, False)
-        Me.CourseNameET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "CourseName", True))
-        Me.CourseNameET.Location = New System.Drawing.Point(131, 93)
-        Me.CourseNameET.Name = "CourseNameET"
-        Me.CourseNameET.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
-        Me.CourseNameET.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.CourseNameET.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.CourseNameET.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.CourseNameET.Size = New System.Drawing.Size(88, 20)
-        Me.CourseNameET.TabIndex = 242
-        Me.CourseNameET.Tag = String.Empty
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.AmountEdit, False)
+        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Price", True))
+        Me.AmountEdit.Location = New System.Drawing.Point(131, 93)
+        Me.AmountEdit.Name = "CourseNameET"
+        Me.AmountEdit.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
+        Me.AmountEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.AmountEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.AmountEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.AmountEdit.Size = New System.Drawing.Size(88, 20)
+        Me.AmountEdit.TabIndex = 242
+        Me.AmountEdit.Tag = String.Empty
         '
         'CourseStartDateET
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.CourseStartDateET, False)
-        Me.CourseStartDateET.DataBindings.Add(New System.Windows.Forms.Binding("EnterMoveNextControl", Me.PrimaryBindingSource, "CourseStartDate", True))
-        Me.CourseStartDateET.EditValue = Nothing
-        Me.CourseStartDateET.Location = New System.Drawing.Point(131, 43)
-        Me.CourseStartDateET.Name = "CourseStartDateET"
-        Me.CourseStartDateET.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.CourseStartDateET.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
-        Me.CourseStartDateET.Size = New System.Drawing.Size(124, 20)
-        Me.CourseStartDateET.TabIndex = 241
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EnrollmentDateEdit, False)
+        Me.EnrollmentDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "EnrollmentDate", True))
+        Me.EnrollmentDateEdit.DataBindings("EditValue").DataSourceNullValue = String.Empty
+        Me.EnrollmentDateEdit.EditValue = Nothing
+        Me.EnrollmentDateEdit.Location = New System.Drawing.Point(131, 43)
+        Me.EnrollmentDateEdit.Name = "CourseStartDateET"
+        Me.EnrollmentDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.EnrollmentDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.EnrollmentDateEdit.Size = New System.Drawing.Size(124, 20)
+        Me.EnrollmentDateEdit.TabIndex = 241
         '
         'Label14
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label14, False)
-        Me.Label14.AutoSize = True
-        Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label14.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label14.Location = New System.Drawing.Point(30, 146)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(48, 13)
-        Me.Label14.TabIndex = 240
-        Me.Label14.Text = "Full Name"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.InfoLabel7, False)
+        Me.InfoLabel7.AutoSize = True
+        Me.InfoLabel7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.InfoLabel7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.InfoLabel7.Location = New System.Drawing.Point(30, 146)
+        Me.InfoLabel7.Name = "Label14"
+        Me.InfoLabel7.Size = New System.Drawing.Size(48, 13)
+        Me.InfoLabel7.TabIndex = 240
+        Me.InfoLabel7.Text = "Full Name"
         '
         'Label13
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label13, False)
-        Me.Label13.AutoSize = True
-        Me.Label13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label13.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label13.Location = New System.Drawing.Point(30, 121)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(85, 13)
-        Me.Label13.TabIndex = 239
-        Me.Label13.Text = "Number and Sec."
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.InfoLabel6, False)
+        Me.InfoLabel6.AutoSize = True
+        Me.InfoLabel6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.InfoLabel6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.InfoLabel6.Location = New System.Drawing.Point(30, 121)
+        Me.InfoLabel6.Name = "Label13"
+        Me.InfoLabel6.Size = New System.Drawing.Size(85, 13)
+        Me.InfoLabel6.TabIndex = 239
+        Me.InfoLabel6.Text = "Number and Sec."
         '
         'Label12
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label12, False)
-        Me.Label12.AutoSize = True
-        Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label12.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label12.Location = New System.Drawing.Point(30, 96)
-        Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(34, 13)
-        Me.Label12.TabIndex = 238
-        Me.Label12.Text = "Name"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.InfoLabel5, False)
+        Me.InfoLabel5.AutoSize = True
+        Me.InfoLabel5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.InfoLabel5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.InfoLabel5.Location = New System.Drawing.Point(30, 96)
+        Me.InfoLabel5.Name = "Label12"
+        Me.InfoLabel5.Size = New System.Drawing.Size(34, 13)
+        Me.InfoLabel5.TabIndex = 238
+        Me.InfoLabel5.Text = "Name"
         '
         'Label10
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label10, False)
-        Me.Label10.AutoSize = True
-        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label10.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label10.Location = New System.Drawing.Point(30, 71)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(72, 13)
-        Me.Label10.TabIndex = 237
-        Me.Label10.Text = "Course Length"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.InfoLabel4, False)
+        Me.InfoLabel4.AutoSize = True
+        Me.InfoLabel4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.InfoLabel4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.InfoLabel4.Location = New System.Drawing.Point(30, 71)
+        Me.InfoLabel4.Name = "Label10"
+        Me.InfoLabel4.Size = New System.Drawing.Size(72, 13)
+        Me.InfoLabel4.TabIndex = 237
+        Me.InfoLabel4.Text = "Course Length"
         '
         'Label2
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label2, False)
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label2.Location = New System.Drawing.Point(30, 46)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(87, 13)
-        Me.Label2.TabIndex = 236
-        Me.Label2.Text = "Course Start Date"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EndDateLabel, False)
+        Me.EndDateLabel.AutoSize = True
+        Me.EndDateLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EndDateLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.EndDateLabel.Location = New System.Drawing.Point(30, 46)
+        Me.EndDateLabel.Name = "Label2"
+        Me.EndDateLabel.Size = New System.Drawing.Size(87, 13)
+        Me.EndDateLabel.TabIndex = 236
+        Me.EndDateLabel.Text = "Course Start Date"
         '
         'Label1
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me.Label1, False)
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label1.Location = New System.Drawing.Point(30, 21)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(70, 13)
-        Me.Label1.TabIndex = 235
-        Me.Label1.Text = "Department"
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.InfoLabel3, False)
+        Me.InfoLabel3.AutoSize = True
+        Me.InfoLabel3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.InfoLabel3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.InfoLabel3.Location = New System.Drawing.Point(30, 21)
+        Me.InfoLabel3.Name = "Label1"
+        Me.InfoLabel3.Size = New System.Drawing.Size(70, 13)
+        Me.InfoLabel3.TabIndex = 235
+        Me.InfoLabel3.Text = "Department"
         '
         'Column12
         '
-        Me.Column12.Text = ""
-        Me.Column12.Width = 45
+        Me.DetailColumn1.Text = ""
+        Me.DetailColumn1.Width = 45
         '
         'Column13
         '
-        Me.Column13.Text = "Task Name"
-        Me.Column13.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column13.Width = 113
+        Me.DetailColumn2.Text = "Task Name"
+        Me.DetailColumn2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn2.Width = 113
         '
         'Column14
         '
-        Me.Column14.Text = "Points"
-        Me.Column14.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column14.Width = 82
+        Me.DetailColumn3.Text = "Points"
+        Me.DetailColumn3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn3.Width = 82
         '
         'Column15
         '
-        Me.Column15.Text = "Points"
-        Me.Column15.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column15.Width = 79
+        Me.DetailColumn4.Text = "Points"
+        Me.DetailColumn4.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn4.Width = 79
         '
         'Column16
         '
-        Me.Column16.Text = "Cat. Weight"
-        Me.Column16.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column16.Width = 85
+        Me.DetailColumn5.Text = "Cat. Weight"
+        Me.DetailColumn5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn5.Width = 85
         '
         'Column17
         '
-        Me.Column17.Text = "Task"
-        Me.Column17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DetailColumn6.Text = "Task"
+        Me.DetailColumn6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Column18
         '
-        Me.Column18.Text = "Task"
-        Me.Column18.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column18.Width = 89
+        Me.DetailColumn7.Text = "Task"
+        Me.DetailColumn7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DetailColumn7.Width = 89
         '
         'Column19
         '
-        Me.Column19.Text = "Cat"
-        Me.Column19.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column19.Width = 93
+        Me.DetailColumn8.Text = "Cat"
+        Me.DetailColumn8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DetailColumn8.Width = 93
         '
         'Column20
         '
-        Me.Column20.Text = ""
-        Me.Column20.Width = 45
+        Me.DetailColumn9.Text = ""
+        Me.DetailColumn9.Width = 45
         '
         'Column21
         '
-        Me.Column21.Text = "Task Name"
-        Me.Column21.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column21.Width = 113
+        Me.DetailColumn10.Text = "Task Name"
+        Me.DetailColumn10.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn10.Width = 113
         '
         'Column22
         '
-        Me.Column22.Text = "Points"
-        Me.Column22.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column22.Width = 82
+        Me.DetailColumn11.Text = "Points"
+        Me.DetailColumn11.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn11.Width = 82
         '
         'Column23
         '
-        Me.Column23.Text = "Points"
-        Me.Column23.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column23.Width = 79
+        Me.DetailColumn12.Text = "Points"
+        Me.DetailColumn12.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn12.Width = 79
         '
         'Column24
         '
-        Me.Column24.Text = "Cat. Weight"
-        Me.Column24.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Column24.Width = 85
+        Me.DetailColumn13.Text = "Cat. Weight"
+        Me.DetailColumn13.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.DetailColumn13.Width = 85
         '
         'Column25
         '
-        Me.Column25.Text = "Task"
-        Me.Column25.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DetailColumn14.Text = "Task"
+        Me.DetailColumn14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Column26
         '
-        Me.Column26.Text = "Task"
-        Me.Column26.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column26.Width = 89
+        Me.DetailColumn15.Text = "Task"
+        Me.DetailColumn15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DetailColumn15.Width = 89
         '
         'Column27
         '
-        Me.Column27.Text = "Cat"
-        Me.Column27.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.Column27.Width = 93
+        Me.DetailColumn16.Text = "Cat"
+        Me.DetailColumn16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DetailColumn16.Width = 93
         '
         'CourseErrorProvider
         '
-        Me.CourseErrorProvider.BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.NeverBlink
-        Me.CourseErrorProvider.ContainerControl = Me
-        Me.CourseErrorProvider.DataSource = Me.PrimaryBindingSource
+        Me.ValidationProvider.BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.NeverBlink
+        Me.ValidationProvider.ContainerControl = Me
+        Me.ValidationProvider.DataSource = Me.PrimaryBindingSource
         '
         'CourseEditForm
         '
-        Me.AuthorizationRule.SetApplyAuthorization(Me, False)
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me, False)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.GroupBox3)
-        Me.Controls.Add(Me.TenthButton)
-        Me.Controls.Add(Me.EleventhButton)
-        Me.Controls.Add(Me.TwelfthButton)
-        Me.Controls.Add(Me.CANCEL_COURSE_BTN)
-        Me.Controls.Add(Me.ThirdLabel)
-        Me.Controls.Add(Me.MainTabCtrl)
-        Me.Name = "MainForm"
+        Me.Controls.Add(Me.PaymentGroupBox)
+        Me.Controls.Add(Me.CourseGroupBox)
+        Me.Controls.Add(Me.CloseButton)
+        Me.Controls.Add(Me.ApplyButton)
+        Me.Controls.Add(Me.CancelButton)
+        Me.Controls.Add(Me.OkButton)
+        Me.Controls.Add(Me.ScreenLabel)
+        Me.Controls.Add(Me.TabControl)
+        Me.Name = "CourseEditForm"
         Me.Size = New System.Drawing.Size(906, 668)
-        CType(Me.MainTabCtrl, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.MainTabCtrl.ResumeLayout(False)
-        Me.FourthTabPage.ResumeLayout(False)
-        Me.FourthTabPage.PerformLayout()
-        Me.StudentGroupTasksPg.ResumeLayout(False)
-        Me.AttendanceTasksPg.ResumeLayout(False)
-        Me.SecondTabPage.ResumeLayout(False)
-        Me.SecondTabPage.PerformLayout()
-        CType(Me.NotesMemo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TabControl, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabControl.ResumeLayout(False)
+        Me.LessonsTab.ResumeLayout(False)
+        Me.LessonsTab.PerformLayout()
+        Me.CertificatesTab.ResumeLayout(False)
+        Me.PaymentsTab.ResumeLayout(False)
+        Me.CommentsTab.ResumeLayout(False)
+        Me.CommentsTab.PerformLayout()
+        CType(Me.CommentsMemo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PrimaryBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ThirdBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FourthBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox3.ResumeLayout(False)
-        Me.GroupBox3.PerformLayout()
-        CType(Me.BlockET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CitzTxt.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ChangeTextBtn.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.FullCourseLengthET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TextEdit1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.FirstSemesterET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.SecondSemesterET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox2.ResumeLayout(False)
-        Me.GroupBox2.PerformLayout()
-        CType(Me.TermLUE.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DepartmentLUE.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CourseFullNameET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CourseNumberET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CourseNameET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CourseStartDateET.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CourseStartDateET.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CourseErrorProvider, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.CourseGroupBox.ResumeLayout(False)
+        Me.CourseGroupBox.PerformLayout()
+        CType(Me.StudentIdEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CourseIdEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CellPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WorkPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.HomePhoneEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.FullAddressMemo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.StudentNameEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PaymentGroupBox.ResumeLayout(False)
+        Me.PaymentGroupBox.PerformLayout()
+        CType(Me.EmployeeLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CourseTypeLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BalanceEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TotalAmountEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AmountEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EnrollmentDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EnrollmentDateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ValidationProvider, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -124,7 +124,7 @@ Partial Public NotInheritable Class CourseEditForm
     Public Sub New(ByVal objCourse As Course)
         MyBase.New()
 
-        br(New EventHandler(AddressOf InitializeComponent))
+        br(New EventHandler(AddressOf CourseEditForm_ReadWriteAuthorizationChanged))
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -146,30 +146,30 @@ Partial Public NotInheritable Class CourseEditForm
 
         ' setup employee dropdown home properties
         Me.EmployeeLookUp.EditValue = "AssignedToPerson"
-        Me.EmployeeLookUp.Properties.DisplayMember = "FullName"
+        Me.EmployeeLookUp.Properties.DisplayMember = "Name"
         ' ValueMember must name a property of the list items whose type matches
-        ' AssignedToPersonId. Otherwise the bound id never matches a row and the drop-down shows
+        ' ReceptionistID. Otherwise the bound id never matches a row and the drop-down shows
         ' blank. The binding below uses OnPropertyChanged, so the course is updated as soon as a
         ' choice is made, not when the editor loses focus.
-        Me.EmployeeLookUp.Properties.ValueMember = "PersonId"
+        Me.EmployeeLookUp.Properties.ValueMember = "Id"
 
         ' setup the bindings for the lookupedit
-        Me.EmployeeLookUp.DataBindings.Add("EditValue", Me.PrimaryBindingSource, "AssignedToPersonId", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.EmployeeLookUp.DataBindings.Add("EditValue", Me.PrimaryBindingSource, "ReceptionistID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         ' This follows the same order as the employee drop-down: data source first, then display
-        ' and value members, then the binding. With that order, the bound CourseTypeId resolves to
+        ' and value members, then the binding. With that order, the bound CourseTypeID resolves to
         ' a row as soon as it is bound.
         Me.CourseTypeLookUp.Properties.DataSource = CourseTypeList.GetList()
 
         ' setup course type dropdown home properties
         Me.CourseTypeLookUp.EditValue = "AssignedToPerson"
-        Me.CourseTypeLookUp.Properties.DisplayMember = "Name"
-        ' CourseTypeId on the list items must match the type of the course's CourseTypeId for the
+        Me.CourseTypeLookUp.Properties.DisplayMember = "Value"
+        ' Key on the list items must match the type of the course's CourseTypeID for the
         ' selected row to show.
-        Me.CourseTypeLookUp.Properties.ValueMember = "CourseTypeId"
+        Me.CourseTypeLookUp.Properties.ValueMember = "Key"
 
         ' setup the bindings for the lookupedit
-        Me.CourseTypeLookUp.DataBindings.Add("EditValue", Me.PrimaryBindingSource, "CourseTypeId", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.CourseTypeLookUp.DataBindings.Add("EditValue", Me.PrimaryBindingSource, "CourseTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'setup the course sub-lists
         InitializeCourseLists()

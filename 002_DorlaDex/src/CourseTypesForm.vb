@@ -37,7 +37,7 @@ Public NotInheritable Class CourseTypesForm
 
 #Region "Initialize Text Abstracts"
 
-    Protected Overrides Function GetFormKey() As Object
+    Protected Overrides Function GetIdValue() As Object
         Return "Course Type"
     End Function
 
@@ -60,7 +60,7 @@ Public NotInheritable Class CourseTypesForm
 
             ' Save trial, and perform the housekeeping
             _cts = coursetypesTrial.Save()
-            HouseKeeping()
+            Close()
         Catch ex As Csla.DataPortalException
 
             MessageBox.Show(ex.BusinessException.ToString, _
@@ -82,13 +82,13 @@ Public NotInheritable Class CourseTypesForm
     End Sub
 
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        ' Nothing to undo here - all code in HouseKeeping
-        HouseKeeping()
+        ' Nothing to undo here - all code in Close
+        Close()
     End Sub
 
-    Private Sub CourseTypesForm_IsReadOnly(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.IsReadOnly
+    Private Sub CourseTypesForm_IsReadOnly(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.CurrentPrincipalChanged
         ' Leave if user has no edit permission
-        If Not CourseTypes.CanEditObject() Then HouseKeeping()
+        If Not CourseTypes.CanEditObject() Then Close()
     End Sub
 
 #End Region

@@ -18,7 +18,7 @@ Public Class CoursesListBrowse
         If e.ColumnIndex = 0 And e.RowIndex > -1 Then
             Me.WindowState = FormWindowState.Minimized
             Dim courseId As Integer = CInt(DataGridView1.Rows.Item(e.RowIndex).Cells.Item(0).Value)
-            GlobalControl.ShowEditCourse(courseId)
+            My.Forms.MainForm.ShowEditCourse(courseId)
         End If
     End Sub
 

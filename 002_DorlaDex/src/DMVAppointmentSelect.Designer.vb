@@ -126,7 +126,7 @@ Partial Class DMVAppointmentSelect
         'DmvAppointmentListBox
         '
         Me.DmvAppointmentListBox.DataSource = Me.DMVAppointmentBindingSource
-        Me.DmvAppointmentListBox.DisplayMember = "CustomerName"
+        Me.DmvAppointmentListBox.DisplayMember = "Name"
         Me.DmvAppointmentListBox.FormattingEnabled = True
         Me.DmvAppointmentListBox.Location = New System.Drawing.Point(7, 111)
         Me.DmvAppointmentListBox.Name = "DmvAppointmentListBox"

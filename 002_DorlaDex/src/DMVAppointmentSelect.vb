@@ -32,10 +32,10 @@ Public Class DMVAppointmentSelect
     Private Sub RefreshAppointmentList(ByVal l As DmvAppointmentList)
 
 
-        ' Sorting through a wrapping view gives the list box alphabetical customer names without
+        ' Sorting through a wrapping view gives the list box alphabetical names without
         ' reordering the fetched list.
         Dim l2 As New Csla.SortedBindingList(Of DmvAppointmentInfo)(l)
-        l2.ApplySort("CustomerName", System.ComponentModel.ListSortDirection.Ascending)
+        l2.ApplySort("Name", System.ComponentModel.ListSortDirection.Ascending)
         DMVAppointmentBindingSource.DataSource = l2
         ' OK is enabled only when at least one appointment is listed.
         If DMVAppointmentBindingSource.Count > 0 Then

@@ -201,7 +201,7 @@ Partial Class DmvAppointmentEditForm
         'NotesMemo
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.NotesMemo, False)
-        Me.NotesMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Notes", True))
+        Me.NotesMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Comment", True))
         Me.NotesMemo.Location = New System.Drawing.Point(132, 121)
         Me.NotesMemo.Name = "NotesMemo"
         Me.NotesMemo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -234,7 +234,7 @@ Partial Class DmvAppointmentEditForm
         'PaymentEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PaymentEdit, False)
-        Me.PaymentEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Payment", True))
+        Me.PaymentEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Paid", True))
         Me.PaymentEdit.Location = New System.Drawing.Point(132, 45)
         Me.PaymentEdit.Name = "PaymentEdit"
         Me.PaymentEdit.Properties.Mask.EditMask = "c"
@@ -247,7 +247,7 @@ Partial Class DmvAppointmentEditForm
         'AmountEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.AmountEdit, False)
-        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Cost", True))
+        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Due", True))
         Me.AmountEdit.Location = New System.Drawing.Point(132, 20)
         Me.AmountEdit.Name = "AmountEdit"
         Me.AmountEdit.Properties.Mask.EditMask = "c"
@@ -364,7 +364,7 @@ Partial Class DmvAppointmentEditForm
         'AppointmentDateEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.AppointmentDateEdit, False)
-        Me.AppointmentDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "StartTime", True))
+        Me.AppointmentDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "AppointmentDate", True))
         Me.AppointmentDateEdit.EditValue = Nothing
         Me.AppointmentDateEdit.Location = New System.Drawing.Point(126, 76)
         Me.AppointmentDateEdit.Name = "AppointmentDateEdit"
@@ -449,7 +449,7 @@ Partial Class DmvAppointmentEditForm
         'PickupStateEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PickupStateEdit, False)
-        Me.PickupStateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "State", True))
+        Me.PickupStateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "PickupState", True))
         Me.PickupStateEdit.Location = New System.Drawing.Point(124, 95)
         Me.PickupStateEdit.Name = "PickupStateEdit"
         Me.PickupStateEdit.Size = New System.Drawing.Size(70, 20)
@@ -458,7 +458,7 @@ Partial Class DmvAppointmentEditForm
         'PickupZipcodeEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PickupZipcodeEdit, False)
-        Me.PickupZipcodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Zipcode", True))
+        Me.PickupZipcodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "PickupZipcode", True))
         Me.PickupZipcodeEdit.Location = New System.Drawing.Point(197, 95)
         Me.PickupZipcodeEdit.Name = "PickupZipcodeEdit"
         Me.PickupZipcodeEdit.Properties.Mask.EditMask = "99999"
@@ -473,7 +473,7 @@ Partial Class DmvAppointmentEditForm
         'PickupCityEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PickupCityEdit, False)
-        Me.PickupCityEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "City", True))
+        Me.PickupCityEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "PickupCity", True))
         Me.PickupCityEdit.Location = New System.Drawing.Point(124, 71)
         Me.PickupCityEdit.Name = "PickupCityEdit"
         Me.PickupCityEdit.Size = New System.Drawing.Size(154, 20)
@@ -482,7 +482,7 @@ Partial Class DmvAppointmentEditForm
         'PickupAddress2Edit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PickupAddress2Edit, False)
-        Me.PickupAddress2Edit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Address2", True))
+        Me.PickupAddress2Edit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "PickupAddress2", True))
         Me.PickupAddress2Edit.Location = New System.Drawing.Point(124, 47)
         Me.PickupAddress2Edit.Name = "PickupAddress2Edit"
         Me.PickupAddress2Edit.Size = New System.Drawing.Size(154, 20)
@@ -491,7 +491,7 @@ Partial Class DmvAppointmentEditForm
         'PickupAddress1Edit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PickupAddress1Edit, False)
-        Me.PickupAddress1Edit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Address1", True))
+        Me.PickupAddress1Edit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "PickupAddress1", True))
         Me.PickupAddress1Edit.Location = New System.Drawing.Point(124, 23)
         Me.PickupAddress1Edit.Name = "PickupAddress1Edit"
         Me.PickupAddress1Edit.Size = New System.Drawing.Size(154, 20)
@@ -536,7 +536,7 @@ Partial Class DmvAppointmentEditForm
         'PickupCrossStreetEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.PickupCrossStreetEdit, False)
-        Me.PickupCrossStreetEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "XStreet", True))
+        Me.PickupCrossStreetEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "PickupXStreet", True))
         Me.PickupCrossStreetEdit.Location = New System.Drawing.Point(124, 121)
         Me.PickupCrossStreetEdit.Name = "PickupCrossStreetEdit"
         Me.PickupCrossStreetEdit.Size = New System.Drawing.Size(154, 20)
@@ -639,7 +639,7 @@ Partial Class DmvAppointmentEditForm
         'StudentNameEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.StudentNameEdit, False)
-        Me.StudentNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "StudentName", True))
+        Me.StudentNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "FullName", True))
         Me.StudentNameEdit.Location = New System.Drawing.Point(95, 22)
         Me.StudentNameEdit.Name = "StudentNameEdit"
         Me.StudentNameEdit.Properties.ReadOnly = True
@@ -747,7 +747,7 @@ Partial Class DmvAppointmentEditForm
         'AppointmentTimeEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.AppointmentTimeEdit, False)
-        Me.AppointmentTimeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "StartTime", True))
+        Me.AppointmentTimeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "AppointmentTime", True))
         Me.AppointmentTimeEdit.EditValue = New Date(CType(0, Long))
         Me.AppointmentTimeEdit.Location = New System.Drawing.Point(126, 101)
         Me.AppointmentTimeEdit.Name = "AppointmentTimeEdit"
@@ -762,7 +762,7 @@ Partial Class DmvAppointmentEditForm
         'ArrivingTimeEdit
         '
         Me.AuthorizationRules.SetApplyAuthorization(Me.ArrivingTimeEdit, False)
-        Me.ArrivingTimeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "ArrivalTime", True))
+        Me.ArrivingTimeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "ArrivingTime", True))
         Me.ArrivingTimeEdit.EditValue = New Date(CType(0, Long))
         Me.ArrivingTimeEdit.Location = New System.Drawing.Point(126, 126)
         Me.ArrivingTimeEdit.Name = "ArrivingTimeEdit"

@@ -21,30 +21,30 @@ Public NotInheritable Class DmvAppointmentEditForm
         ' ApoitmentStatus Combobox Load
         Me.lkuAppointmentStatus.Properties.DataSource = AppointmentStatusList.GetList
         Me.lkuAppointmentStatus.EditValue = String.Empty
-        Me.lkuAppointmentStatus.Properties.DisplayMember = "Name"
-        Me.lkuAppointmentStatus.Properties.ValueMember = "AppointmentStatusCode"
-        Me.lkuAppointmentStatus.DataBindings.Add("EditValue", Me.mDMV, "AppointmentStatusObject.AppointmentStatusCode", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.lkuAppointmentStatus.Properties.DisplayMember = "Value"
+        Me.lkuAppointmentStatus.Properties.ValueMember = "Key"
+        Me.lkuAppointmentStatus.DataBindings.Add("EditValue", Me.mDMV, "AppointmentStatusID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'lkuPaymentMthod
         Me.PaymentMethodLookUp.Properties.DataSource = PaymentTypeList.GetList
         Me.PaymentMethodLookUp.EditValue = String.Empty
-        Me.PaymentMethodLookUp.Properties.DisplayMember = "Name"
-        Me.PaymentMethodLookUp.Properties.ValueMember = "AppointmentStatusCode"
-        Me.PaymentMethodLookUp.DataBindings.Add("EditValue", Me.mDMV, "PaymentTypeObject.PaymentTypeCode", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.PaymentMethodLookUp.Properties.DisplayMember = "Value"
+        Me.PaymentMethodLookUp.Properties.ValueMember = "Key"
+        Me.PaymentMethodLookUp.DataBindings.Add("EditValue", Me.mDMV, "PaymentTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'Instructor Combobox Load
-        Me.InstructorLookUp.Properties.DataSource = EmployeeList.GetEmployeeList
+        Me.InstructorLookUp.Properties.DataSource = EmployeeList.GetEmployeeList(EmployeeType.Instructor)
         Me.InstructorLookUp.EditValue = String.Empty
-        Me.InstructorLookUp.Properties.DisplayMember = "LastFirstName"
-        Me.InstructorLookUp.Properties.ValueMember = "EmployeeId"
-        Me.InstructorLookUp.DataBindings.Add("EditValue", Me.mDMV, "InstructorObject.EmployeeId", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.InstructorLookUp.Properties.DisplayMember = "Name"
+        Me.InstructorLookUp.Properties.ValueMember = "Id"
+        Me.InstructorLookUp.DataBindings.Add("EditValue", Me.mDMV, "InstructorID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'Receptionist Combobox Load
-        Me.ReceptionistLookUp.Properties.DataSource = EmployeeList.GetEmployeeList
+        Me.ReceptionistLookUp.Properties.DataSource = EmployeeList.GetEmployeeList(EmployeeType.Receptionist)
         Me.ReceptionistLookUp.EditValue = String.Empty
-        Me.ReceptionistLookUp.Properties.DisplayMember = "LastFirstName"
-        Me.ReceptionistLookUp.Properties.ValueMember = "EmployeeId"
-        Me.ReceptionistLookUp.DataBindings.Add("EditValue", Me.mDMV, "ReceptionistObject.EmployeeId", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.ReceptionistLookUp.Properties.DisplayMember = "Name"
+        Me.ReceptionistLookUp.Properties.ValueMember = "Id"
+        Me.ReceptionistLookUp.DataBindings.Add("EditValue", Me.mDMV, "ReceptionistID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         ApplyAuthorizationRules()
     End Sub
@@ -53,7 +53,7 @@ Public NotInheritable Class DmvAppointmentEditForm
         Return Me.mDMV
     End Function
 
-    Protected Overrides Function GetBusinessObject() As Object
+    Protected Overrides Function GetIdValue() As Object
         Return Me.mDMV
     End Function
 
@@ -63,13 +63,16 @@ Public NotInheritable Class DmvAppointmentEditForm
 
 #Region " Authorization Rules "
 
-    Private Sub DmvAppointmentEditForm_AuthorizationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.AuthorizationChanged
+    Private Sub DmvAppointmentEditForm_AuthorizationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.CurrentPrincipalChanged
         ApplyAuthorizationRules()
     End Sub
 
     Private Sub ApplyAuthorizationRules()
         Me.AuthorizationRules.ResetControlAuthorization()
         Dim CanEdit As Boolean = Student.CanEditObject()
+        ' The printouts read the saved appointment back by its id.
+        Me.PrintReport1Button.Enabled = Not Me.mDMV.IsNew
+        Me.PrintReport2Button.Enabled = Not Me.mDMV.IsNew
     End Sub
 
 #End Region
@@ -113,9 +116,9 @@ Public NotInheritable Class DmvAppointmentEditForm
     End Sub
 
     Private Sub SaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OKButton.Click
-        ' Passing False skips the rebind before AuthorizationChanges runs.
+        ' Passing False skips the rebind before Close runs.
         TrySave(False)
-        Me.AuthorizationChanges()
+        Me.Close()
     End Sub
 
     Private Sub Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
@@ -131,7 +134,7 @@ Public NotInheritable Class DmvAppointmentEditForm
     Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         ' pre-approve the close - no need to check IsDirty
         Me.mDMV.CancelEdit()
-        Me.AuthorizationChanges()
+        Me.Close()
     End Sub
 
     Private Sub SetSaveButtonState(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -230,12 +233,12 @@ Public NotInheritable Class DmvAppointmentEditForm
     End Sub
 
     Private Sub CopyAddressButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyAddressButton.Click
-        Me.PickupAddress1Edit.EditValue = Me.mDMV.Address1
-        Me.PickupAddress2Edit.EditValue = Me.mDMV.Address2
-        Me.PickupCityEdit.EditValue = Me.mDMV.City
-        Me.PickupStateEdit.EditValue = Me.mDMV.State
-        Me.PickupZipcodeEdit.EditValue = Me.mDMV.Zipcode
-        Me.PickupCrossStreetEdit.EditValue = Me.mDMV.XStreet
+        Me.mDMV.PickupAddress1 = Me.mDMV.Address1
+        Me.mDMV.PickupAddress2 = Me.mDMV.Address2
+        Me.mDMV.PickupCity = Me.mDMV.City
+        Me.mDMV.PickupState = Me.mDMV.State
+        Me.mDMV.PickupZipcode = Me.mDMV.Zipcode
+        Me.mDMV.PickupXStreet = Me.mDMV.XStreet
     End Sub
 
     Private Sub SelectStudentButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectStudentButton.Click

@@ -5,7 +5,7 @@ Public Class DmvListBrowse
         If (e.ColumnIndex = 0) And (e.RowIndex > -1) Then
             Me.WindowState = FormWindowState.Minimized
             Dim dmvApptIDSelected As Integer = CInt(DataGridView1.Rows(e.RowIndex).Cells(0).Value)
-            theMDIForm.ShowEditDMV(dmvApptIDSelected)
+            My.Forms.MainForm.ShowEditDMV(dmvApptIDSelected)
         End If
     End Sub
 

@@ -133,7 +133,7 @@ Partial Class EmployeeEdit
         'EmergencyPhoneBox
         '
         Me.Authorization.SetApplyAuthorization(Me.EmergencyPhoneBox, False)
-        Me.EmergencyPhoneBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "EmergencyPhone", True))
+        Me.EmergencyPhoneBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "EmergencyTelephone", True))
         Me.EmergencyPhoneBox.Location = New System.Drawing.Point(128, 43)
         Me.EmergencyPhoneBox.Name = "txtEmergencyPhone"
         Me.EmergencyPhoneBox.Properties.Mask.EditMask = "[A-Za-z]+"

@@ -18,18 +18,18 @@ Public Class EmployeeEdit
 
         EmployeeStatusList.Properties.DataSource = SolroVia.Library.EmployeeStatusList.GetList()
         EmployeeStatusList.EditValue = "-1"
-        EmployeeStatusList.Properties.DisplayMember = "status"
-        EmployeeStatusList.Properties.ValueMember = "id"
+        EmployeeStatusList.Properties.DisplayMember = "Value"
+        EmployeeStatusList.Properties.ValueMember = "Key"
         ' Bound to the object itself, not EmployeeSource, and written back on each property
         ' change. The "-1" set above is replaced by the bound value.
-        EmployeeStatusList.DataBindings.Add("EditValue", mEmployee, "EmployeeStatus", False, DataSourceUpdateMode.OnPropertyChanged)
+        EmployeeStatusList.DataBindings.Add("EditValue", mEmployee, "EmployeeStatusID", False, DataSourceUpdateMode.OnPropertyChanged)
 
 
         EmployeeTypeList.Properties.DataSource = SolroVia.Library.EmployeeTypeList.GetList()
         EmployeeTypeList.EditValue = "-1"
-        EmployeeTypeList.Properties.DisplayMember = "status"
-        EmployeeTypeList.Properties.ValueMember = "id"
-        EmployeeTypeList.DataBindings.Add("EditValue", mEmployee, "EmployeeType", False, DataSourceUpdateMode.OnPropertyChanged)
+        EmployeeTypeList.Properties.DisplayMember = "Value"
+        EmployeeTypeList.Properties.ValueMember = "Key"
+        EmployeeTypeList.DataBindings.Add("EditValue", mEmployee, "EmployeeTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         SetControlState()
     End Sub
@@ -46,7 +46,7 @@ Public Class EmployeeEdit
     End Function
 
     ' 일반화된 메서드를 구현하여 개체를 반환 유형으로 작성
-    Protected Overrides Function GetBusinessObject() As Object
+    Protected Overrides Function GetIdValue() As Object
         Return Me.mEmployee
     End Function
 
@@ -118,10 +118,10 @@ Public Class EmployeeEdit
 
     ' 저장 후 창 닫기(종료 버튼 클릭과 같음)
     Private Sub Accept_Done(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        ' HandleSaveAction reports save errors itself, so bp() runs whether or not the save
+        ' HandleSaveAction reports save errors itself, so Close() runs whether or not the save
         ' succeeded.
         HandleSaveAction(False)
-        bp()
+        Close()
     End Sub
 
     ' 저장하지만 창을 닫지 않음
@@ -138,7 +138,7 @@ Public Class EmployeeEdit
 
     Private Sub Cancel_done(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         Me.mEmployee.CancelEdit()
-        bp()
+        Close()
     End Sub
 
     '변경시 상태 업데이트

@@ -100,7 +100,7 @@ Partial Class EmployeeSelect
         Me.EmployeeListBox.Name = "EmployeeListBox"
         Me.EmployeeListBox.Size = New System.Drawing.Size(419, 238)
         Me.EmployeeListBox.TabIndex = 12
-        Me.EmployeeListBox.ValueMember = "ObjectID"
+        Me.EmployeeListBox.ValueMember = "Id"
         '
         'TableLayoutPanel1
         '

@@ -11,7 +11,7 @@ Public Class EmployeeSelect
     End Property
 
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        ' SelectedValue is the item's ObjectID, the ValueMember set in the designer; with nothing
+        ' SelectedValue is the item's Id, the ValueMember set in the designer; with nothing
         ' selected it is Nothing, and CInt turns that into 0.
         _employeeID = CInt(EmployeeListBox.SelectedValue)
         Me.Close()

@@ -12,7 +12,7 @@ Public Class EmployeesListBrowse
             Me.WindowState = FormWindowState.Minimized
             ' get the EmployeeID by row
             Dim empId As Integer = CType(DataGridView1.Rows(e.RowIndex).Cells(0).Value, Integer)
-            MyServices.Forms.SolroVia.ShowEditEmployee(empId)
+            My.Forms.MainForm.ShowEditEmployee(empId)
         End If
 
     End Sub

@@ -60,7 +60,7 @@ Partial Class LessonEditForm
         'MemoNotes
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.MemoNotes, False)
-        Me.MemoNotes.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.LessonBindingSource, "Notes", True))
+        Me.MemoNotes.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.LessonBindingSource, "Comment", True))
         Me.MemoNotes.Location = New System.Drawing.Point(91, 144)
         Me.MemoNotes.Name = "MemoNotes"
         Me.MemoNotes.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})

@@ -21,22 +21,22 @@ Public NotInheritable Class LessonEditForm
          DirectCast(lkuInstructor.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         cmbInstructorName.DataSource = EmployeeList.GetEmployeeList()
         ' This is only a placeholder; the binding added below replaces it with the lesson's
-        ' Employee_ID.
+        ' InstructorID.
         lkuInstructor.EditValue = "-1"
         cmbInstructorName.DisplayMember = "Name"
-        cmbInstructorName.ValueMember = "Employee_ID"
+        cmbInstructorName.ValueMember = "Id"
         ' OnPropertyChanged writes the choice into the lesson at once, so CurrentItemChanged
         ' re-checks validity while the user is still picking.
-        lkuInstructor.DataBindings.Add("EditValue", LessonBindingSource, "Employee_ID", False, DataSourceUpdateMode.OnPropertyChanged)
+        lkuInstructor.DataBindings.Add("EditValue", LessonBindingSource, "InstructorID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'Bind to lesson Name control
         Dim cmbLessonTypeName As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit = _
          DirectCast(lkuLessonType.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         cmbLessonTypeName.DataSource = AppointmentTypes.GetList()
         lkuLessonType.EditValue = "-1"
-        cmbLessonTypeName.DisplayMember = "LessonType"
-        cmbLessonTypeName.ValueMember = "ID"
-        lkuLessonType.DataBindings.Add("EditValue", LessonBindingSource, "AppointmentTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
+        cmbLessonTypeName.DisplayMember = "Value"
+        cmbLessonTypeName.ValueMember = "Key"
+        lkuLessonType.DataBindings.Add("EditValue", LessonBindingSource, "LessonTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'set control states for authorization
         ApplySecurityRules()

@@ -17,8 +17,8 @@ Partial Public Class MainForm
 
 	''' <summary>
 	''' When no licence is found, the install dialog is offered first, so a user can register before
-	''' the evaluation check runs. This also sets the enabled state of PurchaseToolStripMenuItem and
-	''' GetMenuItem48.
+	''' the evaluation check runs. This also sets the enabled state of RegisterToolStripMenuItem and
+	''' CheckForUpdatesToolStripMenuItem.
 	''' </summary>
 	Private Function CheckTrialLicense() As Integer  'Returns 0 = unlicensed, 1 = Trial, 2 = purchased.
 		Dim returnValue As Integer = 0
@@ -30,7 +30,7 @@ Partial Public Class MainForm
 		End If
 
 		If (license Is Nothing) Then
-			GetMenuItem48.Enabled = False
+			CheckForUpdatesToolStripMenuItem.Enabled = False
 			Dim em As New EvaluationMonitor("DSCZenbelio")
 			' Expired means more than 15 days in use (so day 16 onward) or an evaluation record
 			' the monitor reports as invalid.
@@ -56,8 +56,8 @@ Partial Public Class MainForm
 		Else
 			' A found or newly installed licence skips the evaluation check entirely.
 			returnValue = 2
-			PurchaseToolStripMenuItem.Enabled = False
-			GetMenuItem48.Enabled = True
+			RegisterToolStripMenuItem.Enabled = False
+			CheckForUpdatesToolStripMenuItem.Enabled = True
 		End If
 		Return returnValue
 	End Function
@@ -77,7 +77,7 @@ Partial Public Class MainForm
 		End If
 
 		If (license Is Nothing) Then
-			GetMenuItem48.Enabled = False
+			CheckForUpdatesToolStripMenuItem.Enabled = False
 			Dim em As New EvaluationMonitor("DSCZenbelio")
 			' Expired here means more than 30 days in use (day 31 onward) or an invalid evaluation
 			' record.
@@ -95,13 +95,14 @@ Partial Public Class MainForm
 				MessageBox.Show(String.Format("DS Commander has been in use {0} days.", em.DaysInUse), "DS Commander License Not Registered", MessageBoxButtons.OK, MessageBoxIcon.Information)
 			End If
 		Else
-			PurchaseToolStripMenuItem.Enabled = False
-			GetMenuItem48.Enabled = True
+			RegisterToolStripMenuItem.Enabled = False
+			CheckForUpdatesToolStripMenuItem.Enabled = True
 		End If
 	End Sub
 
 	Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+		SolroVia.Library.Database.CreateMissingFiles()
 		Dim users As SolroVia.Library.Users = Library.Users.GetUsers()
 		' With no users at all, the add-user dialog runs first so the first sign-in has an account
 		' to use.
@@ -124,7 +125,7 @@ Partial Public Class MainForm
 	Private Sub StartSession()
 		RefreshTimer.Interval = 1000
 		RefreshTimer.Start()
-		GetStatusLabel41.Text = DateTime.Now.ToShortDateString
+		ToolStripStatusDate.Text = DateTime.Now.ToShortDateString
 
 		' Windows authentication takes the user from the operating-system account; any other type
 		' asks for a login. Menus are refreshed afterwards so they follow the signed-in user's
@@ -138,7 +139,7 @@ Partial Public Class MainForm
 	End Sub
 
 
-	Private Sub OnLogoutClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnLogoutClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 		ShowLogin()
 	End Sub
 
@@ -154,13 +155,11 @@ Partial Public Class MainForm
 			' previous user signed in.
 			SolroVia.Library.Security.SolroViaPrincipal.Logout()
 
-			If SaveButton.Text = "Logout" Then
-				MyServices.Frame.GetLoginForm().ShowDialog(Me)
-			End If
+			My.Forms.LoginForm.ShowDialog(Me)
 
 			' Read after the dialog, so it holds the principal from the attempt just made.
 			Dim p As System.Security.Principal.IPrincipal = Csla.ApplicationContext.User
-			If MyServices.Frame.GetLoginForm().DialogResult = Windows.Forms.DialogResult.OK Then
+			If My.Forms.LoginForm.DialogResult = Windows.Forms.DialogResult.OK Then
 				If p.Identity.IsAuthenticated Then
 					TitleLabel.Text = "User:  " & p.Identity.Name
 					SaveButton.Text = "Logout"
@@ -185,7 +184,7 @@ Partial Public Class MainForm
 		' update its frame title.
 		UpdateMenuState()
 
-		For Each ctl As Control In pnlLayoutHolderParent.Controls
+		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is BaseUserControl Then
 				DirectCast(ctl, BaseUserControl).AddFrameTitle(Me, EventArgs.Empty)
 			End If
@@ -198,14 +197,14 @@ Partial Public Class MainForm
 	''' </summary>
 	Private Sub UpdateMenuState()
 
-		GetMenuItem13.Enabled = SolroVia.Library.Student.CanAddObject
-		GetMenuItem14.Enabled = SolroVia.Library.Student.CanGetObject()
+		NewStudentToolStripMenuItem.Enabled = SolroVia.Library.Student.CanAddObject
+		EditStudentToolStripMenuItem.Enabled = SolroVia.Library.Student.CanGetObject()
 		If SolroVia.Library.Student.CanEditObject Then
-			GetMenuItem14.Text = "Edit Student"
+			EditStudentToolStripMenuItem.Text = "Edit Student"
 		Else
-			GetMenuItem14.Text = "Find Student"
+			EditStudentToolStripMenuItem.Text = "Find Student"
 		End If
-		GetMenuItem15.Enabled = SolroVia.Library.Student.CanDeleteObject()
+		DeleteStudentToolStripMenuItem.Enabled = SolroVia.Library.Student.CanDeleteObject()
 
 	End Sub
 
@@ -219,8 +218,9 @@ Partial Public Class MainForm
 	''' </summary>
 	Private Sub AddChildForm(ByVal frm As BaseUserControl)
 		frm.HookUpFrameEventhandlers(New EventHandler(AddressOf OnDocumentClosed))
-		frm.BackColor = Me.ClientPanel.BackColor
-		Me.pnlLayoutHolderParent.Controls.Add(frm)
+		frm.BackColor = Me.ContentPanel.BackColor
+		Me.ContentPanel.Controls.Add(frm)
+		WindowMenuItem.Enabled = True
 		ActivateChildForm(frm)
 	End Sub
 
@@ -236,10 +236,10 @@ Partial Public Class MainForm
 		Me.Text = "DS Commander - " & frmLayout.ToString()
 	End Sub
 
-	Private Sub OnResizeChildren(ByVal sender As Object, ByVal e As System.EventArgs)
-		For Each ctl As Control In pnlLayoutHolderParent.Controls
+	Private Sub OnResizeChildren(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentPanel.Resize
+		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is BaseUserControl Then
-				ctl.Size = pnlLayoutHolderParent.ClientSize
+				ctl.Size = ContentPanel.ClientSize
 			End If
 		Next
 	End Sub
@@ -248,7 +248,7 @@ Partial Public Class MainForm
 	''' The menu is rebuilt from scratch on each call, with one item per open pane in panel order.
 	''' The pane goes in Tag so ActivateDocumentFromMenu can find it.
 	''' </summary>
-	Private Sub RebuildWindowMenu(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub RebuildWindowMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles WindowMenuItem.DropDownOpening
 
 		Dim myCollection As ToolStripItemCollection = WindowMenuItem.DropDownItems
 
@@ -260,7 +260,7 @@ Partial Public Class MainForm
 		myCollection.Clear()
 
 		Dim tsb As ToolStripMenuItem
-		For Each ctl As Control In pnlLayoutHolderParent.Controls
+		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is BaseUserControl Then
 				tsb = New ToolStripMenuItem()
 				tsb.Text = DirectCast(ctl, BaseUserControl).ToString
@@ -275,13 +275,13 @@ Partial Public Class MainForm
 
 #Region " Student"
 
-	Private Sub OnNewStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnNewStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewStudentToolStripMenuItem.Click
 		Using oWaitForm As New WaitCursorScope("Creating New Student...")
 			AddChildForm(New StudentEditForm(Library.Student.NewStudent))
 		End Using
 	End Sub
 
-	Private Sub OnOpenStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnOpenStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewMenuItem.Click
 		Dim selStudent As StudentSearch = New StudentSearch
 		selStudent.Text = "Edit Student"
 		If selStudent.ShowDialog() = DialogResult.OK Then
@@ -289,7 +289,7 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnOpenStudentMenuClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnOpenStudentMenuClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditStudentToolStripMenuItem.Click
 		Dim selStudent As StudentSearch = New StudentSearch
 		selStudent.Text = "Edit Student"
 		If selStudent.ShowDialog() = DialogResult.OK Then
@@ -297,7 +297,7 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnDeleteStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnDeleteStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteStudentToolStripMenuItem.Click
 		Dim selStudent As StudentSelect = New StudentSelect
 		selStudent.Text = "Delete Student"
 		If selStudent.ShowDialog() = DialogResult.OK Then
@@ -328,8 +328,8 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnShowReportWindow(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		MyServices.Frame.ReportViewer.Show()
+	Private Sub OnShowReportWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportViewerToolStripMenuItem.Click
+		My.Forms.AppointmentsReportSelect.Show()
 	End Sub
 
 	''' <summary>
@@ -338,10 +338,10 @@ Partial Public Class MainForm
 	''' </summary>
 	Public Sub ShowEditStudent(ByVal StudentID As Integer)
 		Dim StudentLayout As StudentEditForm
-		For Each ctl As Control In pnlLayoutHolderParent.Controls
+		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is StudentEditForm Then
 				StudentLayout = DirectCast(ctl, StudentEditForm)
-				If StudentLayout.GetStudent.StudentID.Equals(StudentID) Then
+				If StudentLayout.Student.StudentID.Equals(StudentID) Then
 					ActivateChildForm(StudentLayout)
 					Exit Sub
 				End If
@@ -363,13 +363,13 @@ Partial Public Class MainForm
 
 #Region " Employee"
 
-	Private Sub OnNewEmployeeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnNewEmployeeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeNewToolStripMenuItem.Click
 		Using oWaitForm As New WaitCursorScope("Creating New Employee...")
 			AddChildForm(New EmployeeEdit(Library.Employee.NewEmployee))
 		End Using
 	End Sub
 
-	Private Sub OnEditEmployeeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnEditEmployeeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeEditToolStripMenuItem.Click
 		Dim selEmployee As EmployeeSelect = New EmployeeSelect
 		selEmployee.Text = "Edit Employee"
 		If selEmployee.ShowDialog() = DialogResult.OK Then
@@ -377,7 +377,7 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnDeleteEmployeeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnDeleteEmployeeClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteEmployeeToolStripMenuItem.Click
 		Dim selEmployee As EmployeeSelect = New EmployeeSelect
 		selEmployee.Text = "Delete Employee"
 		If selEmployee.ShowDialog() = DialogResult.OK Then
@@ -403,7 +403,7 @@ Partial Public Class MainForm
 	''' </summary>
 	Public Sub ShowEditEmployee(ByVal EmployeeID As Integer)
 		Dim EmployeeLayout As EmployeeEdit
-		For Each ctl As Control In pnlLayoutHolderParent.Controls
+		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is EmployeeEdit Then
 				EmployeeLayout = DirectCast(ctl, EmployeeEdit)
 				If EmployeeLayout.GetEmployee.EmployeeID.Equals(EmployeeID) Then
@@ -428,7 +428,7 @@ Partial Public Class MainForm
 
 #Region " Course"
 
-	Private Sub OnEditCourseClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnEditCourseClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CoursesMenuItem.Click
 		Dim selCourse As CourseSelect = New CourseSelect
 		selCourse.Text = "Edit Course"
 		If selCourse.ShowDialog() = DialogResult.OK Then
@@ -448,7 +448,7 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnEditCourseMenuClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnEditCourseMenuClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditCourseToolStripMenuItem.Click
 		Dim selCourse As CourseSelect = New CourseSelect
 		selCourse.Text = "Edit Course"
 		If selCourse.ShowDialog() = DialogResult.OK Then
@@ -456,7 +456,7 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnDeleteCourseClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnDeleteCourseClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteCourseToolStripMenuItem.Click
 		Dim selCourse As CourseSelect = New CourseSelect
 		selCourse.Text = "Delete Course"
 		If selCourse.ShowDialog() = DialogResult.OK Then
@@ -481,10 +481,10 @@ Partial Public Class MainForm
 	''' </summary>
 	Public Sub ShowEditCourse(ByVal CourseID As Integer)
 		Dim CourseLayout As CourseEditForm
-		For Each ctl As Control In pnlLayoutHolderParent.Controls
+		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is CourseEditForm Then
 				CourseLayout = DirectCast(ctl, CourseEditForm)
-				If CourseLayout.GetCourse.CourseID.Equals(CourseID) Then
+				If CourseLayout.DataObject.CourseID.Equals(CourseID) Then
 					ActivateChildForm(CourseLayout)
 					Exit Sub
 				End If
@@ -502,7 +502,7 @@ Partial Public Class MainForm
 		End Using
 	End Sub
 
-	Private Sub OnNewCourseMenuClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnNewCourseMenuClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectStudentToolStripMenuItem3.Click
 		Dim selStudent As StudentSelect = New StudentSelect
 		selStudent.Text = "Student For New Course"
 		If selStudent.ShowDialog() = DialogResult.OK Then
@@ -531,7 +531,7 @@ Partial Public Class MainForm
 
 #Region " VoidCertificate"
 
-	Private Sub OnNewVoidCertificateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnNewVoidCertificateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewVoidCertificateToolStripMenuItem.Click
 		Using oWaitForm As New WaitCursorScope("Creating New VoidCertificate...")
 			AddChildForm(New VoidCertificateForm(Library.VoidCertificate.NewVoidCertificate))
 		End Using
@@ -541,7 +541,7 @@ Partial Public Class MainForm
 
 	End Sub
 
-	Private Sub OnEditVoidCertificateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnEditVoidCertificateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditVoidCertificateToolStripMenuItem.Click
 		Dim sVC As VoidCertificateSelect = New VoidCertificateSelect
 		' Centred on the main form rather than placed by the default start position.
 		sVC.StartPosition = FormStartPosition.CenterParent
@@ -551,7 +551,7 @@ Partial Public Class MainForm
 		End If
 	End Sub
 
-	Private Sub OnDeleteVoidCertificateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnDeleteVoidCertificateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteVoidCertificateToolStripMenuItem.Click
 		Dim sVC As VoidCertificateSelect = New VoidCertificateSelect
 		sVC.Text = "Delete VoidCertificate"
 		If sVC.ShowDialog() = DialogResult.OK Then

@@ -10,92 +10,92 @@ Partial Class MainForm
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
         Me.StatusBar = New System.Windows.Forms.StatusStrip
         Me.StatusLabel = New System.Windows.Forms.ToolStripStatusLabel
-        Me.StatusLabel40 = New System.Windows.Forms.ToolStripStatusLabel
-        Me.StatusLabel41 = New System.Windows.Forms.ToolStripStatusLabel
-        Me.StatusLabel42 = New System.Windows.Forms.ToolStripStatusLabel
+        Me.ToolStripSeparator = New System.Windows.Forms.ToolStripStatusLabel
+        Me.ToolStripStatusDate = New System.Windows.Forms.ToolStripStatusLabel
+        Me.ToolStripStatusTime = New System.Windows.Forms.ToolStripStatusLabel
         Me.HelpToolTip = New System.Windows.Forms.ToolTip(Me._components)
         Me.RefreshTimer = New System.Windows.Forms.Timer(Me._components)
         Me.IconList = New System.Windows.Forms.ImageList(Me._components)
         Me.MainMenu = New System.Windows.Forms.MenuStrip
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem39 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CompanyInformationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem09 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem10 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem13 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem14 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem15 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem11 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem16 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem34 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem17 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem18 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem12 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem19 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem20 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem21 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem22 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem23 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem24 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem25 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem26 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem27 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem35 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem36 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem28 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem29 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem30 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem31 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem32 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem33 = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StudentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewStudentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditStudentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteStudentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CourseToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewCourseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SelectStudentToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditCourseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteCourseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EmployeeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EmployeeNewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EmployeeEditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteEmployeeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrafficSchoolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewTrafficSchoolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditTrafficSchoolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteTrafficSchoolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DmvAppointmentToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewDMVAppointmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SelectStudentToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewStudentToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditDMVAppointmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteDMVAppointmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoidCertificateToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewVoidCertificateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditVoidCertificateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteVoidCertificateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UndoMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RedoMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LanguageMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem03 = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoidCertificatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem40 = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrafficSchoolSecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FindMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem37 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem38 = New System.Windows.Forms.ToolStripMenuItem
+        Me.WordReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReportViewerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ArrangeMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CascadeMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MinimizeMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CloseMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem47 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem41 = New System.Windows.Forms.ToolStripMenuItem
+        Me.AllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DmvAppointmentsMenuItemTwo = New System.Windows.Forms.ToolStripMenuItem
         Me.StatusBarMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExtraMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem02 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem04 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem06 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem05 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem51 = New System.Windows.Forms.ToolStripMenuItem
+        Me.PerDateToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoidCertificatesToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoidByDateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PaymentsReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PaymentsPerDateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AppointmentsReportMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PerDayMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PerWeekMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem42 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomInMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomOutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem49 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem07 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem08 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem43 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem45 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem44 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem46 = New System.Windows.Forms.ToolStripMenuItem
+        Me.RestoreDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UsersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditUsersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CourseTypesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditCourseTypesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CertificateTypesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditCertificateTypesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LessonTypesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditLessonTypesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WindowMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem48 = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem50 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CheckForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RegisterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip
         Me.ToolsDropDown = New System.Windows.Forms.ToolStripDropDownButton
@@ -103,11 +103,11 @@ Partial Class MainForm
         Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolButton05 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripDropDownButton2 = New System.Windows.Forms.ToolStripButton
         Me.EditSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.ViewDropDown = New System.Windows.Forms.ToolStripDropDownButton
         Me.NewMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem53 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CoursesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RecentSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.HeaderLabel = New System.Windows.Forms.ToolStripLabel
         Me.ToolbarSeparator = New System.Windows.Forms.ToolStripSeparator
@@ -123,7 +123,7 @@ Partial Class MainForm
         '
         'StatusBar
         '
-        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusLabel, Me.StatusLabel40, Me.StatusLabel41, Me.StatusLabel42})
+        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusLabel, Me.ToolStripSeparator, Me.ToolStripStatusDate, Me.ToolStripStatusTime})
         Me.StatusBar.Location = New System.Drawing.Point(0, 605)
         Me.StatusBar.Name = "_statusBar"
         Me.StatusBar.Size = New System.Drawing.Size(862, 22)
@@ -135,25 +135,25 @@ Partial Class MainForm
         Me.StatusLabel.Name = "_statusTextLabel"
         Me.StatusLabel.Size = New System.Drawing.Size(0, 17)
         '
-        'StatusLabel40
+        'ToolStripSeparator
         '
-        Me.StatusLabel40.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.None
-        Me.StatusLabel40.Name = "_lastSyncStatusLabel"
-        Me.StatusLabel40.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.StatusLabel40.Size = New System.Drawing.Size(847, 17)
-        Me.StatusLabel40.Spring = True
-        Me.StatusLabel40.Text = "Ready!"
-        Me.StatusLabel40.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.ToolStripSeparator.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.None
+        Me.ToolStripSeparator.Name = "_lastSyncStatusLabel"
+        Me.ToolStripSeparator.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ToolStripSeparator.Size = New System.Drawing.Size(847, 17)
+        Me.ToolStripSeparator.Spring = True
+        Me.ToolStripSeparator.Text = "Ready!"
+        Me.ToolStripSeparator.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        'StatusLabel41
+        'ToolStripStatusDate
         '
-        Me.StatusLabel41.Name = "_canSyncLabel"
-        Me.StatusLabel41.Size = New System.Drawing.Size(0, 17)
+        Me.ToolStripStatusDate.Name = "_canSyncLabel"
+        Me.ToolStripStatusDate.Size = New System.Drawing.Size(0, 17)
         '
-        'StatusLabel42
+        'ToolStripStatusTime
         '
-        Me.StatusLabel42.Name = "_readerModeLabel"
-        Me.StatusLabel42.Size = New System.Drawing.Size(0, 17)
+        Me.ToolStripStatusTime.Name = "_readerModeLabel"
+        Me.ToolStripStatusTime.Size = New System.Drawing.Size(0, 17)
         '
         'IconList
         '
@@ -202,7 +202,7 @@ Partial Class MainForm
         '
         'MainMenu
         '
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.MenuItem09, Me.EditMenuItem, Me.ViewMenuItem, Me.MenuItem42, Me.WindowMenuItem, Me.CutMenuItem})
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.EditToolStripMenuItem, Me.EditMenuItem, Me.ViewMenuItem, Me.ToolsMenu, Me.WindowMenuItem, Me.CutMenuItem})
         Me.MainMenu.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu.Name = "_menuStrip"
         Me.MainMenu.Size = New System.Drawing.Size(862, 24)
@@ -211,7 +211,7 @@ Partial Class MainForm
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.MenuItem39, Me.SaveMenuItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.CompanyInformationToolStripMenuItem, Me.SaveMenuItem})
         Me.FileMenuItem.Name = "FileMenu"
         Me.FileMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileMenuItem.Text = "&File"
@@ -223,12 +223,12 @@ Partial Class MainForm
         Me.OpenMenuItem.Size = New System.Drawing.Size(192, 22)
         Me.OpenMenuItem.Text = "&New MDI Window"
         '
-        'MenuItem39
+        'CompanyInformationToolStripMenuItem
         '
-        Me.MenuItem39.Image = ImageResources.GetBitmap056()
-        Me.MenuItem39.Name = "OpenMDIWindowMenuItem"
-        Me.MenuItem39.Size = New System.Drawing.Size(192, 22)
-        Me.MenuItem39.Text = "&Open MDI Window"
+        Me.CompanyInformationToolStripMenuItem.Image = ImageResources.GetBitmap056()
+        Me.CompanyInformationToolStripMenuItem.Name = "OpenMDIWindowMenuItem"
+        Me.CompanyInformationToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.CompanyInformationToolStripMenuItem.Text = "&Open MDI Window"
         '
         'SaveMenuItem
         '
@@ -237,214 +237,214 @@ Partial Class MainForm
         Me.SaveMenuItem.Size = New System.Drawing.Size(192, 22)
         Me.SaveMenuItem.Text = "Close &MDI Window"
         '
-        'MenuItem09
+        'EditToolStripMenuItem
         '
-        Me.MenuItem09.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem10, Me.MenuItem11, Me.MenuItem12, Me.MenuItem22, Me.MenuItem26, Me.MenuItem30})
-        Me.MenuItem09.Name = "PayrollMenuItem"
-        Me.MenuItem09.Size = New System.Drawing.Size(39, 20)
-        Me.MenuItem09.Text = "&Forms"
+        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StudentToolStripMenuItem, Me.CourseToolStripMenuItem1, Me.EmployeeToolStripMenuItem, Me.TrafficSchoolToolStripMenuItem, Me.DmvAppointmentToolStripMenuItem3, Me.VoidCertificateToolStripMenuItem3})
+        Me.EditToolStripMenuItem.Name = "PayrollMenuItem"
+        Me.EditToolStripMenuItem.Size = New System.Drawing.Size(39, 20)
+        Me.EditToolStripMenuItem.Text = "&Forms"
         '
-        'MenuItem10
+        'StudentToolStripMenuItem
         '
-        Me.MenuItem10.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem13, Me.MenuItem14, Me.MenuItem15})
-        Me.MenuItem10.Image = ImageResources.GetBitmap088()
-        Me.MenuItem10.Name = "_AttendanceToolStripMenuItem"
-        Me.MenuItem10.Size = New System.Drawing.Size(173, 22)
-        Me.MenuItem10.Text = "Atten&dance"
+        Me.StudentToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewStudentToolStripMenuItem, Me.EditStudentToolStripMenuItem, Me.DeleteStudentToolStripMenuItem})
+        Me.StudentToolStripMenuItem.Image = ImageResources.GetBitmap088()
+        Me.StudentToolStripMenuItem.Name = "_AttendanceToolStripMenuItem"
+        Me.StudentToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.StudentToolStripMenuItem.Text = "Atten&dance"
         '
-        'MenuItem13
+        'NewStudentToolStripMenuItem
         '
-        Me.MenuItem13.Image = ImageResources.GetBitmap089()
-        Me.MenuItem13.Name = "_LeaveToolStripMenuItem"
-        Me.MenuItem13.Size = New System.Drawing.Size(151, 22)
-        Me.MenuItem13.Text = "L&eave"
+        Me.NewStudentToolStripMenuItem.Image = ImageResources.GetBitmap089()
+        Me.NewStudentToolStripMenuItem.Name = "_LeaveToolStripMenuItem"
+        Me.NewStudentToolStripMenuItem.Size = New System.Drawing.Size(151, 22)
+        Me.NewStudentToolStripMenuItem.Text = "L&eave"
         '
-        'MenuItem14
+        'EditStudentToolStripMenuItem
         '
-        Me.MenuItem14.Image = ImageResources.GetBitmap091()
-        Me.MenuItem14.Name = "_PayrollRegisterToolStripMenuItem1"
-        Me.MenuItem14.Size = New System.Drawing.Size(151, 22)
-        Me.MenuItem14.Text = "Payroll Regi&ster"
+        Me.EditStudentToolStripMenuItem.Image = ImageResources.GetBitmap091()
+        Me.EditStudentToolStripMenuItem.Name = "_PayrollRegisterToolStripMenuItem1"
+        Me.EditStudentToolStripMenuItem.Size = New System.Drawing.Size(151, 22)
+        Me.EditStudentToolStripMenuItem.Text = "Payroll Regi&ster"
         '
-        'MenuItem15
+        'DeleteStudentToolStripMenuItem
         '
-        Me.MenuItem15.Image = ImageResources.GetBitmap090()
-        Me.MenuItem15.Name = "_SalaryInfotoolStripMenuItem3"
-        Me.MenuItem15.Size = New System.Drawing.Size(151, 22)
-        Me.MenuItem15.Text = "Payroll Table"
+        Me.DeleteStudentToolStripMenuItem.Image = ImageResources.GetBitmap090()
+        Me.DeleteStudentToolStripMenuItem.Name = "_SalaryInfotoolStripMenuItem3"
+        Me.DeleteStudentToolStripMenuItem.Size = New System.Drawing.Size(151, 22)
+        Me.DeleteStudentToolStripMenuItem.Text = "Payroll Table"
         '
-        'MenuItem11
+        'CourseToolStripMenuItem1
         '
-        Me.MenuItem11.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem16, Me.MenuItem17, Me.MenuItem18})
-        Me.MenuItem11.Image = ImageResources.GetBitmap009()
-        Me.MenuItem11.Name = "_DTRToolStripMenuItem"
-        Me.MenuItem11.Size = New System.Drawing.Size(173, 22)
-        Me.MenuItem11.Text = "Gove&rnment Records"
+        Me.CourseToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewCourseToolStripMenuItem, Me.EditCourseToolStripMenuItem, Me.DeleteCourseToolStripMenuItem})
+        Me.CourseToolStripMenuItem1.Image = ImageResources.GetBitmap009()
+        Me.CourseToolStripMenuItem1.Name = "_DTRToolStripMenuItem"
+        Me.CourseToolStripMenuItem1.Size = New System.Drawing.Size(173, 22)
+        Me.CourseToolStripMenuItem1.Text = "Gove&rnment Records"
         '
-        'MenuItem16
+        'NewCourseToolStripMenuItem
         '
-        Me.MenuItem16.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem34})
-        Me.MenuItem16.Image = ImageResources.GetBitmap010()
-        Me.MenuItem16.Name = "_SSSToolStripMenuItem"
-        Me.MenuItem16.Size = New System.Drawing.Size(147, 22)
-        Me.MenuItem16.Text = "SS&S"
+        Me.NewCourseToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectStudentToolStripMenuItem3})
+        Me.NewCourseToolStripMenuItem.Image = ImageResources.GetBitmap010()
+        Me.NewCourseToolStripMenuItem.Name = "_SSSToolStripMenuItem"
+        Me.NewCourseToolStripMenuItem.Size = New System.Drawing.Size(147, 22)
+        Me.NewCourseToolStripMenuItem.Text = "SS&S"
         '
-        'MenuItem34
+        'SelectStudentToolStripMenuItem3
         '
-        Me.MenuItem34.Image = ImageResources.GetBitmap062()
-        Me.MenuItem34.Name = ResourceStrings.GetString(-1516740126)
-        Me.MenuItem34.Size = New System.Drawing.Size(149, 22)
-        Me.MenuItem34.Text = ResourceStrings.GetString(-1516740156)
+        Me.SelectStudentToolStripMenuItem3.Image = ImageResources.GetBitmap062()
+        Me.SelectStudentToolStripMenuItem3.Name = ResourceStrings.GetString(-1516740126)
+        Me.SelectStudentToolStripMenuItem3.Size = New System.Drawing.Size(149, 22)
+        Me.SelectStudentToolStripMenuItem3.Text = ResourceStrings.GetString(-1516740156)
         '
-        'MenuItem17
+        'EditCourseToolStripMenuItem
         '
-        Me.MenuItem17.Image = ImageResources.GetBitmap012()
-        Me.MenuItem17.Name = "_HDMFToolStripMenuItem"
-        Me.MenuItem17.Size = New System.Drawing.Size(147, 22)
-        Me.MenuItem17.Text = "Pag-I&big"
+        Me.EditCourseToolStripMenuItem.Image = ImageResources.GetBitmap012()
+        Me.EditCourseToolStripMenuItem.Name = "_HDMFToolStripMenuItem"
+        Me.EditCourseToolStripMenuItem.Size = New System.Drawing.Size(147, 22)
+        Me.EditCourseToolStripMenuItem.Text = "Pag-I&big"
         '
-        'MenuItem18
+        'DeleteCourseToolStripMenuItem
         '
-        Me.MenuItem18.Image = ImageResources.GetBitmap011()
-        Me.MenuItem18.Name = "_PhilhealthToolStripMenuItem1"
-        Me.MenuItem18.Size = New System.Drawing.Size(147, 22)
-        Me.MenuItem18.Text = "&PhilHealth"
+        Me.DeleteCourseToolStripMenuItem.Image = ImageResources.GetBitmap011()
+        Me.DeleteCourseToolStripMenuItem.Name = "_PhilhealthToolStripMenuItem1"
+        Me.DeleteCourseToolStripMenuItem.Size = New System.Drawing.Size(147, 22)
+        Me.DeleteCourseToolStripMenuItem.Text = "&PhilHealth"
         '
-        'MenuItem12
+        'EmployeeToolStripMenuItem
         '
-        Me.MenuItem12.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem19, Me.MenuItem20, Me.MenuItem21})
-        Me.MenuItem12.Image = ImageResources.GetBitmap099()
-        Me.MenuItem12.Name = "_DocumentsMenuItem"
-        Me.MenuItem12.Size = New System.Drawing.Size(173, 22)
-        Me.MenuItem12.Text = "&Documents"
+        Me.EmployeeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EmployeeNewToolStripMenuItem, Me.EmployeeEditToolStripMenuItem, Me.DeleteEmployeeToolStripMenuItem})
+        Me.EmployeeToolStripMenuItem.Image = ImageResources.GetBitmap099()
+        Me.EmployeeToolStripMenuItem.Name = "_DocumentsMenuItem"
+        Me.EmployeeToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.EmployeeToolStripMenuItem.Text = "&Documents"
         '
-        'MenuItem19
+        'EmployeeNewToolStripMenuItem
         '
-        Me.MenuItem19.Image = ImageResources.GetBitmap039()
-        Me.MenuItem19.Name = ResourceStrings.GetString(-1516736875)
-        Me.MenuItem19.Size = New System.Drawing.Size(162, 22)
-        Me.MenuItem19.Text = ResourceStrings.GetString(-1516736776)
+        Me.EmployeeNewToolStripMenuItem.Image = ImageResources.GetBitmap039()
+        Me.EmployeeNewToolStripMenuItem.Name = ResourceStrings.GetString(-1516736875)
+        Me.EmployeeNewToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.EmployeeNewToolStripMenuItem.Text = ResourceStrings.GetString(-1516736776)
         '
-        'MenuItem20
+        'EmployeeEditToolStripMenuItem
         '
-        Me.MenuItem20.Image = ImageResources.GetBitmap041()
-        Me.MenuItem20.Name = ResourceStrings.GetString(-1516736785)
-        Me.MenuItem20.Size = New System.Drawing.Size(162, 22)
-        Me.MenuItem20.Text = ResourceStrings.GetString(-1516736717)
+        Me.EmployeeEditToolStripMenuItem.Image = ImageResources.GetBitmap041()
+        Me.EmployeeEditToolStripMenuItem.Name = ResourceStrings.GetString(-1516736785)
+        Me.EmployeeEditToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.EmployeeEditToolStripMenuItem.Text = ResourceStrings.GetString(-1516736717)
         '
-        'MenuItem21
+        'DeleteEmployeeToolStripMenuItem
         '
-        Me.MenuItem21.Image = ImageResources.GetBitmap040()
-        Me.MenuItem21.Name = ResourceStrings.GetString(-1516736729)
-        Me.MenuItem21.Size = New System.Drawing.Size(162, 22)
-        Me.MenuItem21.Text = ResourceStrings.GetString(-1516736759)
+        Me.DeleteEmployeeToolStripMenuItem.Image = ImageResources.GetBitmap040()
+        Me.DeleteEmployeeToolStripMenuItem.Name = ResourceStrings.GetString(-1516736729)
+        Me.DeleteEmployeeToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.DeleteEmployeeToolStripMenuItem.Text = ResourceStrings.GetString(-1516736759)
         '
-        'MenuItem22
+        'TrafficSchoolToolStripMenuItem
         '
-        Me.MenuItem22.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem23, Me.MenuItem24, Me.MenuItem25})
-        Me.MenuItem22.Image = ImageResources.GetBitmap002()
-        Me.MenuItem22.Name = "_InvoiceToolStripMenuItem3"
-        Me.MenuItem22.Size = New System.Drawing.Size(173, 22)
-        Me.MenuItem22.Text = "&Actions"
+        Me.TrafficSchoolToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewTrafficSchoolToolStripMenuItem, Me.EditTrafficSchoolToolStripMenuItem, Me.DeleteTrafficSchoolToolStripMenuItem})
+        Me.TrafficSchoolToolStripMenuItem.Image = ImageResources.GetBitmap002()
+        Me.TrafficSchoolToolStripMenuItem.Name = "_InvoiceToolStripMenuItem3"
+        Me.TrafficSchoolToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.TrafficSchoolToolStripMenuItem.Text = "&Actions"
         '
-        'MenuItem23
+        'NewTrafficSchoolToolStripMenuItem
         '
-        Me.MenuItem23.Image = ImageResources.GetBitmap084()
-        Me.MenuItem23.Name = ResourceStrings.GetString(-1516736578)
-        Me.MenuItem23.Size = New System.Drawing.Size(183, 22)
-        Me.MenuItem23.Text = ResourceStrings.GetString(-1516736634)
+        Me.NewTrafficSchoolToolStripMenuItem.Image = ImageResources.GetBitmap084()
+        Me.NewTrafficSchoolToolStripMenuItem.Name = ResourceStrings.GetString(-1516736578)
+        Me.NewTrafficSchoolToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.NewTrafficSchoolToolStripMenuItem.Text = ResourceStrings.GetString(-1516736634)
         '
-        'MenuItem24
+        'EditTrafficSchoolToolStripMenuItem
         '
-        Me.MenuItem24.Image = ImageResources.GetBitmap086()
-        Me.MenuItem24.Name = ResourceStrings.GetString(-1516736513)
-        Me.MenuItem24.Size = New System.Drawing.Size(183, 22)
-        Me.MenuItem24.Text = ResourceStrings.GetString(-1516736572)
+        Me.EditTrafficSchoolToolStripMenuItem.Image = ImageResources.GetBitmap086()
+        Me.EditTrafficSchoolToolStripMenuItem.Name = ResourceStrings.GetString(-1516736513)
+        Me.EditTrafficSchoolToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.EditTrafficSchoolToolStripMenuItem.Text = ResourceStrings.GetString(-1516736572)
         '
-        'MenuItem25
+        'DeleteTrafficSchoolToolStripMenuItem
         '
-        Me.MenuItem25.Image = ImageResources.GetBitmap085()
-        Me.MenuItem25.Name = ResourceStrings.GetString(-1516737502)
-        Me.MenuItem25.Size = New System.Drawing.Size(183, 22)
-        Me.MenuItem25.Text = ResourceStrings.GetString(-1516737527)
+        Me.DeleteTrafficSchoolToolStripMenuItem.Image = ImageResources.GetBitmap085()
+        Me.DeleteTrafficSchoolToolStripMenuItem.Name = ResourceStrings.GetString(-1516737502)
+        Me.DeleteTrafficSchoolToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.DeleteTrafficSchoolToolStripMenuItem.Text = ResourceStrings.GetString(-1516737527)
         '
-        'MenuItem26
+        'DmvAppointmentToolStripMenuItem3
         '
-        Me.MenuItem26.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem27, Me.MenuItem28, Me.MenuItem29})
-        Me.MenuItem26.Image = ImageResources.GetBitmap035()
-        Me.MenuItem26.Name = "_UtilitiesToolStripMenuItem5"
-        Me.MenuItem26.Size = New System.Drawing.Size(173, 22)
-        Me.MenuItem26.Text = "&Utilities"
+        Me.DmvAppointmentToolStripMenuItem3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewDMVAppointmentToolStripMenuItem, Me.EditDMVAppointmentToolStripMenuItem, Me.DeleteDMVAppointmentToolStripMenuItem})
+        Me.DmvAppointmentToolStripMenuItem3.Image = ImageResources.GetBitmap035()
+        Me.DmvAppointmentToolStripMenuItem3.Name = "_UtilitiesToolStripMenuItem5"
+        Me.DmvAppointmentToolStripMenuItem3.Size = New System.Drawing.Size(173, 22)
+        Me.DmvAppointmentToolStripMenuItem3.Text = "&Utilities"
         '
-        'MenuItem27
+        'NewDMVAppointmentToolStripMenuItem
         '
-        Me.MenuItem27.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem35, Me.MenuItem36})
-        Me.MenuItem27.Image = ImageResources.GetBitmap036()
-        Me.MenuItem27.Name = ResourceStrings.GetString(-1516737369)
-        Me.MenuItem27.Size = New System.Drawing.Size(210, 22)
-        Me.MenuItem27.Text = ResourceStrings.GetString(-1516737396)
+        Me.NewDMVAppointmentToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectStudentToolStripMenuItem4, Me.NewStudentToolStripMenuItem3})
+        Me.NewDMVAppointmentToolStripMenuItem.Image = ImageResources.GetBitmap036()
+        Me.NewDMVAppointmentToolStripMenuItem.Name = ResourceStrings.GetString(-1516737369)
+        Me.NewDMVAppointmentToolStripMenuItem.Size = New System.Drawing.Size(210, 22)
+        Me.NewDMVAppointmentToolStripMenuItem.Text = ResourceStrings.GetString(-1516737396)
         '
-        'MenuItem35
+        'SelectStudentToolStripMenuItem4
         '
-        Me.MenuItem35.Image = ImageResources.GetBitmap062()
-        Me.MenuItem35.Name = ResourceStrings.GetString(-1516737302)
-        Me.MenuItem35.Size = New System.Drawing.Size(149, 22)
-        Me.MenuItem35.Text = ResourceStrings.GetString(-1516740156)
+        Me.SelectStudentToolStripMenuItem4.Image = ImageResources.GetBitmap062()
+        Me.SelectStudentToolStripMenuItem4.Name = ResourceStrings.GetString(-1516737302)
+        Me.SelectStudentToolStripMenuItem4.Size = New System.Drawing.Size(149, 22)
+        Me.SelectStudentToolStripMenuItem4.Text = ResourceStrings.GetString(-1516740156)
         '
-        'MenuItem36
+        'NewStudentToolStripMenuItem3
         '
-        Me.MenuItem36.Image = ImageResources.GetBitmap089()
-        Me.MenuItem36.Name = ResourceStrings.GetString(-1516737332)
-        Me.MenuItem36.Size = New System.Drawing.Size(149, 22)
-        Me.MenuItem36.Text = "L&eave"
-        Me.MenuItem36.Visible = False
+        Me.NewStudentToolStripMenuItem3.Image = ImageResources.GetBitmap089()
+        Me.NewStudentToolStripMenuItem3.Name = ResourceStrings.GetString(-1516737332)
+        Me.NewStudentToolStripMenuItem3.Size = New System.Drawing.Size(149, 22)
+        Me.NewStudentToolStripMenuItem3.Text = "L&eave"
+        Me.NewStudentToolStripMenuItem3.Visible = False
         '
-        'MenuItem28
+        'EditDMVAppointmentToolStripMenuItem
         '
-        Me.MenuItem28.Image = ImageResources.GetBitmap038()
-        Me.MenuItem28.Name = ResourceStrings.GetString(-1516737261)
-        Me.MenuItem28.Size = New System.Drawing.Size(210, 22)
-        Me.MenuItem28.Text = ResourceStrings.GetString(-1516737159)
+        Me.EditDMVAppointmentToolStripMenuItem.Image = ImageResources.GetBitmap038()
+        Me.EditDMVAppointmentToolStripMenuItem.Name = ResourceStrings.GetString(-1516737261)
+        Me.EditDMVAppointmentToolStripMenuItem.Size = New System.Drawing.Size(210, 22)
+        Me.EditDMVAppointmentToolStripMenuItem.Text = ResourceStrings.GetString(-1516737159)
         '
-        'MenuItem29
+        'DeleteDMVAppointmentToolStripMenuItem
         '
-        Me.MenuItem29.Image = ImageResources.GetBitmap037()
-        Me.MenuItem29.Name = ResourceStrings.GetString(-1516737196)
-        Me.MenuItem29.Size = New System.Drawing.Size(210, 22)
-        Me.MenuItem29.Text = ResourceStrings.GetString(-1516737120)
+        Me.DeleteDMVAppointmentToolStripMenuItem.Image = ImageResources.GetBitmap037()
+        Me.DeleteDMVAppointmentToolStripMenuItem.Name = ResourceStrings.GetString(-1516737196)
+        Me.DeleteDMVAppointmentToolStripMenuItem.Size = New System.Drawing.Size(210, 22)
+        Me.DeleteDMVAppointmentToolStripMenuItem.Text = ResourceStrings.GetString(-1516737120)
         '
-        'MenuItem30
+        'VoidCertificateToolStripMenuItem3
         '
-        Me.MenuItem30.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem31, Me.MenuItem32, Me.MenuItem33})
-        Me.MenuItem30.Image = ImageResources.GetBitmap067()
-        Me.MenuItem30.Name = ResourceStrings.GetString(-1516737123)
-        Me.MenuItem30.Size = New System.Drawing.Size(173, 22)
-        Me.MenuItem30.Text = ResourceStrings.GetString(-1516737051)
+        Me.VoidCertificateToolStripMenuItem3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewVoidCertificateToolStripMenuItem, Me.EditVoidCertificateToolStripMenuItem, Me.DeleteVoidCertificateToolStripMenuItem})
+        Me.VoidCertificateToolStripMenuItem3.Image = ImageResources.GetBitmap067()
+        Me.VoidCertificateToolStripMenuItem3.Name = ResourceStrings.GetString(-1516737123)
+        Me.VoidCertificateToolStripMenuItem3.Size = New System.Drawing.Size(173, 22)
+        Me.VoidCertificateToolStripMenuItem3.Text = ResourceStrings.GetString(-1516737051)
         '
-        'MenuItem31
+        'NewVoidCertificateToolStripMenuItem
         '
-        Me.MenuItem31.Image = ImageResources.GetBitmap068()
-        Me.MenuItem31.Name = ResourceStrings.GetString(-1516737059)
-        Me.MenuItem31.Size = New System.Drawing.Size(191, 22)
-        Me.MenuItem31.Text = ResourceStrings.GetString(-1516738005)
+        Me.NewVoidCertificateToolStripMenuItem.Image = ImageResources.GetBitmap068()
+        Me.NewVoidCertificateToolStripMenuItem.Name = ResourceStrings.GetString(-1516737059)
+        Me.NewVoidCertificateToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
+        Me.NewVoidCertificateToolStripMenuItem.Text = ResourceStrings.GetString(-1516738005)
         '
-        'MenuItem32
+        'EditVoidCertificateToolStripMenuItem
         '
-        Me.MenuItem32.Image = ImageResources.GetBitmap070()
-        Me.MenuItem32.Name = ResourceStrings.GetString(-1516738042)
-        Me.MenuItem32.Size = New System.Drawing.Size(191, 22)
-        Me.MenuItem32.Text = ResourceStrings.GetString(-1516737939)
+        Me.EditVoidCertificateToolStripMenuItem.Image = ImageResources.GetBitmap070()
+        Me.EditVoidCertificateToolStripMenuItem.Name = ResourceStrings.GetString(-1516738042)
+        Me.EditVoidCertificateToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
+        Me.EditVoidCertificateToolStripMenuItem.Text = ResourceStrings.GetString(-1516737939)
         '
-        'MenuItem33
+        'DeleteVoidCertificateToolStripMenuItem
         '
-        Me.MenuItem33.Image = ImageResources.GetBitmap069()
-        Me.MenuItem33.Name = ResourceStrings.GetString(-1516737975)
-        Me.MenuItem33.Size = New System.Drawing.Size(191, 22)
-        Me.MenuItem33.Text = ResourceStrings.GetString(-1516737894)
+        Me.DeleteVoidCertificateToolStripMenuItem.Image = ImageResources.GetBitmap069()
+        Me.DeleteVoidCertificateToolStripMenuItem.Name = ResourceStrings.GetString(-1516737975)
+        Me.DeleteVoidCertificateToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
+        Me.DeleteVoidCertificateToolStripMenuItem.Text = ResourceStrings.GetString(-1516737894)
         '
         'EditMenuItem
         '
-        Me.EditMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem, Me.PrintMenuItem, Me.UndoMenuItem, Me.RedoMenuItem, Me.LanguageMenuItem, Me.MenuItem03})
+        Me.EditMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem, Me.PrintMenuItem, Me.UndoMenuItem, Me.RedoMenuItem, Me.LanguageMenuItem, Me.VoidCertificatesToolStripMenuItem})
         Me.EditMenuItem.Name = "ViewMenu"
         Me.EditMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.EditMenuItem.Text = "&View"
@@ -485,54 +485,54 @@ Partial Class MainForm
         Me.LanguageMenuItem.Size = New System.Drawing.Size(179, 22)
         Me.LanguageMenuItem.Text = ResourceStrings.GetString(-1516737588)
         '
-        'MenuItem03
+        'VoidCertificatesToolStripMenuItem
         '
-        Me.MenuItem03.Image = ImageResources.GetBitmap049()
-        Me.MenuItem03.Name = ResourceStrings.GetString(-1516738524)
-        Me.MenuItem03.Size = New System.Drawing.Size(179, 22)
-        Me.MenuItem03.Text = ResourceStrings.GetString(-1516738548)
-        Me.MenuItem03.Visible = False
+        Me.VoidCertificatesToolStripMenuItem.Image = ImageResources.GetBitmap049()
+        Me.VoidCertificatesToolStripMenuItem.Name = ResourceStrings.GetString(-1516738524)
+        Me.VoidCertificatesToolStripMenuItem.Size = New System.Drawing.Size(179, 22)
+        Me.VoidCertificatesToolStripMenuItem.Text = ResourceStrings.GetString(-1516738548)
+        Me.VoidCertificatesToolStripMenuItem.Visible = False
         '
         'ViewMenuItem
         '
-        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem40, Me.ArrangeMenuItem, Me.MenuItem41, Me.ExtraMenuItem, Me.MenuItem04, Me.MenuItem05, Me.AppointmentsReportMenuItem})
+        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrafficSchoolSecondMenuItem, Me.ArrangeMenuItem, Me.DmvAppointmentsMenuItemTwo, Me.ExtraMenuItem, Me.VoidCertificatesToolStripMenuItem1, Me.PaymentsReportToolStripMenuItem, Me.AppointmentsReportMenuItem})
         Me.ViewMenuItem.Name = "FavoritesMenu"
         Me.ViewMenuItem.Size = New System.Drawing.Size(59, 20)
         Me.ViewMenuItem.Text = "&Library"
         '
-        'MenuItem40
+        'TrafficSchoolSecondMenuItem
         '
-        Me.MenuItem40.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FindMenuItem})
-        Me.MenuItem40.Image = ImageResources.GetBitmap002()
-        Me.MenuItem40.Name = "_TabToolStripMenuItem"
-        Me.MenuItem40.Size = New System.Drawing.Size(205, 22)
-        Me.MenuItem40.Text = "Tabu&lator"
+        Me.TrafficSchoolSecondMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FindMenuItem})
+        Me.TrafficSchoolSecondMenuItem.Image = ImageResources.GetBitmap002()
+        Me.TrafficSchoolSecondMenuItem.Name = "_TabToolStripMenuItem"
+        Me.TrafficSchoolSecondMenuItem.Size = New System.Drawing.Size(205, 22)
+        Me.TrafficSchoolSecondMenuItem.Text = "Tabu&lator"
         '
         'FindMenuItem
         '
-        Me.FindMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem37, Me.MenuItem38})
+        Me.FindMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WordReportToolStripMenuItem, Me.ReportViewerToolStripMenuItem})
         Me.FindMenuItem.Image = ImageResources.GetBitmap053()
         Me.FindMenuItem.Name = "_CustomerToolStripMenuItem1"
         Me.FindMenuItem.Size = New System.Drawing.Size(145, 22)
         Me.FindMenuItem.Text = "&Persons"
         '
-        'MenuItem37
+        'WordReportToolStripMenuItem
         '
-        Me.MenuItem37.Name = "_EmployeeToolStripMenuItem1"
-        Me.MenuItem37.Size = New System.Drawing.Size(141, 22)
-        Me.MenuItem37.Text = "&Employee"
-        Me.MenuItem37.Visible = False
+        Me.WordReportToolStripMenuItem.Name = "_EmployeeToolStripMenuItem1"
+        Me.WordReportToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
+        Me.WordReportToolStripMenuItem.Text = "&Employee"
+        Me.WordReportToolStripMenuItem.Visible = False
         '
-        'MenuItem38
+        'ReportViewerToolStripMenuItem
         '
-        Me.MenuItem38.Image = ImageResources.GetBitmap016()
-        Me.MenuItem38.Name = "_InventoryToolStripMenuItem1"
-        Me.MenuItem38.Size = New System.Drawing.Size(141, 22)
-        Me.MenuItem38.Text = "&Table"
+        Me.ReportViewerToolStripMenuItem.Image = ImageResources.GetBitmap016()
+        Me.ReportViewerToolStripMenuItem.Name = "_InventoryToolStripMenuItem1"
+        Me.ReportViewerToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
+        Me.ReportViewerToolStripMenuItem.Text = "&Table"
         '
         'ArrangeMenuItem
         '
-        Me.ArrangeMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CascadeMenuItem, Me.TileMenuItem, Me.MinimizeMenuItem, Me.CloseMenuItem, Me.MenuItem47})
+        Me.ArrangeMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CascadeMenuItem, Me.TileMenuItem, Me.MinimizeMenuItem, Me.CloseMenuItem, Me.AllToolStripMenuItem})
         Me.ArrangeMenuItem.Image = ImageResources.GetBitmap088()
         Me.ArrangeMenuItem.Name = ResourceStrings.GetString(-1516738193)
         Me.ArrangeMenuItem.Size = New System.Drawing.Size(205, 22)
@@ -566,20 +566,20 @@ Partial Class MainForm
         Me.CloseMenuItem.Size = New System.Drawing.Size(226, 22)
         Me.CloseMenuItem.Text = ResourceStrings.GetString(-1516759512)
         '
-        'MenuItem47
+        'AllToolStripMenuItem
         '
-        Me.MenuItem47.Name = ResourceStrings.GetString(-1516759540)
-        Me.MenuItem47.Size = New System.Drawing.Size(226, 22)
-        Me.MenuItem47.Text = ResourceStrings.GetString(-1516741876)
+        Me.AllToolStripMenuItem.Name = ResourceStrings.GetString(-1516759540)
+        Me.AllToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
+        Me.AllToolStripMenuItem.Text = ResourceStrings.GetString(-1516741876)
         '
-        'MenuItem41
+        'DmvAppointmentsMenuItemTwo
         '
-        Me.MenuItem41.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusBarMenuItem})
-        Me.MenuItem41.Image = ImageResources.GetBitmap021()
-        Me.MenuItem41.Name = "_ThumbToolStripMenuItem"
-        Me.MenuItem41.Size = New System.Drawing.Size(205, 22)
-        Me.MenuItem41.Text = "&Thumbnail"
-        Me.MenuItem41.Visible = False
+        Me.DmvAppointmentsMenuItemTwo.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusBarMenuItem})
+        Me.DmvAppointmentsMenuItemTwo.Image = ImageResources.GetBitmap021()
+        Me.DmvAppointmentsMenuItemTwo.Name = "_ThumbToolStripMenuItem"
+        Me.DmvAppointmentsMenuItemTwo.Size = New System.Drawing.Size(205, 22)
+        Me.DmvAppointmentsMenuItemTwo.Text = "&Thumbnail"
+        Me.DmvAppointmentsMenuItemTwo.Visible = False
         '
         'StatusBarMenuItem
         '
@@ -590,49 +590,49 @@ Partial Class MainForm
         '
         'ExtraMenuItem
         '
-        Me.ExtraMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem02})
+        Me.ExtraMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PerDateToolStripMenuItem1})
         Me.ExtraMenuItem.Image = ImageResources.GetBitmap005()
         Me.ExtraMenuItem.Name = ResourceStrings.GetString(-1516759297)
         Me.ExtraMenuItem.Size = New System.Drawing.Size(205, 22)
         Me.ExtraMenuItem.Text = ResourceStrings.GetString(-1516759330)
         Me.ExtraMenuItem.Visible = False
         '
-        'MenuItem02
+        'PerDateToolStripMenuItem1
         '
-        Me.MenuItem02.Image = ImageResources.GetBitmap016()
-        Me.MenuItem02.Name = ResourceStrings.GetString(-1516759351)
-        Me.MenuItem02.Size = New System.Drawing.Size(118, 22)
-        Me.MenuItem02.Text = "&2D"
+        Me.PerDateToolStripMenuItem1.Image = ImageResources.GetBitmap016()
+        Me.PerDateToolStripMenuItem1.Name = ResourceStrings.GetString(-1516759351)
+        Me.PerDateToolStripMenuItem1.Size = New System.Drawing.Size(118, 22)
+        Me.PerDateToolStripMenuItem1.Text = "&2D"
         '
-        'MenuItem04
+        'VoidCertificatesToolStripMenuItem1
         '
-        Me.MenuItem04.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem06})
-        Me.MenuItem04.Image = ImageResources.GetBitmap049()
-        Me.MenuItem04.Name = ResourceStrings.GetString(-1516759255)
-        Me.MenuItem04.Size = New System.Drawing.Size(205, 22)
-        Me.MenuItem04.Text = ResourceStrings.GetString(-1516759178)
+        Me.VoidCertificatesToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VoidByDateToolStripMenuItem})
+        Me.VoidCertificatesToolStripMenuItem1.Image = ImageResources.GetBitmap049()
+        Me.VoidCertificatesToolStripMenuItem1.Name = ResourceStrings.GetString(-1516759255)
+        Me.VoidCertificatesToolStripMenuItem1.Size = New System.Drawing.Size(205, 22)
+        Me.VoidCertificatesToolStripMenuItem1.Text = ResourceStrings.GetString(-1516759178)
         '
-        'MenuItem06
+        'VoidByDateToolStripMenuItem
         '
-        Me.MenuItem06.Image = ImageResources.GetBitmap016()
-        Me.MenuItem06.Name = ResourceStrings.GetString(-1516759185)
-        Me.MenuItem06.Size = New System.Drawing.Size(114, 22)
-        Me.MenuItem06.Text = "&Table"
+        Me.VoidByDateToolStripMenuItem.Image = ImageResources.GetBitmap016()
+        Me.VoidByDateToolStripMenuItem.Name = ResourceStrings.GetString(-1516759185)
+        Me.VoidByDateToolStripMenuItem.Size = New System.Drawing.Size(114, 22)
+        Me.VoidByDateToolStripMenuItem.Text = "&Table"
         '
-        'MenuItem05
+        'PaymentsReportToolStripMenuItem
         '
-        Me.MenuItem05.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem51})
-        Me.MenuItem05.Image = ImageResources.GetBitmap064()
-        Me.MenuItem05.Name = ResourceStrings.GetString(-1516759219)
-        Me.MenuItem05.Size = New System.Drawing.Size(205, 22)
-        Me.MenuItem05.Text = ResourceStrings.GetString(-1516759145)
+        Me.PaymentsReportToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PaymentsPerDateToolStripMenuItem})
+        Me.PaymentsReportToolStripMenuItem.Image = ImageResources.GetBitmap064()
+        Me.PaymentsReportToolStripMenuItem.Name = ResourceStrings.GetString(-1516759219)
+        Me.PaymentsReportToolStripMenuItem.Size = New System.Drawing.Size(205, 22)
+        Me.PaymentsReportToolStripMenuItem.Text = ResourceStrings.GetString(-1516759145)
         '
-        'MenuItem51
+        'PaymentsPerDateToolStripMenuItem
         '
-        Me.MenuItem51.Image = ImageResources.GetBitmap016()
-        Me.MenuItem51.Name = ResourceStrings.GetString(-1516759154)
-        Me.MenuItem51.Size = New System.Drawing.Size(118, 22)
-        Me.MenuItem51.Text = "&2D"
+        Me.PaymentsPerDateToolStripMenuItem.Image = ImageResources.GetBitmap016()
+        Me.PaymentsPerDateToolStripMenuItem.Name = ResourceStrings.GetString(-1516759154)
+        Me.PaymentsPerDateToolStripMenuItem.Size = New System.Drawing.Size(118, 22)
+        Me.PaymentsPerDateToolStripMenuItem.Text = "&2D"
         '
         'AppointmentsReportMenuItem
         '
@@ -656,16 +656,16 @@ Partial Class MainForm
         Me.PerWeekMenuItem.Size = New System.Drawing.Size(123, 22)
         Me.PerWeekMenuItem.Text = ResourceStrings.GetString(-1516759958)
         '
-        'MenuItem42
+        'ToolsMenu
         '
-        Me.MenuItem42.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomInMenuItem, Me.MenuItem07, Me.MenuItem43, Me.MenuItem44, Me.LessonTypesMenuItem})
-        Me.MenuItem42.Name = ResourceStrings.GetString(-1516759979)
-        Me.MenuItem42.Size = New System.Drawing.Size(48, 20)
-        Me.MenuItem42.Text = ResourceStrings.GetString(-1516759882)
+        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomInMenuItem, Me.UsersToolStripMenuItem, Me.CourseTypesToolStripMenuItem, Me.CertificateTypesToolStripMenuItem, Me.LessonTypesMenuItem})
+        Me.ToolsMenu.Name = ResourceStrings.GetString(-1516759979)
+        Me.ToolsMenu.Size = New System.Drawing.Size(48, 20)
+        Me.ToolsMenu.Text = ResourceStrings.GetString(-1516759882)
         '
         'ZoomInMenuItem
         '
-        Me.ZoomInMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomOutMenuItem, Me.MenuItem49})
+        Me.ZoomInMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomOutMenuItem, Me.RestoreDatabaseMenuItem})
         Me.ZoomInMenuItem.Image = ImageResources.GetBitmap026()
         Me.ZoomInMenuItem.Name = ResourceStrings.GetString(-1516759901)
         Me.ZoomInMenuItem.Size = New System.Drawing.Size(162, 22)
@@ -678,55 +678,55 @@ Partial Class MainForm
         Me.ZoomOutMenuItem.Size = New System.Drawing.Size(164, 22)
         Me.ZoomOutMenuItem.Text = ResourceStrings.GetString(-1516759852)
         '
-        'MenuItem49
+        'RestoreDatabaseMenuItem
         '
-        Me.MenuItem49.Image = ImageResources.GetBitmap028()
-        Me.MenuItem49.Name = ResourceStrings.GetString(-1516759858)
-        Me.MenuItem49.Size = New System.Drawing.Size(164, 22)
-        Me.MenuItem49.Text = ResourceStrings.GetString(-1516759791)
-        Me.MenuItem49.Visible = False
+        Me.RestoreDatabaseMenuItem.Image = ImageResources.GetBitmap028()
+        Me.RestoreDatabaseMenuItem.Name = ResourceStrings.GetString(-1516759858)
+        Me.RestoreDatabaseMenuItem.Size = New System.Drawing.Size(164, 22)
+        Me.RestoreDatabaseMenuItem.Text = ResourceStrings.GetString(-1516759791)
+        Me.RestoreDatabaseMenuItem.Visible = False
         '
-        'MenuItem07
+        'UsersToolStripMenuItem
         '
-        Me.MenuItem07.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem08})
-        Me.MenuItem07.Image = ImageResources.GetBitmap059()
-        Me.MenuItem07.Name = ResourceStrings.GetString(-1516759800)
-        Me.MenuItem07.Size = New System.Drawing.Size(162, 22)
-        Me.MenuItem07.Text = ResourceStrings.GetString(-1516759707)
+        Me.UsersToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditUsersToolStripMenuItem})
+        Me.UsersToolStripMenuItem.Image = ImageResources.GetBitmap059()
+        Me.UsersToolStripMenuItem.Name = ResourceStrings.GetString(-1516759800)
+        Me.UsersToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.UsersToolStripMenuItem.Text = ResourceStrings.GetString(-1516759707)
         '
-        'MenuItem08
+        'EditUsersToolStripMenuItem
         '
-        Me.MenuItem08.Name = ResourceStrings.GetString(-1516759722)
-        Me.MenuItem08.Size = New System.Drawing.Size(125, 22)
-        Me.MenuItem08.Text = ResourceStrings.GetString(-1516759625)
+        Me.EditUsersToolStripMenuItem.Name = ResourceStrings.GetString(-1516759722)
+        Me.EditUsersToolStripMenuItem.Size = New System.Drawing.Size(125, 22)
+        Me.EditUsersToolStripMenuItem.Text = ResourceStrings.GetString(-1516759625)
         '
-        'MenuItem43
+        'CourseTypesToolStripMenuItem
         '
-        Me.MenuItem43.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem45})
-        Me.MenuItem43.Image = ImageResources.GetBitmap009()
-        Me.MenuItem43.Name = ResourceStrings.GetString(-1516759644)
-        Me.MenuItem43.Size = New System.Drawing.Size(162, 22)
-        Me.MenuItem43.Text = ResourceStrings.GetString(-1516759669)
+        Me.CourseTypesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditCourseTypesToolStripMenuItem})
+        Me.CourseTypesToolStripMenuItem.Image = ImageResources.GetBitmap009()
+        Me.CourseTypesToolStripMenuItem.Name = ResourceStrings.GetString(-1516759644)
+        Me.CourseTypesToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.CourseTypesToolStripMenuItem.Text = ResourceStrings.GetString(-1516759669)
         '
-        'MenuItem45
+        'EditCourseTypesToolStripMenuItem
         '
-        Me.MenuItem45.Name = ResourceStrings.GetString(-1516759553)
-        Me.MenuItem45.Size = New System.Drawing.Size(168, 22)
-        Me.MenuItem45.Text = ResourceStrings.GetString(-1516734560)
+        Me.EditCourseTypesToolStripMenuItem.Name = ResourceStrings.GetString(-1516759553)
+        Me.EditCourseTypesToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.EditCourseTypesToolStripMenuItem.Text = ResourceStrings.GetString(-1516734560)
         '
-        'MenuItem44
+        'CertificateTypesToolStripMenuItem
         '
-        Me.MenuItem44.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem46})
-        Me.MenuItem44.Image = ImageResources.GetBitmap067()
-        Me.MenuItem44.Name = ResourceStrings.GetString(-1516759610)
-        Me.MenuItem44.Size = New System.Drawing.Size(162, 22)
-        Me.MenuItem44.Text = ResourceStrings.GetString(-1516760530)
+        Me.CertificateTypesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditCertificateTypesToolStripMenuItem})
+        Me.CertificateTypesToolStripMenuItem.Image = ImageResources.GetBitmap067()
+        Me.CertificateTypesToolStripMenuItem.Name = ResourceStrings.GetString(-1516759610)
+        Me.CertificateTypesToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.CertificateTypesToolStripMenuItem.Text = ResourceStrings.GetString(-1516760530)
         '
-        'MenuItem46
+        'EditCertificateTypesToolStripMenuItem
         '
-        Me.MenuItem46.Name = ResourceStrings.GetString(-1516760569)
-        Me.MenuItem46.Size = New System.Drawing.Size(185, 22)
-        Me.MenuItem46.Text = ResourceStrings.GetString(-1516742485)
+        Me.EditCertificateTypesToolStripMenuItem.Name = ResourceStrings.GetString(-1516760569)
+        Me.EditCertificateTypesToolStripMenuItem.Size = New System.Drawing.Size(185, 22)
+        Me.EditCertificateTypesToolStripMenuItem.Text = ResourceStrings.GetString(-1516742485)
         '
         'LessonTypesMenuItem
         '
@@ -750,7 +750,7 @@ Partial Class MainForm
         '
         'CutMenuItem
         '
-        Me.CutMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem, Me.MenuItem48, Me.MenuItem50, Me.DeleteMenuItem})
+        Me.CutMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem, Me.CheckForUpdatesToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.DeleteMenuItem})
         Me.CutMenuItem.Name = ResourceStrings.GetString(-1516760367)
         Me.CutMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.CutMenuItem.Text = ResourceStrings.GetString(-1516760371)
@@ -769,20 +769,20 @@ Partial Class MainForm
         Me.PasteMenuItem.Size = New System.Drawing.Size(183, 22)
         Me.PasteMenuItem.Text = ResourceStrings.GetString(-1516760236)
         '
-        'MenuItem48
+        'CheckForUpdatesToolStripMenuItem
         '
-        Me.MenuItem48.Image = ImageResources.GetBitmap105()
-        Me.MenuItem48.Name = ResourceStrings.GetString(-1516760242)
-        Me.MenuItem48.Size = New System.Drawing.Size(183, 22)
-        Me.MenuItem48.Text = ResourceStrings.GetString(-1516760175)
+        Me.CheckForUpdatesToolStripMenuItem.Image = ImageResources.GetBitmap105()
+        Me.CheckForUpdatesToolStripMenuItem.Name = ResourceStrings.GetString(-1516760242)
+        Me.CheckForUpdatesToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.CheckForUpdatesToolStripMenuItem.Text = ResourceStrings.GetString(-1516760175)
         '
-        'MenuItem50
+        'RegisterToolStripMenuItem
         '
-        Me.MenuItem50.Image = ImageResources.GetBitmap059()
-        Me.MenuItem50.Name = ResourceStrings.GetString(-1516760179)
-        Me.MenuItem50.Size = New System.Drawing.Size(183, 22)
-        Me.MenuItem50.Text = ResourceStrings.GetString(-1516760083)
-        Me.MenuItem50.Visible = False
+        Me.RegisterToolStripMenuItem.Image = ImageResources.GetBitmap059()
+        Me.RegisterToolStripMenuItem.Name = ResourceStrings.GetString(-1516760179)
+        Me.RegisterToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.RegisterToolStripMenuItem.Text = ResourceStrings.GetString(-1516760083)
+        Me.RegisterToolStripMenuItem.Visible = False
         '
         'DeleteMenuItem
         '
@@ -793,7 +793,7 @@ Partial Class MainForm
         '
         'MainToolStrip
         '
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsDropDown, Me.FileSeparator, Me.ToolButton05, Me.EditSeparator, Me.ViewDropDown, Me.RecentSeparator, Me.HeaderLabel, Me.ToolbarSeparator, Me.TitleLabel, Me.SaveButton, Me.ButtonSeparator, Me.PrintButton})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsDropDown, Me.FileSeparator, Me.ToolStripDropDownButton2, Me.EditSeparator, Me.ViewDropDown, Me.RecentSeparator, Me.HeaderLabel, Me.ToolbarSeparator, Me.TitleLabel, Me.SaveButton, Me.ButtonSeparator, Me.PrintButton})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 24)
         Me.MainToolStrip.Name = "_toolStrip"
         Me.MainToolStrip.Size = New System.Drawing.Size(862, 25)
@@ -836,13 +836,13 @@ Partial Class MainForm
         Me.FileSeparator.Name = "_toolStripSeparator"
         Me.FileSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolButton05
+        'ToolStripDropDownButton2
         '
-        Me.ToolButton05.Image = ImageResources.GetBitmap018()
-        Me.ToolButton05.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButton05.Name = "_SaveToolStripButton"
-        Me.ToolButton05.Size = New System.Drawing.Size(133, 22)
-        Me.ToolButton05.Text = "&Save and Report"
+        Me.ToolStripDropDownButton2.Image = ImageResources.GetBitmap018()
+        Me.ToolStripDropDownButton2.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripDropDownButton2.Name = "_SaveToolStripButton"
+        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(133, 22)
+        Me.ToolStripDropDownButton2.Text = "&Save and Report"
         '
         'EditSeparator
         '
@@ -851,7 +851,7 @@ Partial Class MainForm
         '
         'ViewDropDown
         '
-        Me.ViewDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewMenuItem, Me.MenuItem53})
+        Me.ViewDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewMenuItem, Me.CoursesMenuItem})
         Me.ViewDropDown.Image = CType(resources.GetObject("HelpToolBarDropDownButton.Image"), System.Drawing.Image)
         Me.ViewDropDown.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ViewDropDown.Name = "HelpToolBarDropDownButton"
@@ -865,12 +865,12 @@ Partial Class MainForm
         Me.NewMenuItem.Size = New System.Drawing.Size(120, 22)
         Me.NewMenuItem.Text = "&Permission"
         '
-        'MenuItem53
+        'CoursesMenuItem
         '
-        Me.MenuItem53.Image = ImageResources.GetBitmap009()
-        Me.MenuItem53.Name = "_AboutToolBarMenuItem"
-        Me.MenuItem53.Size = New System.Drawing.Size(120, 22)
-        Me.MenuItem53.Text = "&About"
+        Me.CoursesMenuItem.Image = ImageResources.GetBitmap009()
+        Me.CoursesMenuItem.Name = "_AboutToolBarMenuItem"
+        Me.CoursesMenuItem.Size = New System.Drawing.Size(120, 22)
+        Me.CoursesMenuItem.Text = "&About"
         '
         'RecentSeparator
         '

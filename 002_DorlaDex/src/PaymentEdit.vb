@@ -64,7 +64,7 @@ Public Class PaymentEdit
     Private Sub PaymentEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lkuEmployeeID.Properties.DataSource = Library.EmployeeList.GetEmployeeList
         lkuEmployeeID.EditValue = "ID"
-        lkuEmployeeID.Properties.DisplayMember = "LastName"
+        lkuEmployeeID.Properties.DisplayMember = "Name"
         lkuEmployeeID.Properties.ValueMember = "ID"
         ' OnPropertyChanged pushes each employee pick into the payment at once, before OK is
         ' clicked.
@@ -72,8 +72,8 @@ Public Class PaymentEdit
 
         lkuPaymentTypeID.Properties.DataSource = Library.PaymentTypeList.GetList
         lkuPaymentTypeID.EditValue = "ID"
-        lkuPaymentTypeID.Properties.DisplayMember = "Type"
-        lkuPaymentTypeID.Properties.ValueMember = "ID"
+        lkuPaymentTypeID.Properties.DisplayMember = "Value"
+        lkuPaymentTypeID.Properties.ValueMember = "Key"
         lkuPaymentTypeID.DataBindings.Add("editvalue", _Payment, "PaymentTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         dtPaymentDate.EditValue = FormatDateTime(Now, DateFormat.ShortDate)

@@ -64,7 +64,7 @@
         '
         Me.lblNewStudents.BackColor = System.Drawing.Color.White
         Me.lblNewStudents.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblNewStudents.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StatisticsBindingSource, "newStudents", True))
+        Me.lblNewStudents.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StatisticsBindingSource, "TodayStudents", True))
         Me.lblNewStudents.Location = New System.Drawing.Point(144, 4)
         Me.lblNewStudents.Name = "lblNewStudents"
         Me.lblNewStudents.Size = New System.Drawing.Size(102, 20)
@@ -75,7 +75,7 @@
         '
         Me.lblLessonToday.BackColor = System.Drawing.Color.White
         Me.lblLessonToday.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblLessonToday.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StatisticsBindingSource, "lessonToday", True))
+        Me.lblLessonToday.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StatisticsBindingSource, "TodayLessons", True))
         Me.lblLessonToday.Location = New System.Drawing.Point(144, 25)
         Me.lblLessonToday.Name = "lblLessonToday"
         Me.lblLessonToday.Size = New System.Drawing.Size(102, 20)
@@ -86,7 +86,7 @@
         '
         Me.lblTotalPayment.BackColor = System.Drawing.Color.White
         Me.lblTotalPayment.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalPayment.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StatisticsBindingSource, "totalPayment", True))
+        Me.lblTotalPayment.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StatisticsBindingSource, "TodayPayments", True))
         Me.lblTotalPayment.Location = New System.Drawing.Point(144, 46)
         Me.lblTotalPayment.Name = "lblTotalPayment"
         Me.lblTotalPayment.Size = New System.Drawing.Size(102, 20)

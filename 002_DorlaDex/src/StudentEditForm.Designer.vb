@@ -129,7 +129,7 @@ Partial Class StudentEditForm
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(88, 24)
         Me.Cancel_Button.TabIndex = 22
-        Me.Cancel_Button.Text = "Save"
+        Me.Cancel_Button.Text = "Cancel"
         Me.Cancel_Button.UseVisualStyleBackColor = True
         '
         'lblStudentScreen
@@ -168,7 +168,7 @@ Partial Class StudentEditForm
         'txtStudentSource
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtStudentSource, False)
-        Me.txtStudentSource.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "VerifySourceBy", True))
+        Me.txtStudentSource.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "StudentSource", True))
         Me.txtStudentSource.EnterMoveNextControl = True
         Me.txtStudentSource.Location = New System.Drawing.Point(46, 356)
         Me.txtStudentSource.Name = "txtStudentSource"
@@ -198,7 +198,7 @@ Partial Class StudentEditForm
         Me.ApplyButton.Name = "ApplyButton"
         Me.ApplyButton.Size = New System.Drawing.Size(88, 24)
         Me.ApplyButton.TabIndex = 21
-        Me.ApplyButton.Text = "Refresh"
+        Me.ApplyButton.Text = "Apply"
         Me.ApplyButton.UseVisualStyleBackColor = True
         '
         'OKButton
@@ -211,13 +211,13 @@ Partial Class StudentEditForm
         Me.OKButton.Name = "OKButton"
         Me.OKButton.Size = New System.Drawing.Size(88, 24)
         Me.OKButton.TabIndex = 20
-        Me.OKButton.Text = "New"
+        Me.OKButton.Text = "OK"
         Me.OKButton.UseVisualStyleBackColor = True
         '
         'chkEyeGlasses
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.chkEyeGlasses, False)
-        Me.chkEyeGlasses.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "DeletionFlag", True))
+        Me.chkEyeGlasses.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "EyeGlasses", True))
         Me.chkEyeGlasses.Location = New System.Drawing.Point(602, 285)
         Me.chkEyeGlasses.Name = "chkEyeGlasses"
         Me.chkEyeGlasses.Properties.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
@@ -229,7 +229,7 @@ Partial Class StudentEditForm
         'txtState
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtState, False)
-        Me.txtState.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Address2", True))
+        Me.txtState.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "State", True))
         Me.txtState.EnterMoveNextControl = True
         Me.txtState.Location = New System.Drawing.Point(139, 256)
         Me.txtState.Name = "txtState"
@@ -239,7 +239,7 @@ Partial Class StudentEditForm
         'txtZipcode
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtZipcode, False)
-        Me.txtZipcode.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Address3", True))
+        Me.txtZipcode.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Zipcode", True))
         Me.txtZipcode.EnterMoveNextControl = True
         Me.txtZipcode.Location = New System.Drawing.Point(212, 256)
         Me.txtZipcode.Name = "txtZipcode"
@@ -253,7 +253,7 @@ Partial Class StudentEditForm
         'txtCity
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCity, False)
-        Me.txtCity.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Address1", True))
+        Me.txtCity.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "City", True))
         Me.txtCity.EnterMoveNextControl = True
         Me.txtCity.Location = New System.Drawing.Point(139, 232)
         Me.txtCity.Name = "txtCity"
@@ -263,7 +263,7 @@ Partial Class StudentEditForm
         'txtAddress2
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtAddress2, False)
-        Me.txtAddress2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "City", True))
+        Me.txtAddress2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Address2", True))
         Me.txtAddress2.EnterMoveNextControl = True
         Me.txtAddress2.Location = New System.Drawing.Point(139, 208)
         Me.txtAddress2.Name = "txtAddress2"
@@ -273,7 +273,7 @@ Partial Class StudentEditForm
         'txtAddress1
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtAddress1, False)
-        Me.txtAddress1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "LastName", True))
+        Me.txtAddress1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Address1", True))
         Me.txtAddress1.EnterMoveNextControl = True
         Me.txtAddress1.Location = New System.Drawing.Point(139, 184)
         Me.txtAddress1.Name = "txtAddress1"
@@ -319,7 +319,7 @@ Partial Class StudentEditForm
         'txtLastName
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtLastName, False)
-        Me.txtLastName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "MiddleName", True))
+        Me.txtLastName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "LastName", True))
         Me.txtLastName.EnterMoveNextControl = True
         Me.txtLastName.Location = New System.Drawing.Point(139, 146)
         Me.txtLastName.Name = "txtLastName"
@@ -329,7 +329,7 @@ Partial Class StudentEditForm
         'txtMiddleName
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtMiddleName, False)
-        Me.txtMiddleName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "FirstName", True))
+        Me.txtMiddleName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "MiddleName", True))
         Me.txtMiddleName.EnterMoveNextControl = True
         Me.txtMiddleName.Location = New System.Drawing.Point(139, 121)
         Me.txtMiddleName.Name = "txtMiddleName"
@@ -340,7 +340,7 @@ Partial Class StudentEditForm
         'txtFirstName
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtFirstName, False)
-        Me.txtFirstName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "State", True))
+        Me.txtFirstName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "FirstName", True))
         Me.txtFirstName.EnterMoveNextControl = True
         Me.txtFirstName.Location = New System.Drawing.Point(139, 96)
         Me.txtFirstName.Name = "txtFirstName"
@@ -351,7 +351,7 @@ Partial Class StudentEditForm
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.lblMatchcode, False)
         Me.lblMatchcode.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblMatchcode.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StudentBindingSource, "StudentID", True))
+        Me.lblMatchcode.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StudentBindingSource, "Matchcode", True))
         Me.lblMatchcode.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblMatchcode.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.lblMatchcode.Location = New System.Drawing.Point(252, 59)
@@ -364,7 +364,7 @@ Partial Class StudentEditForm
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.lblStudentData, False)
         Me.lblStudentData.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblStudentData.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StudentBindingSource, "IdCode", True))
+        Me.lblStudentData.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StudentBindingSource, "StudentID", True))
         Me.lblStudentData.Location = New System.Drawing.Point(140, 59)
         Me.lblStudentData.Name = "lblStudentData"
         Me.lblStudentData.Size = New System.Drawing.Size(109, 19)
@@ -373,7 +373,7 @@ Partial Class StudentEditForm
         'txtCrossStreet
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCrossStreet, False)
-        Me.txtCrossStreet.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "CntryCodeCilingo", True))
+        Me.txtCrossStreet.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "XStreet", True))
         Me.txtCrossStreet.EnterMoveNextControl = True
         Me.txtCrossStreet.Location = New System.Drawing.Point(139, 285)
         Me.txtCrossStreet.Name = "txtCrossStreet"
@@ -431,7 +431,7 @@ Partial Class StudentEditForm
         'txtCellPhone
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCellPhone, False)
-        Me.txtCellPhone.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Fax", True))
+        Me.txtCellPhone.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "CellPhone", True))
         Me.txtCellPhone.EnterMoveNextControl = True
         Me.txtCellPhone.Location = New System.Drawing.Point(475, 232)
         Me.txtCellPhone.Name = "txtCellPhone"
@@ -445,7 +445,7 @@ Partial Class StudentEditForm
         'txtWorkPhone
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtWorkPhone, False)
-        Me.txtWorkPhone.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "TelNumber2", True))
+        Me.txtWorkPhone.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "WorkPhone", True))
         Me.txtWorkPhone.EnterMoveNextControl = True
         Me.txtWorkPhone.Location = New System.Drawing.Point(475, 208)
         Me.txtWorkPhone.Name = "txtWorkPhone"
@@ -459,7 +459,7 @@ Partial Class StudentEditForm
         'txtHomePhone
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtHomePhone, False)
-        Me.txtHomePhone.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "TelBox", True))
+        Me.txtHomePhone.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "HomePhone", True))
         Me.txtHomePhone.EnterMoveNextControl = True
         Me.txtHomePhone.Location = New System.Drawing.Point(475, 184)
         Me.txtHomePhone.Name = "txtHomePhone"
@@ -533,7 +533,8 @@ Partial Class StudentEditForm
         'dtDOB
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtDOB, False)
-        Me.dtDOB.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "CreaDate", True))
+        Me.dtDOB.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "DOBString", True))
+        Me.dtDOB.DataBindings("EditValue").DataSourceNullValue = String.Empty
         Me.dtDOB.EditValue = Nothing
         Me.dtDOB.EnterMoveNextControl = True
         Me.dtDOB.Location = New System.Drawing.Point(476, 145)
@@ -558,7 +559,8 @@ Partial Class StudentEditForm
         'dtExpirationDate
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtExpirationDate, False)
-        Me.dtExpirationDate.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "ExprDate", True))
+        Me.dtExpirationDate.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "ExpireDate", True))
+        Me.dtExpirationDate.DataBindings("EditValue").DataSourceNullValue = String.Empty
         Me.dtExpirationDate.EditValue = Nothing
         Me.dtExpirationDate.EnterMoveNextControl = True
         Me.dtExpirationDate.Location = New System.Drawing.Point(476, 121)
@@ -583,7 +585,7 @@ Partial Class StudentEditForm
         'txtPermit
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtPermit, False)
-        Me.txtPermit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Pmnt", True))
+        Me.txtPermit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Permit", True))
         Me.txtPermit.EnterMoveNextControl = True
         Me.txtPermit.Location = New System.Drawing.Point(476, 97)
         Me.txtPermit.Name = "txtPermit"
@@ -617,7 +619,7 @@ Partial Class StudentEditForm
         'txtEmail
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtEmail, False)
-        Me.txtEmail.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "TelNumber1", True))
+        Me.txtEmail.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StudentBindingSource, "Email", True))
         Me.txtEmail.EnterMoveNextControl = True
         Me.txtEmail.Location = New System.Drawing.Point(475, 256)
         Me.txtEmail.Name = "txtEmail"

@@ -246,7 +246,7 @@ Public NotInheritable Class StudentEditForm
     End Sub
 
     Private Sub btnCreateCourse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateCourse.Click
-        MyServices.SharedDialogs.BookingsForm.CreateCourse(Me.mStudent.StudentID)
+        My.Forms.MainForm.CreateCourse(Me.mStudent.StudentID)
         Me.Close()
     End Sub
 

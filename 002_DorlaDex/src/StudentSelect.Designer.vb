@@ -196,12 +196,12 @@ Partial Class StudentSelect
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.StudentListBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.StudentListBox.DataSource = Me.StudentListBindingSource
-        Me.StudentListBox.DisplayMember = "FirstNameLastName"
+        Me.StudentListBox.DisplayMember = "Name"
         Me.StudentListBox.Location = New System.Drawing.Point(7, 14)
         Me.StudentListBox.Name = "StudentListBox"
         Me.StudentListBox.Size = New System.Drawing.Size(409, 262)
         Me.StudentListBox.TabIndex = 8
-        Me.StudentListBox.ValueMember = "StudentId"
+        Me.StudentListBox.ValueMember = "Id"
         '
         'StudentSelect
         '

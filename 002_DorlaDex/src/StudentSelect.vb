@@ -10,7 +10,7 @@ Public Class StudentSelect
     End Property
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        ' SelectedValue is the selected row's StudentId (ValueMember); with nothing selected it is
+        ' SelectedValue is the selected row's Id (ValueMember); with nothing selected it is
         ' Nothing, which converts to 0.
         _StudentID = CType(Me.StudentListBox.SelectedValue, Integer)
         Me.Close()
@@ -25,10 +25,10 @@ Public Class StudentSelect
         SetDataSource(StudentList.GetStudentList)
     End Sub
     Private Sub SetDataSource(ByVal DataList As StudentList)
-        ' Sorts by the same FirstNameLastName text the list box displays, so entries appear in
+        ' Sorts by the same Name text the list box displays, so entries appear in
         ' alphabetical order.
         Dim sortedList As New Csla.SortedBindingList(Of StudentInfo)(DataList)
-        sortedList.ApplySort("FirstNameLastName", System.ComponentModel.ListSortDirection.Ascending)
+        sortedList.ApplySort("Name", System.ComponentModel.ListSortDirection.Ascending)
         StudentListBindingSource.DataSource = sortedList
     End Sub
     Private Sub GetListButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetListButton.Click

@@ -14,7 +14,7 @@ Public Class StudentsListBrowse
             Dim yy As Integer
             yy = CInt(StudentsGrid.Rows(e.RowIndex).Cells(0).Value)
 
-            MyServices.UICode.UIHelper.ShowEditStudent(yy)
+            My.Forms.MainForm.ShowEditStudent(yy)
 
         End If
 

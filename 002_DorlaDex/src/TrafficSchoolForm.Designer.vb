@@ -152,7 +152,7 @@ Partial Class TrafficSchoolForm
         'txtState
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtState, False)
-        Me.txtState.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "LastName", True))
+        Me.txtState.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "State", True))
         Me.txtState.Location = New System.Drawing.Point(106, 118)
         Me.txtState.Name = "txtState"
         Me.txtState.Size = New System.Drawing.Size(70, 20)
@@ -166,7 +166,7 @@ Partial Class TrafficSchoolForm
         'txtZipcode
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtZipcode, False)
-        Me.txtZipcode.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "FirstName", True))
+        Me.txtZipcode.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Zipcode", True))
         Me.txtZipcode.Location = New System.Drawing.Point(179, 118)
         Me.txtZipcode.Name = "txtZipcode"
         Me.txtZipcode.Properties.Mask.SaveLiteral = False
@@ -179,7 +179,7 @@ Partial Class TrafficSchoolForm
         'txtCity
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCity, False)
-        Me.txtCity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "MiddleName", True))
+        Me.txtCity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "City", True))
         Me.txtCity.Location = New System.Drawing.Point(106, 94)
         Me.txtCity.Name = "txtCity"
         Me.txtCity.Size = New System.Drawing.Size(154, 20)
@@ -188,7 +188,7 @@ Partial Class TrafficSchoolForm
         'txtAddress2
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtAddress2, False)
-        Me.txtAddress2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "State", True))
+        Me.txtAddress2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Address2", True))
         Me.txtAddress2.Location = New System.Drawing.Point(106, 70)
         Me.txtAddress2.Name = "txtAddress2"
         Me.txtAddress2.Size = New System.Drawing.Size(154, 20)
@@ -197,7 +197,7 @@ Partial Class TrafficSchoolForm
         'txtAddress1
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtAddress1, False)
-        Me.txtAddress1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "ZipCode", True))
+        Me.txtAddress1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Address1", True))
         Me.txtAddress1.Location = New System.Drawing.Point(106, 46)
         Me.txtAddress1.Name = "txtAddress1"
         Me.txtAddress1.Size = New System.Drawing.Size(154, 20)
@@ -213,7 +213,7 @@ Partial Class TrafficSchoolForm
         Me.lblStateZipcode.Name = "lblStateZipcode"
         Me.lblStateZipcode.Size = New System.Drawing.Size(55, 13)
         Me.lblStateZipcode.TabIndex = 0
-        Me.lblStateZipcode.Text = "City Name"
+        Me.lblStateZipcode.Text = "State/Zipcode"
         '
         'lblCity
         '
@@ -225,7 +225,7 @@ Partial Class TrafficSchoolForm
         Me.lblCity.Name = "lblCity"
         Me.lblCity.Size = New System.Drawing.Size(30, 13)
         Me.lblCity.TabIndex = 0
-        Me.lblCity.Text = "Apt#"
+        Me.lblCity.Text = "City"
         '
         'lblStreet
         '
@@ -242,7 +242,7 @@ Partial Class TrafficSchoolForm
         'txtMiddleNAme
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtMiddleNAme, False)
-        Me.txtMiddleNAme.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "LiScanNumber", True))
+        Me.txtMiddleNAme.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "MiddleName", True))
         Me.txtMiddleNAme.Location = New System.Drawing.Point(195, 22)
         Me.txtMiddleNAme.Name = "txtMiddleNAme"
         Me.txtMiddleNAme.Size = New System.Drawing.Size(24, 20)
@@ -251,7 +251,7 @@ Partial Class TrafficSchoolForm
         'txtLastName
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtLastName, False)
-        Me.txtLastName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "LiVerificationNumber", True))
+        Me.txtLastName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "LastName", True))
         Me.txtLastName.Location = New System.Drawing.Point(222, 22)
         Me.txtLastName.Name = "txtLastName"
         Me.txtLastName.Size = New System.Drawing.Size(87, 20)
@@ -260,8 +260,8 @@ Partial Class TrafficSchoolForm
         'txtFirstName
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtFirstName, False)
-        Me.txtFirstName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.TrafficSchoolBindingSource, "DriverLicenseNumber", True))
-        Me.txtFirstName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "DriverLicenseNumber", True))
+        Me.txtFirstName.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.TrafficSchoolBindingSource, "FirstName", True))
+        Me.txtFirstName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "FirstName", True))
         Me.txtFirstName.Location = New System.Drawing.Point(106, 22)
         Me.txtFirstName.Name = "txtFirstName"
         Me.txtFirstName.Size = New System.Drawing.Size(86, 20)
@@ -277,7 +277,7 @@ Partial Class TrafficSchoolForm
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(57, 13)
         Me.lblName.TabIndex = 0
-        Me.lblName.Text = "DL Number"
+        Me.lblName.Text = "Name"
         '
         'GroupBox1
         '
@@ -331,12 +331,12 @@ Partial Class TrafficSchoolForm
         Me.lblComments.Name = "lblComments"
         Me.lblComments.Size = New System.Drawing.Size(61, 13)
         Me.lblComments.TabIndex = 0
-        Me.lblComments.Text = "Permit Num"
+        Me.lblComments.Text = "Comment"
         '
         'MemoExEdit1
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.MemoExEdit1, False)
-        Me.MemoExEdit1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "CertificateNumber", True))
+        Me.MemoExEdit1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Comment", True))
         Me.MemoExEdit1.Location = New System.Drawing.Point(106, 230)
         Me.MemoExEdit1.Name = "MemoExEdit1"
         Me.MemoExEdit1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -346,7 +346,7 @@ Partial Class TrafficSchoolForm
         'dtSecondClassDate
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtSecondClassDate, False)
-        Me.dtSecondClassDate.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "SecondClassDate", True))
+        Me.dtSecondClassDate.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "SecondClassDateString", True))
         Me.dtSecondClassDate.EditValue = Nothing
         Me.dtSecondClassDate.Location = New System.Drawing.Point(433, 231)
         Me.dtSecondClassDate.Name = "dtSecondClassDate"
@@ -366,12 +366,12 @@ Partial Class TrafficSchoolForm
         Me.SecondClassDate.Name = "SecondClassDate"
         Me.SecondClassDate.Size = New System.Drawing.Size(83, 13)
         Me.SecondClassDate.TabIndex = 0
-        Me.SecondClassDate.Text = "Cert Expr-Date"
+        Me.SecondClassDate.Text = "Second Class"
         '
         'dtIssued
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtIssued, False)
-        Me.dtIssued.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "FirstClassDate", True))
+        Me.dtIssued.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "DateIssuedString", True))
         Me.dtIssued.EditValue = Nothing
         Me.dtIssued.Location = New System.Drawing.Point(106, 114)
         Me.dtIssued.Name = "dtIssued"
@@ -384,7 +384,7 @@ Partial Class TrafficSchoolForm
         'dtFirstClassDate
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtFirstClassDate, False)
-        Me.dtFirstClassDate.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "DateIssued", True))
+        Me.dtFirstClassDate.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "FirstClassDateString", True))
         Me.dtFirstClassDate.EditValue = Nothing
         Me.dtFirstClassDate.Location = New System.Drawing.Point(433, 202)
         Me.dtFirstClassDate.Name = "dtFirstClassDate"
@@ -397,7 +397,7 @@ Partial Class TrafficSchoolForm
         'dtDOB
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtDOB, False)
-        Me.dtDOB.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "CertificateExpirationDate", True))
+        Me.dtDOB.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "DOBString", True))
         Me.dtDOB.EditValue = Nothing
         Me.dtDOB.Location = New System.Drawing.Point(106, 53)
         Me.dtDOB.Name = "dtDOB"
@@ -410,7 +410,7 @@ Partial Class TrafficSchoolForm
         'txtTestScore
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtTestScore, False)
-        Me.txtTestScore.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Court", True))
+        Me.txtTestScore.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "TestScore", True))
         Me.txtTestScore.Location = New System.Drawing.Point(433, 84)
         Me.txtTestScore.Name = "txtTestScore"
         Me.txtTestScore.Size = New System.Drawing.Size(118, 20)
@@ -419,7 +419,7 @@ Partial Class TrafficSchoolForm
         'txtCourt
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCourt, False)
-        Me.txtCourt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "TicketNumber", True))
+        Me.txtCourt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Court", True))
         Me.txtCourt.Location = New System.Drawing.Point(433, 54)
         Me.txtCourt.Name = "txtCourt"
         Me.txtCourt.Size = New System.Drawing.Size(118, 20)
@@ -428,7 +428,7 @@ Partial Class TrafficSchoolForm
         'txtDocketCase
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtDocketCase, False)
-        Me.txtDocketCase.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "ExpireDate", True))
+        Me.txtDocketCase.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "DocketCaseNumber", True))
         Me.txtDocketCase.Location = New System.Drawing.Point(433, 24)
         Me.txtDocketCase.Name = "txtDocketCase"
         Me.txtDocketCase.Size = New System.Drawing.Size(118, 20)
@@ -455,7 +455,7 @@ Partial Class TrafficSchoolForm
         'txtPaidAmount
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtPaidAmount, False)
-        Me.txtPaidAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "TestScore", True))
+        Me.txtPaidAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "PaidAmount", True))
         Me.txtPaidAmount.Location = New System.Drawing.Point(106, 204)
         Me.txtPaidAmount.Name = "txtPaidAmount"
         Me.txtPaidAmount.Properties.Mask.EditMask = "(100)\d|([1-9]\d)|\d"
@@ -468,7 +468,7 @@ Partial Class TrafficSchoolForm
         'txtFeeAmount
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtFeeAmount, False)
-        Me.txtFeeAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Email", True))
+        Me.txtFeeAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "FeeAmount", True))
         Me.txtFeeAmount.Location = New System.Drawing.Point(106, 174)
         Me.txtFeeAmount.Name = "txtFeeAmount"
         Me.txtFeeAmount.Properties.Mask.EditMask = "(100)\d|([1-9]\d)|\d"
@@ -481,7 +481,7 @@ Partial Class TrafficSchoolForm
         'txtCaseNumber
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCaseNumber, False)
-        Me.txtCaseNumber.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Comment", True))
+        Me.txtCaseNumber.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "CaseNumber", True))
         Me.txtCaseNumber.Location = New System.Drawing.Point(106, 144)
         Me.txtCaseNumber.Name = "txtCaseNumber"
         Me.txtCaseNumber.Size = New System.Drawing.Size(100, 20)
@@ -490,7 +490,7 @@ Partial Class TrafficSchoolForm
         'txtCertificateNumber
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtCertificateNumber, False)
-        Me.txtCertificateNumber.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "FormSS", True))
+        Me.txtCertificateNumber.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "CertificateNumber", True))
         Me.txtCertificateNumber.Location = New System.Drawing.Point(106, 84)
         Me.txtCertificateNumber.Name = "txtCertificateNumber"
         Me.txtCertificateNumber.Size = New System.Drawing.Size(100, 20)
@@ -499,7 +499,7 @@ Partial Class TrafficSchoolForm
         'txtPermitNumber
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtPermitNumber, False)
-        Me.txtPermitNumber.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "LicenseNumber", True))
+        Me.txtPermitNumber.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "PermitNumber", True))
         Me.txtPermitNumber.Location = New System.Drawing.Point(106, 24)
         Me.txtPermitNumber.Name = "txtPermitNumber"
         Me.txtPermitNumber.Size = New System.Drawing.Size(100, 20)
@@ -539,7 +539,7 @@ Partial Class TrafficSchoolForm
         Me.lblReceptionist.Name = "lblReceptionist"
         Me.lblReceptionist.Size = New System.Drawing.Size(70, 13)
         Me.lblReceptionist.TabIndex = 0
-        Me.lblReceptionist.Text = "Date Issued"
+        Me.lblReceptionist.Text = "Receptionist"
         '
         'lblInstructor
         '
@@ -551,7 +551,7 @@ Partial Class TrafficSchoolForm
         Me.lblInstructor.Name = "lblInstructor"
         Me.lblInstructor.Size = New System.Drawing.Size(59, 13)
         Me.lblInstructor.TabIndex = 0
-        Me.lblInstructor.Text = "Case-Num"
+        Me.lblInstructor.Text = "Instructor"
         '
         'lblTestScore
         '
@@ -563,7 +563,7 @@ Partial Class TrafficSchoolForm
         Me.lblTestScore.Name = "lblTestScore"
         Me.lblTestScore.Size = New System.Drawing.Size(62, 13)
         Me.lblTestScore.TabIndex = 0
-        Me.lblTestScore.Text = "Fee-Amunt"
+        Me.lblTestScore.Text = "Test Score"
         '
         'lblCourt
         '
@@ -575,7 +575,7 @@ Partial Class TrafficSchoolForm
         Me.lblCourt.Name = "lblCourt"
         Me.lblCourt.Size = New System.Drawing.Size(38, 13)
         Me.lblCourt.TabIndex = 0
-        Me.lblCourt.Text = "Amount"
+        Me.lblCourt.Text = "Court"
         '
         'lblDocketCase
         '
@@ -599,7 +599,7 @@ Partial Class TrafficSchoolForm
         Me.lblPaidAmount.Name = "lblPaidAmount"
         Me.lblPaidAmount.Size = New System.Drawing.Size(71, 13)
         Me.lblPaidAmount.TabIndex = 0
-        Me.lblPaidAmount.Text = "First Class"
+        Me.lblPaidAmount.Text = "Paid Amount"
         '
         'lblFeeAmount
         '
@@ -611,7 +611,7 @@ Partial Class TrafficSchoolForm
         Me.lblFeeAmount.Name = "lblFeeAmount"
         Me.lblFeeAmount.Size = New System.Drawing.Size(69, 13)
         Me.lblFeeAmount.TabIndex = 0
-        Me.lblFeeAmount.Text = "Hours Comp"
+        Me.lblFeeAmount.Text = "Fee Amount"
         '
         'lblCaseNumber
         '
@@ -623,7 +623,7 @@ Partial Class TrafficSchoolForm
         Me.lblCaseNumber.Name = "lblCaseNumber"
         Me.lblCaseNumber.Size = New System.Drawing.Size(75, 13)
         Me.lblCaseNumber.TabIndex = 0
-        Me.lblCaseNumber.Text = "Receptionist"
+        Me.lblCaseNumber.Text = "Case Number"
         '
         'lblDateIssued
         '
@@ -635,7 +635,7 @@ Partial Class TrafficSchoolForm
         Me.lblDateIssued.Name = "lblDateIssued"
         Me.lblDateIssued.Size = New System.Drawing.Size(69, 13)
         Me.lblDateIssued.TabIndex = 0
-        Me.lblDateIssued.Text = "Upload File"
+        Me.lblDateIssued.Text = "Date Issued"
         '
         'lblCertificateNumber
         '
@@ -647,7 +647,7 @@ Partial Class TrafficSchoolForm
         Me.lblCertificateNumber.Name = "lblCertificateNumber"
         Me.lblCertificateNumber.Size = New System.Drawing.Size(72, 13)
         Me.lblCertificateNumber.TabIndex = 0
-        Me.lblCertificateNumber.Text = "Birthdate"
+        Me.lblCertificateNumber.Text = "Certificate Num"
         '
         'lblDOB
         '
@@ -659,7 +659,7 @@ Partial Class TrafficSchoolForm
         Me.lblDOB.Name = "lblDOB"
         Me.lblDOB.Size = New System.Drawing.Size(32, 13)
         Me.lblDOB.TabIndex = 0
-        Me.lblDOB.Text = "Email"
+        Me.lblDOB.Text = "Birthdate"
         '
         'lblPermitNumber
         '
@@ -671,12 +671,12 @@ Partial Class TrafficSchoolForm
         Me.lblPermitNumber.Name = "lblPermitNumber"
         Me.lblPermitNumber.Size = New System.Drawing.Size(81, 13)
         Me.lblPermitNumber.TabIndex = 0
-        Me.lblPermitNumber.Text = "License Number"
+        Me.lblPermitNumber.Text = "Permit Number"
         '
         'txtHoursCompleted
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.txtHoursCompleted, False)
-        Me.txtHoursCompleted.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "Birthdate", True))
+        Me.txtHoursCompleted.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TrafficSchoolBindingSource, "HoursCompleted", True))
         Me.txtHoursCompleted.Location = New System.Drawing.Point(433, 174)
         Me.txtHoursCompleted.Name = "txtHoursCompleted"
         Me.txtHoursCompleted.Size = New System.Drawing.Size(118, 20)

@@ -33,20 +33,20 @@ Public NotInheritable Class TrafficSchoolForm
         TrafficSchoolBindingSource.DataSource = mTrafficSchool
 
         'Training Instructor
-        lkuInstructor.Properties.DataSource = SolroVia.Library.EmployeeList.GetEmployeeList
-        ' Placeholder value until the binding below supplies the object's InstructorId.
+        lkuInstructor.Properties.DataSource = SolroVia.Library.EmployeeList.GetEmployeeList(EmployeeType.Instructor)
+        ' Placeholder value until the binding below supplies the object's Instructor.
         lkuInstructor.EditValue = "-1" ' default
-        lkuInstructor.Properties.DisplayMember = "FullName"
-        lkuInstructor.Properties.ValueMember = "EmployeeID"
-        lkuInstructor.DataBindings.Add("Text", mTrafficSchool, "InstructorId", False, DataSourceUpdateMode.OnPropertyChanged)
+        lkuInstructor.Properties.DisplayMember = "Name"
+        lkuInstructor.Properties.ValueMember = "Id"
+        lkuInstructor.DataBindings.Add("EditValue", mTrafficSchool, "Instructor", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'Reseptionist Object
-        lkuReceptionist.Properties.DataSource = SolroVia.Library.EmployeeList.GetEmployeeList
-        ' Placeholder value until the binding below supplies the object's ReceptionistID.
+        lkuReceptionist.Properties.DataSource = SolroVia.Library.EmployeeList.GetEmployeeList(EmployeeType.Receptionist)
+        ' Placeholder value until the binding below supplies the object's Receptionist.
         lkuReceptionist.EditValue = "-1" ' default
-        lkuReceptionist.Properties.DisplayMember = "FullName"
-        lkuReceptionist.Properties.ValueMember = "EmployeeID"
-        lkuReceptionist.DataBindings.Add("Text", mTrafficSchool, "ReceptionistID", False, DataSourceUpdateMode.OnPropertyChanged)
+        lkuReceptionist.Properties.DisplayMember = "Name"
+        lkuReceptionist.Properties.ValueMember = "Id"
+        lkuReceptionist.DataBindings.Add("EditValue", mTrafficSchool, "Receptionist", False, DataSourceUpdateMode.OnPropertyChanged)
 
         ' setup the form security
         DoSecurity()
@@ -68,7 +68,7 @@ Public NotInheritable Class TrafficSchoolForm
     ''' Returns the current instance, which is replaced after each save, so callers should not keep
     ''' the result.
     ''' </summary>
-    Protected Overrides Function GetEditObject() As Object
+    Protected Overrides Function GetIdValue() As Object
 
         Return mTrafficSchool
 
@@ -94,10 +94,10 @@ Public NotInheritable Class TrafficSchoolForm
     ''' on business object authorization
     ''' rules.
     ''' </summary>
-    Private Sub DoSecurity() Handles Me.AppContextChanged
+    Private Sub DoSecurity() Handles Me.CurrentPrincipalChanged
         ' enable/disable trafficschool items
         ReadWriteAuthorization1.ResetControlAuthorization()
-        ' Also runs on AppContextChanged, so the buttons follow a change of user without reopening
+        ' Also runs on CurrentPrincipalChanged, so the buttons follow a change of user without reopening
         ' the panel.
         Dim CanEdit As Boolean = SolroVia.Library.TrafficSchool.CanEditObject()
         ' disable the buttons if user is not in appropriate Role(s)
@@ -174,9 +174,9 @@ Public NotInheritable Class TrafficSchoolForm
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
         ApplySave(False)
-        ' End runs whether or not the save succeeded, and no rebind is done because the panel is
+        ' Close runs whether or not the save succeeded, and no rebind is done because the panel is
         ' closing.
-        MyBase.[End]()
+        Close()
 
     End Sub
 
@@ -195,7 +195,7 @@ Public NotInheritable Class TrafficSchoolForm
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         ' cancel edits on objects
         mTrafficSchool.CancelEdit()
-        MyBase.[End]()
+        Close()
     End Sub
 
     Private Sub TrafficSchoolBindingSource_CurrentItemChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrafficSchoolBindingSource.CurrentItemChanged

@@ -5,7 +5,7 @@ Public Class TrafficSchoolListBrowse
         If e.ColumnIndex = 0 And e.RowIndex > -1 Then
             Me.WindowState = FormWindowState.Minimized
             Dim TrafficSchoolID As Integer = CInt(DataGridView1.Rows(e.RowIndex).Cells(0).Value)
-            MyServices.Forms().MainForm().ShowEditTrafficSchool(TrafficSchoolID)
+            My.Forms.MainForm.ShowEditTrafficSchool(TrafficSchoolID)
         End If
 
     End Sub

@@ -7,7 +7,7 @@ Partial Public Class MainForm
     Public Sub ShowEditVoidCertificate(ByVal VoidCertificateID As Integer)
         ' An open form for the same VoidCertificateID is brought forward rather than opening a
         ' second editor on the same record.
-        For Each ctl As Control In DockManager.Controls
+        For Each ctl As Control In ContentPanel.Controls
             If TypeOf ctl Is VoidCertificateForm Then
                 Dim frm As VoidCertificateForm = DirectCast(ctl, VoidCertificateForm)
                 If frm.GetVoidCertificate().VoidCertificateID.Equals(VoidCertificateID) Then
@@ -37,7 +37,7 @@ Partial Public Class MainForm
     Public Sub ShowEditTrafficSchool(ByVal TrafficSchoolID As Integer)
         ' An open form with the same TrafficSchoolID is reused, so each enrolment has at most one
         ' editor.
-        For Each ctl As Control In DockManager.Controls
+        For Each ctl As Control In ContentPanel.Controls
             If TypeOf ctl Is TrafficSchoolForm Then
                 Dim frm As TrafficSchoolForm = DirectCast(ctl, TrafficSchoolForm)
                 If frm.GetTrafficSchool().TrafficSchoolID.Equals(TrafficSchoolID) Then
@@ -57,12 +57,12 @@ Partial Public Class MainForm
             End Try
         End Using
     End Sub
-    Private Sub AddTrafficSchool(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub AddTrafficSchool(ByVal e As Object, ByVal a As EventArgs) Handles NewTrafficSchoolToolStripMenuItem.Click
         Using ws As New WaitCursorScope("Creating New Traffic School Enrollment")
             AddChildForm(New TrafficSchoolForm(TrafficSchool.NewTrafficSchool))
         End Using
     End Sub
-    Private Sub EditTrafficSchool(ByVal e As Object, ByVal a As System.EventArgs)
+    Private Sub EditTrafficSchool(ByVal e As Object, ByVal a As System.EventArgs) Handles EditTrafficSchoolToolStripMenuItem.Click
         Dim f As TrafficSchoolSelect = New TrafficSchoolSelect
         f.Text = "Edit Permit"
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -70,7 +70,7 @@ Partial Public Class MainForm
         End If
 
     End Sub
-    Private Sub DeleteTrafficSchool(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub DeleteTrafficSchool(ByVal e As Object, ByVal a As EventArgs) Handles DeleteTrafficSchoolToolStripMenuItem.Click
         Dim f As TrafficSchoolSelect = New TrafficSchoolSelect
         f.Text = "Remove Traffic School"
 
@@ -100,7 +100,7 @@ Partial Public Class MainForm
     Public Sub ShowEditDMV(ByVal dmvID As Integer)
         ' An open appointment form with the same DMVAppointmentID is reused instead of loading the
         ' appointment again.
-        For Each ctl As Control In DockManager.Controls
+        For Each ctl As Control In ContentPanel.Controls
             If TypeOf ctl Is DmvAppointmentEditForm Then
                 Dim frm As DmvAppointmentEditForm = DirectCast(ctl, DmvAppointmentEditForm)
                 If frm.GetAppointment().DMVAppointmentID.Equals(dmvID) Then
@@ -122,7 +122,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub EditDmvAppointment(ByVal e As Object, ByVal a As System.EventArgs)
+    Private Sub EditDmvAppointment(ByVal e As Object, ByVal a As System.EventArgs) Handles EditDMVAppointmentToolStripMenuItem.Click
         Dim f As New DMVAppointmentSelect
         f.StartPosition = FormStartPosition.CenterScreen
         f.Text = "Edit DMV Appointment"
@@ -134,10 +134,10 @@ Partial Public Class MainForm
 
     Public Sub CreateDMVAppointment(ByVal StudentID As Integer)
         MsgBox("Creating DMV Appointment for StudentID " & StudentID, MsgBoxStyle.Information, Application.ProductName)
-        For Each ctl As Control In DockManager.Controls
+        For Each ctl As Control In ContentPanel.Controls
             If TypeOf ctl Is CourseEditForm Then
                 Dim frm As CourseEditForm = DirectCast(ctl, CourseEditForm)
-                If frm.GetCourse().CourseID.Equals(StudentID) Then
+                If frm.DataObject.CourseID.Equals(StudentID) Then
                     ActivateChildForm(frm)
                     Exit Sub
                 End If
@@ -156,7 +156,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub SelectStudentForAppointment(ByVal e As Object, ByVal a As System.EventArgs)
+    Private Sub SelectStudentForAppointment(ByVal e As Object, ByVal a As System.EventArgs) Handles SelectStudentToolStripMenuItem4.Click
         Dim f As StudentSelect = New StudentSelect
         f.Text = "Add Student to Current Traffic School"
         If f.ShowDialog = DialogResult.OK Then
@@ -164,14 +164,14 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub AddDmvAppointment(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub AddDmvAppointment(ByVal e As Object, ByVal a As EventArgs) Handles NewStudentToolStripMenuItem3.Click
 
         Using ws As New WaitCursorScope("Creating New DMV Appointment Form...")
             AddChildForm(New DmvAppointmentEditForm(DmvAppointment.NewDmvAppointment))
         End Using
     End Sub
 
-    Private Sub RemoveDmvAppointment(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub RemoveDmvAppointment(ByVal e As Object, ByVal a As EventArgs) Handles DeleteDMVAppointmentToolStripMenuItem.Click
 
         Dim f As New DMVAppointmentSelect
         f.Text = "Delete DMV Appointment"
@@ -199,9 +199,9 @@ Partial Public Class MainForm
 #End Region
 
 #Region " Misc UI  "
-    Private Sub OpenBdlWindow(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub OpenBdlWindow(ByVal e As Object, ByVal a As EventArgs) Handles ExitMenuItem.Click
         Using ws As New WaitCursorScope("")
-            My.Forms.BdlForm.Show()
+            My.Forms.StudentsListBrowse.Show()
         End Using
     End Sub
 
@@ -213,46 +213,46 @@ Partial Public Class MainForm
         Me.Close()
     End Sub
 
-    Private Sub OpenBdbWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BdbForm.Show()
+    Private Sub OpenBdbWindow(ByVal e As Object, ByVal a As EventArgs) Handles PrintMenuItem.Click
+        My.Forms.CoursesListBrowse.Show()
     End Sub
 
-    Private Sub OpenHelpFile(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub OpenHelpFile(ByVal e As Object, ByVal a As EventArgs) Handles PasteMenuItem.Click
         System.Diagnostics.Process.Start("www.dmv.org")
     End Sub
 
-    Private Sub OpenAemWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.AemForm.Show()
+    Private Sub OpenAemWindow(ByVal e As Object, ByVal a As EventArgs) Handles UndoMenuItem.Click
+        My.Forms.EmployeesListBrowse.Show()
     End Sub
 
-    Private Sub InvokeStartupTask(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub InvokeStartupTask(ByVal e As Object, ByVal a As EventArgs) Handles OpenMenuItem.Click
         ShowLogin()
     End Sub
 
-    Private Sub OpenBdfWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BdfForm.Show()
+    Private Sub OpenBdfWindow(ByVal e As Object, ByVal a As EventArgs) Handles RedoMenuItem.Click
+        My.Forms.TrafficSchoolListBrowse.Show()
     End Sub
 
-    Private Sub OpenBdqWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BdqForm.Show()
+    Private Sub OpenBdqWindow(ByVal e As Object, ByVal a As EventArgs) Handles LanguageMenuItem.Click
+        My.Forms.DmvListBrowse.Show()
     End Sub
 
-    Private Sub OpenBddWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BddForm.Show()
+    Private Sub OpenBddWindow(ByVal e As Object, ByVal a As EventArgs) Handles VoidByDateToolStripMenuItem.Click
+        My.Forms.VoidDateSelect.Show()
     End Sub
 
-    Private Sub BackupDatabase(ByVal e As Object, ByVal a As EventArgs)
-        Dim dataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SolroVia\dsXData.mdf"
+    Private Sub BackupDatabase(ByVal e As Object, ByVal a As EventArgs) Handles ZoomOutMenuItem.Click
+        Dim dataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander\SolroViaDB.SDF"
         ' The backup sits next to the source file and is named from the current time as
-        ' yyyy-MM-dd(HH.mm.ss).mdf, with dots in place of colons because Windows file names cannot
+        ' yyyy-MM-dd(HH.mm.ss).SDF, with dots in place of colons because Windows file names cannot
         ' contain colons.
-        Dim bkupPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SolroVia\" _
-                                 & DateTime.Now.ToString("yyyy-MM-dd") & "(" & DateTime.Now.ToString("HH.mm.ss") & ").mdf"
+        Dim bkupPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander\" _
+                                 & DateTime.Now.ToString("yyyy-MM-dd") & "(" & DateTime.Now.ToString("HH.mm.ss") & ").SDF"
 
         ' The folder is created before the copy because File.Copy will not create a missing target
         ' folder.
-        If Not System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SolroVia") Then
-            System.IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SolroVia")
+        If Not System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander") Then
+            System.IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander")
         End If
 
         ' File.Copy does not overwrite here, so a second backup started within the same second
@@ -261,15 +261,15 @@ Partial Public Class MainForm
         MsgBox("The database has been backed up to: " & vbNewLine & bkupPath, MsgBoxStyle.Information, Application.ProductName)
     End Sub
 
-    Private Sub AddStudent(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub AddStudent(ByVal e As Object, ByVal a As EventArgs) Handles OptionsMenuItem.Click
         Using ws As New WaitCursorScope("Creating New Student")
             AddChildForm(New StudentEditForm(Student.NewStudent))
         End Using
     End Sub
 
-    Private Sub ShowStartPanel(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ShowStartPanel(ByVal e As Object, ByVal a As EventArgs) Handles ToolStripDropDownButton2.Click
         'make sure there isn't a form already created
-        For Each ctl As Control In DockManager.Controls
+        For Each ctl As Control In ContentPanel.Controls
             ' At most one scheduler is kept; asking again brings the existing one to the front.
             If TypeOf ctl Is AppointmentScheduler Then
                 ActivateChildForm(DirectCast(ctl, BaseUserControl))
@@ -286,18 +286,18 @@ Partial Public Class MainForm
         MsgBox("", MsgBoxStyle.Information, Application.ProductName)
     End Sub
 
-    Private Sub OpenBdbPanel(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BdbForm.Show()
+    Private Sub OpenBdbPanel(ByVal e As Object, ByVal a As EventArgs) Handles PaymentsPerDateToolStripMenuItem.Click
+        My.Forms.PaymentsPerDate.Show()
     End Sub
 
-    Private Sub OpenBdvWindow(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub OpenBdvWindow(ByVal e As Object, ByVal a As EventArgs) Handles PerDayMenuItem.Click
         Using ws As New WaitCursorScope("")
-            My.Forms.BdvForm.Show()
+            My.Forms.AppointmentDaySelect.Show()
         End Using
     End Sub
 
-    Private Sub ShowRosterWindow(ByVal e As Object, ByVal a As EventArgs)
-        For Each ctl As Control In DockManager.Controls
+    Private Sub ShowRosterWindow(ByVal e As Object, ByVal a As EventArgs) Handles EditUsersToolStripMenuItem.Click
+        For Each ctl As Control In ContentPanel.Controls
             ' Only one UserEditForm is kept open; it takes no record, so any open instance is
             ' reused.
             If TypeOf ctl Is UserEditForm Then
@@ -308,11 +308,11 @@ Partial Public Class MainForm
         AddChildForm(New UserEditForm)
     End Sub
 
-    Private Sub OpenBdpWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BdpForm.Show()
+    Private Sub OpenBdpWindow(ByVal e As Object, ByVal a As EventArgs) Handles PerWeekMenuItem.Click
+        My.Forms.AppointmentWeekSelect.Show()
     End Sub
 
-    Private Sub CreateCourseForStudent(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub CreateCourseForStudent(ByVal e As Object, ByVal a As EventArgs) Handles HelpMenuItem.Click
         Dim f As StudentSelect = New StudentSelect
         f.Text = "Add Student to Current Traffic School"
         If f.ShowDialog = DialogResult.OK Then
@@ -332,9 +332,9 @@ Partial Public Class MainForm
         Next
         itemClctn.Clear()
 
-        ' Only BaseUserControl documents get a menu entry; any other controls inside DockManager
+        ' Only BaseUserControl documents get a menu entry; any other controls inside ContentPanel
         ' are skipped.
-        For Each ctl As Control In DockManager.Controls
+        For Each ctl As Control In ContentPanel.Controls
             If TypeOf ctl Is BaseUserControl Then
                 Dim tlbWindowActivate As New ToolStripMenuItem
                 tlbWindowActivate.Text = ctl.ToString
@@ -357,9 +357,9 @@ Partial Public Class MainForm
     Public ReadOnly Property DocumentCount() As Integer
         Get
             Dim i As Integer
-            ' Only BaseUserControl children are counted, and the result is 0 when DockManager
+            ' Only BaseUserControl children are counted, and the result is 0 when ContentPanel
             ' holds none.
-            For Each ctl As Control In DockManager.Controls
+            For Each ctl As Control In ContentPanel.Controls
                 If TypeOf ctl Is BaseUserControl Then
                     i = i + 1
                 End If
@@ -374,8 +374,8 @@ Partial Public Class MainForm
             ' cannot run this removal and Dispose again.
             RemoveHandler .Closed, AddressOf OnDocumentClosed
             .Visible = False
-            DockManager.Controls.Remove(DirectCast(e, Control))
-            ' The control is disposed only after it has left DockManager.Controls, so the count
+            ContentPanel.Controls.Remove(DirectCast(e, Control))
+            ' The control is disposed only after it has left ContentPanel.Controls, so the count
             ' below already leaves it out.
             DirectCast(e, Control).Dispose()
 
@@ -389,7 +389,7 @@ Partial Public Class MainForm
 
                 ' The title takes the first remaining document in control order, which need not be
                 ' the one the user sees as active.
-                For Each ctl As Control In DockManager.Controls
+                For Each ctl As Control In ContentPanel.Controls
                     If TypeOf ctl Is BaseUserControl Then
 
                         Me.Text = "SolroVia Driving School - " + ctl.ToString
@@ -402,12 +402,12 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub EditCompanyMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditCompanyMenuClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CompanyInformationToolStripMenuItem.Click
         ShowEditCompany()
     End Sub
 
     Public Sub ShowEditCompany()
-        For Each ctrl As System.Windows.Forms.Control In DockManager.Controls
+        For Each ctrl As System.Windows.Forms.Control In ContentPanel.Controls
             If TypeOf ctrl Is CompanyEditForm Then
                 Dim iFrm As CompanyEditForm = DirectCast(ctrl, CompanyEditForm)
                 ' An open company form is reused only when its CompanyID equals 1000; any other
@@ -436,14 +436,14 @@ Partial Public Class MainForm
 
 
     End Sub
-    Private Sub UpdateClockText(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub UpdateClockText(ByVal e As Object, ByVal a As EventArgs) Handles RefreshTimer.Tick
         ' hh gives the hour on a 12-hour clock, and the wide gap separates date and time in the
         ' status bar.
-        sbWorkstationDate.Text = DateTime.Now.ToString("MMMM d, yyyy    hh:mm:ss")
+        ToolStripStatusTime.Text = DateTime.Now.ToString("MMMM d, yyyy    hh:mm:ss")
     End Sub
 
-    Private Sub OpenAuxiliaryWindow(ByVal e As Object, ByVal a As EventArgs)
-        For Each ctl As Control In DockManager.Controls
+    Private Sub OpenAuxiliaryWindow(ByVal e As Object, ByVal a As EventArgs) Handles EditCourseTypesToolStripMenuItem.Click
+        For Each ctl As Control In ContentPanel.Controls
             ' The same single-instance rule applies to the course types editor.
             If TypeOf ctl Is CourseTypesForm Then
                 ActivateChildForm(DirectCast(ctl, BaseUserControl))
@@ -453,8 +453,8 @@ Partial Public Class MainForm
         AddChildForm(New CourseTypesForm)
     End Sub
 
-    Private Sub OpenSecondaryWindow(ByVal e As Object, ByVal a As EventArgs)
-        For Each ctl As Control In DockManager.Controls
+    Private Sub OpenSecondaryWindow(ByVal e As Object, ByVal a As EventArgs) Handles EditCertificateTypesToolStripMenuItem.Click
+        For Each ctl As Control In ContentPanel.Controls
             ' The same single-instance rule applies to the certificate type editor.
             If TypeOf ctl Is CertificateTypeEditor Then
                 ActivateChildForm(DirectCast(ctl, BaseUserControl))
@@ -464,7 +464,7 @@ Partial Public Class MainForm
         AddChildForm(New CertificateTypeEditor)
     End Sub
 
-    Private Sub ShowCertificateOption1(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ShowCertificateOption1(ByVal e As Object, ByVal a As EventArgs) Handles CascadeMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             ' The radio button is set before Show so the form opens with this certificate type
@@ -474,7 +474,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption2(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ShowCertificateOption2(ByVal e As Object, ByVal a As EventArgs) Handles TileMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.BtwRadio.Checked = True
@@ -482,7 +482,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption3(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ShowCertificateOption3(ByVal e As Object, ByVal a As EventArgs) Handles MinimizeMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.StudentLicenseRadio.Checked = True
@@ -490,7 +490,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption4(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ShowCertificateOption4(ByVal e As Object, ByVal a As EventArgs) Handles CloseMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.EdTrainingRadio.Checked = True
@@ -498,7 +498,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption5(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ShowCertificateOption5(ByVal e As Object, ByVal a As EventArgs) Handles AllToolStripMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.AllRadio.Checked = True
@@ -506,7 +506,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ConfirmExit(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub ConfirmExit(ByVal e As Object, ByVal a As EventArgs) Handles SaveMenuItem.Click, PrintButton.Click
         Dim key As String
         Dim answer As String = String.Empty
         key = ""
@@ -531,11 +531,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OpenBdjWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BdjForm.Show()
+    Private Sub OpenBdjWindow(ByVal e As Object, ByVal a As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        My.Forms.UpdateForm.Show()
     End Sub
 
-    Private Sub LaunchStartupFile(ByVal e As Object, ByVal a As EventArgs)
+    Private Sub LaunchStartupFile(ByVal e As Object, ByVal a As EventArgs) Handles CopyMenuItem.Click
         Dim path As String = Application.StartupPath.ToLower() & ""
         If System.IO.File.Exists(path) Then
             System.Diagnostics.Process.Start(path)
@@ -544,16 +544,16 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OpenBcuWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BcuForm.Show()
+    Private Sub OpenBcuWindow(ByVal e As Object, ByVal a As EventArgs) Handles DeleteMenuItem.Click
+        My.Forms.AboutBox.Show()
     End Sub
 
-    Private Sub OpenBcwWindow(ByVal e As Object, ByVal a As EventArgs)
-        My.Forms.BcwForm.Show()
+    Private Sub OpenBcwWindow(ByVal e As Object, ByVal a As EventArgs) Handles HeaderLabel.Click
+        My.Forms.Statistics.Show()
     End Sub
 
-    Private Sub OpenReportPanel(ByVal e As Object, ByVal a As EventArgs)
-        For Each ctl As Control In DockManager.Controls
+    Private Sub OpenReportPanel(ByVal e As Object, ByVal a As EventArgs) Handles EditLessonTypesMenuItem.Click
+        For Each ctl As Control In ContentPanel.Controls
             ' The same single-instance rule applies to the lesson types editor.
             If TypeOf ctl Is LessonTypesForm Then
                 ActivateChildForm(DirectCast(ctl, BaseUserControl))
@@ -617,6 +617,15 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As MySettings
+            Get
+                Return MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
 
 #End Region

@@ -19,7 +19,7 @@ Public Class UserEditForm
         End If
     End Sub
 
-    Protected Overrides Function GetTitle() As Object
+    Protected Overrides Function GetIdValue() As Object
         Return "Access to the menu items should only be given to users that you want to have access to this functionality provided by DSCommander"
     End Function
 
@@ -29,7 +29,7 @@ Public Class UserEditForm
         Try
             Dim tempMList As Users = mList.Clone
             mList = tempMList.Save
-            MyBase.UnhookEventHandler()
+            MyBase.Close()
         Catch ex As Csla.DataPortalException
             MessageBox.Show(ex.BusinessException.ToString, "Failed to save", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Catch ex As Exception
@@ -41,13 +41,13 @@ Public Class UserEditForm
     End Sub
 
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        MyBase.UnhookEventHandler()
+        MyBase.Close()
     End Sub
 
-    Private Sub UserEditForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub UserEditForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If Not SolroVia.Library.Users.CanEditObject Then
-            MyBase.UnhookEventHandler()
+            MyBase.Close()
         End If
     End Sub
 End Class

@@ -77,7 +77,7 @@ Partial Class UserEditor
         'UserNameEdit
         '
         Me.ReadWriteAuthorizer.SetApplyAuthorization(Me.UserNameEdit, False)
-        Me.UserNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.BindingSource, "Name", True))
+        Me.UserNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.BindingSource, "UserName", True))
         Me.UserNameEdit.Location = New System.Drawing.Point(27, 63)
         Me.UserNameEdit.Name = "UserNameEdit"
         Me.UserNameEdit.Size = New System.Drawing.Size(138, 20)

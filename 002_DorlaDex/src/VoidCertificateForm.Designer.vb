@@ -97,7 +97,7 @@ Partial Class VoidCertificateForm
         'dtDateVoided
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.dtDateVoided, False)
-        Me.dtDateVoided.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VoidCertificateBindingSource, "DateVoided", True))
+        Me.dtDateVoided.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VoidCertificateBindingSource, "DateVoid", True))
         Me.dtDateVoided.EditValue = String.Empty
         Me.dtDateVoided.Location = New System.Drawing.Point(113, 72)
         Me.dtDateVoided.Name = "dtDateVoided"
@@ -118,7 +118,7 @@ Partial Class VoidCertificateForm
         'memoReason
         '
         Me.ReadWriteAuthorization1.SetApplyAuthorization(Me.memoReason, False)
-        Me.memoReason.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VoidCertificateBindingSource, "Reason", True))
+        Me.memoReason.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VoidCertificateBindingSource, "Comment", True))
         Me.memoReason.Location = New System.Drawing.Point(113, 127)
         Me.memoReason.Name = "memoReason"
         Me.memoReason.Size = New System.Drawing.Size(221, 67)

@@ -14,15 +14,15 @@ Public NotInheritable Class VoidCertificateForm
 
         Me.lkuCertificateType.Properties.DataSource = CertificateTypeList.GetList
         Me.lkuCertificateType.EditValue = "-1"
-        Me.lkuCertificateType.Properties.DisplayMember = "CertificateTypeText"
-        Me.lkuCertificateType.Properties.ValueMember = "CertificateTypeID"
+        Me.lkuCertificateType.Properties.DisplayMember = "Value"
+        Me.lkuCertificateType.Properties.ValueMember = "Key"
         Me.lkuCertificateType.DataBindings.Add("EditValue", mVoidCertificate, "CertificateType", False, DataSourceUpdateMode.OnPropertyChanged)
 
         Me.lkuVoidedBy.Properties.DataSource = EmployeeList.GetEmployeeList
         Me.lkuVoidedBy.EditValue = "-1"
-        Me.lkuVoidedBy.Properties.DisplayMember = "EmployeeFirstLast"
-        Me.lkuVoidedBy.Properties.ValueMember = "UserSolroViaID"
-        Me.lkuVoidedBy.DataBindings.Add("EditValue", mVoidCertificate, "VoidedBy", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.lkuVoidedBy.Properties.DisplayMember = "Name"
+        Me.lkuVoidedBy.Properties.ValueMember = "Id"
+        Me.lkuVoidedBy.DataBindings.Add("EditValue", mVoidCertificate, "VoidBy", False, DataSourceUpdateMode.OnPropertyChanged)
 
         ApplyAuthorization()
 
@@ -32,7 +32,7 @@ Public NotInheritable Class VoidCertificateForm
         Return mVoidCertificate
     End Function
 
-    Protected Overrides Function GetBusinessObject() As Object
+    Protected Overrides Function GetIdValue() As Object
         Return mVoidCertificate
     End Function
 
@@ -111,7 +111,7 @@ Public NotInheritable Class VoidCertificateForm
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
 
         Apply(False)
-        Me.bp()
+        Me.Close()
 
     End Sub
 
@@ -131,7 +131,7 @@ Public NotInheritable Class VoidCertificateForm
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
 
         mVoidCertificate.CancelEdit()
-        Me.bp()
+        Me.Close()
 
     End Sub
 

@@ -8,21 +8,21 @@ Public NotInheritable Class WaitCursorScope
     Private _RestoredText As Boolean
     Sub New(ByVal WaitMessageText As String)
         _RestoredText = False
-        AppText = MyServices.Instance.MainForm.StatusItem.Text
-        MyServices.Instance.MainForm.StatusItem.Text = WaitMessageText
+        AppText = My.Forms.MainForm.StatusLabel.Text
+        My.Forms.MainForm.StatusLabel.Text = WaitMessageText
         ' Lets the status text repaint before the long work blocks the UI thread.
         System.Windows.Forms.Application.DoEvents()
 
-        PreviousCursor = MyServices.Instance.MainForm.Cursor
-        MyServices.Instance.MainForm.Cursor = Cursors.WaitCursor
+        PreviousCursor = My.Forms.MainForm.Cursor
+        My.Forms.MainForm.Cursor = Cursors.WaitCursor
     End Sub 'New
     Protected Sub Restore(ByVal disposing As Boolean)
         If Not _RestoredText Then
             If disposing Then
-                MyServices.Instance.MainForm.StatusItem.Text = AppText
+                My.Forms.MainForm.StatusLabel.Text = AppText
                 System.Windows.Forms.Application.DoEvents()
 
-                MyServices.Instance.MainForm.Cursor = PreviousCursor
+                My.Forms.MainForm.Cursor = PreviousCursor
             End If
         End If
         ' Set even when disposing is False, so later calls never restore again.

@@ -79,6 +79,12 @@ Namespace Csla.Core
       Return Nothing
     End Function
 
+    Public Overrides Function ToString() As String
+      Dim id As Object = GetIdValue()
+      If id Is Nothing Then Return MyBase.ToString()
+      Return id.ToString()
+    End Function
+
     Protected Overridable Sub DataPortal_Create()
       ValidationRules.CheckRules()
     End Sub
@@ -320,6 +326,12 @@ Namespace Csla
 
     Protected Overridable Function GetIdValue() As Object
       Return Nothing
+    End Function
+
+    Public Overrides Function ToString() As String
+      Dim id As Object = GetIdValue()
+      If id Is Nothing Then Return MyBase.ToString()
+      Return id.ToString()
     End Function
 
     Public Overridable Function CanReadProperty(ByVal propertyName As String) As Boolean
