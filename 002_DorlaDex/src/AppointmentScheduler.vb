@@ -58,6 +58,10 @@ Public NotInheritable Class AppointmentScheduler
         Close()
     End Sub
 
+    Protected Overrides Function GetIdValue() As Object
+        Return "Appointment Scheduler"
+    End Function
+
     Public Overrides Function ToString() As String
         ' Replaces the identifier-based text from BaseUserControl with a fixed resource string, so
         ' every instance shows the same caption.

@@ -21,6 +21,7 @@ Public NotInheritable Class CertificateTypeEditor
         Try
             workingObjectMy = CertificateTypes.GetCertificateTypes()
             CertificateTypesBindingSource.DataSource = workingObjectMy
+            DataGridView1.DataSource = Nothing : DataGridView1.DataSource = CertificateTypesBindingSource ' maps the columns to the loaded list
         Catch ex As Csla.DataPortalException
             MessageBox.Show(ex.BusinessException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Catch ex As Exception

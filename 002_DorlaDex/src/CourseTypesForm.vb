@@ -30,6 +30,7 @@ Public NotInheritable Class CourseTypesForm
         ' Bind to the new business object
         If Not _cts Is Nothing Then _
             CourseTypesBindingSource.DataSource = _cts
+        DataGridView.DataSource = Nothing : DataGridView.DataSource = CourseTypesBindingSource ' maps the columns to the loaded list
 
     End Sub
 

@@ -13,5 +13,6 @@ Public Class DmvListBrowse
     Private Sub DmvListBrowse_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Replaces the design-time type binding with the loaded appointments.
         DMVBindingSource.DataSource = SolroVia.Library.DMVCollection.GetDMVCollection()
+        DataGridView1.DataSource = Nothing : DataGridView1.DataSource = DMVBindingSource ' maps the columns to the loaded list
     End Sub
 End Class

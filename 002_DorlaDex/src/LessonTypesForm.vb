@@ -10,6 +10,7 @@ Public NotInheritable Class LessonTypesForm
         Try
             _lts = LessonTypes.GetLessonTypes()
             LessonTypesBindingSource.DataSource = _lts
+            DataGridView.DataSource = Nothing : DataGridView.DataSource = LessonTypesBindingSource ' maps the columns to the loaded list
         Catch ex As Csla.DataPortalException
             MessageBox.Show(ex.BusinessException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Catch ex As Exception

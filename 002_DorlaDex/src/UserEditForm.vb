@@ -16,6 +16,7 @@ Public Class UserEditForm
         End Try
         If Not mList Is Nothing Then
             UsersBindingSource.DataSource = mList
+            DataGridView1.DataSource = Nothing : DataGridView1.DataSource = UsersBindingSource ' maps the columns to the loaded list
         End If
     End Sub
 

@@ -241,6 +241,7 @@ Namespace Csla.Core
     Public Sub CancelEdit()
       mBindingEdit = False
       If mStates.Count = 0 Then Return
+      If mStates.Peek().SequenceEqual(Serialize(UndoableFields().Select(Function(f) f.GetValue(Me)).ToArray())) Then mStates.Pop() : Return
       Dim values() As Object = DirectCast(Deserialize(mStates.Pop()), Object())
       Dim fields As List(Of FieldInfo) = UndoableFields()
       For i As Integer = 0 To fields.Count - 1

@@ -8,7 +8,6 @@ Imports DevExpress.XtraEditors.Repository
 Namespace DevExpress.XtraEditors.Controls
 
     Public Enum ButtonPredefines
-        Glyph
         Combo
     End Enum
 
@@ -190,6 +189,18 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             Properties = New RepositoryItem(Me)
+            AddHandler DataBindings.CollectionChanged, AddressOf BindingAdded
+        End Sub
+
+        ''' <summary>Mono writes an EditValue binding back on every validation and cannot turn Nothing into a String
+        ''' member, which keeps the focus in the editor; such members get the shown text instead.</summary>
+        Private Sub BindingAdded(sender As Object, e As CollectionChangeEventArgs)
+            Dim b = TryCast(e.Element, Binding)
+            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing AndAlso String.Equals(b.PropertyName, "EditValue", StringComparison.OrdinalIgnoreCase) Then AddHandler b.Parse, AddressOf ParseToString
+        End Sub
+
+        Private Sub ParseToString(sender As Object, e As ConvertEventArgs)
+            If e.DesiredType Is GetType(String) Then e.Value = Display(ToValue(If(IsDBNull(e.Value), Nothing, e.Value)))
         End Sub
 
         Public Property EditValue As Object

@@ -128,16 +128,6 @@ Namespace DevExpress.XtraScheduler
             End Set
         End Property
 
-        Public ReadOnly Property SelectedAppointments As List(Of Appointment)
-            Get
-                Dim list As New List(Of Appointment)
-                For Each r As DataGridViewRow In SelectedRows
-                    list.Add(New Appointment(r.Tag))
-                Next
-                Return list
-            End Get
-        End Property
-
         Private Sub Storage_DataChanged() Handles mStorage.DataChanged
             Reload()
             RaiseEvent ResourcesChanged(Me, EventArgs.Empty)
@@ -220,7 +210,6 @@ Namespace DevExpress.XtraScheduler.UI
         Inherits ComboBox
         Private WithEvents mControl As SchedulerControl
         Private ReadOnly mIds As New List(Of Object)
-        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
@@ -263,7 +252,6 @@ Namespace DevExpress.XtraScheduler.UI
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             If mControl IsNot Nothing AndAlso Not Equals(mControl.Resource, EditValue) Then mControl.Resource = EditValue
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             MyBase.OnSelectedIndexChanged(e)
         End Sub
     End Class
