@@ -26,7 +26,7 @@ Public Module AppConstants
     Public Const gUSAZipformat As String = "\d{5}(-\d{4})?"
     Public Const gUKPoscode As String = "[A-Za-z]{1,2}\d[A-Za-z\d]? \d[A-Za-z]{2}"
     Public Const gWaitMessage As String = "Please wait..."
-    Public Const gApplicationName As String = "DS Commander"
+    Public ReadOnly gApplicationName As String = My.Application.Info.Title
 
     ''' <summary>
     ''' A key is a marker file; the empty key stands for no key, which is always free.
@@ -53,9 +53,9 @@ End Module
 Namespace BsConstantes
     Public Class Mensaje
         Public Const UpdateInfoMsg As String = "Updates are offered to licensed copies only."
-        Public Shared ReadOnly SoftKeyCorrupta As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\DrivingSchoolCommander.bad"
+        Public Shared ReadOnly SoftKeyCorrupta As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & My.Application.Info.AssemblyName & ".bad"
         Public Const KeyCorruptaPregunta As String = "The licence key is damaged. Remove it and close the program?"
-        Public Const AttributeCaptionMsg As String = "DS Commander"
+        Public Shared ReadOnly AttributeCaptionMsg As String = My.Application.Info.Title
         Public Const MessageOfProceso As String = "No update is available."
     End Class
 End Namespace

@@ -307,11 +307,11 @@ Partial Public NotInheritable Class CourseEditForm
         currentCertificate.StudentID = currentCourse.StudentID
         currentCertificate.CourseID = currentCourse.CourseID
         csertEdit.Child = currentCertificate
-        ' OK commits the edit on the whole course, and any other result cancels it.
+        ' OK commits the edit on the whole course, and any other result drops the new certificate.
         If csertEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             currentCourse.ApplyEdit()
         Else
-            currentCourse.CancelEdit()
+            currentCourse.Certificates.Remove(currentCertificate)
         End If
 
         ' The list is reloaded after either result, so it matches the collection again.
@@ -394,7 +394,7 @@ Partial Public NotInheritable Class CourseEditForm
         If PmtEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             currentCourse.ApplyEdit()
         Else
-            currentCourse.CancelEdit()
+            currentCourse.Payments.Remove(currentPayment)
         End If
 
 
@@ -459,7 +459,7 @@ Partial Public NotInheritable Class CourseEditForm
     ''' The three buttons follow IsValid, so they stay off while the course breaks any validation
     ''' rule.
     ''' </summary>
-    Private Sub UpdateButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrimaryBindingSource.CurrentItemChanged
 
         Dim bv As Boolean = False
         bv = currentCourse.IsValid
@@ -511,8 +511,8 @@ Partial Public NotInheritable Class CourseEditForm
 
         PmtEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
-        ' This handler repeats AddPaymentClick step for step, including committing or cancelling
-        ' the edit on the whole course.
+        ' This handler repeats AddPaymentClick step for step, including committing the edit or
+        ' dropping the new payment.
         currentPayment = currentCourse.Payments.AddNew()
         currentPayment.CourseID = currentCourse.CourseID
         currentPayment.StudentID = currentCourse.StudentID
@@ -521,7 +521,7 @@ Partial Public NotInheritable Class CourseEditForm
         If PmtEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             currentCourse.ApplyEdit()
         Else
-            currentCourse.CancelEdit()
+            currentCourse.Payments.Remove(currentPayment)
         End If
 
         LoadPayments()

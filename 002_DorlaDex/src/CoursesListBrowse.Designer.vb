@@ -33,7 +33,7 @@ Partial Class CoursesListBrowse
         '
         'CoursesBindingSource
         '
-        Me.CoursesBindingSource.DataSource = GetType(SolroVia.Library.Courses)
+        Me.CoursesBindingSource.DataSource = GetType(SolroVia.Library.CourseRO)
         '
         'DataGridView1
         '

@@ -33,7 +33,7 @@ Partial Class EmployeesListBrowse
         '
         'EmployeesBindingSource
         '
-        Me.EmployeesBindingSource.DataSource = GetType(SolroVia.Library.EmployeesRO)
+        Me.EmployeesBindingSource.DataSource = GetType(SolroVia.Library.EmployeeRO)
         '
         'DataGridView1
         '

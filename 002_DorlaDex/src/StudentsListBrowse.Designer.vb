@@ -113,7 +113,7 @@ Partial Class StudentsListBrowse
         '
         'StudentListBrowseBindingSource
         '
-        Me.StudentListBrowseBindingSource.DataSource = GetType(SolroVia.Library.Students)
+        Me.StudentListBrowseBindingSource.DataSource = GetType(SolroVia.Library.StudentRO)
         '
         'StudentsListBrowse
         '

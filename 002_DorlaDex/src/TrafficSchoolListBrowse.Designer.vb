@@ -143,7 +143,7 @@ Partial Class TrafficSchoolListBrowse
         '
         'TrafficSchoolBindingSource
         '
-        Me.TrafficSchoolBindingSource.DataSource = GetType(SolroVia.Library.TrafficSchools)
+        Me.TrafficSchoolBindingSource.DataSource = GetType(SolroVia.Library.TrafficSchoolRO)
         '
         'TrafficSchoolListBrowse
         '

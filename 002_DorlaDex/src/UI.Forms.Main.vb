@@ -242,17 +242,18 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub BackupDatabase(ByVal e As Object, ByVal a As EventArgs) Handles ZoomOutMenuItem.Click
-        Dim dataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander\SolroViaDB.SDF"
+        Dim dataPath As String = Mid(SolroVia.Library.Database.SolroViaDBConnection, Len("Data Source=") + 1)
+        Dim dataFolder As String = dataPath.Substring(0, dataPath.LastIndexOf("\"c))
         ' The backup sits next to the source file and is named from the current time as
         ' yyyy-MM-dd(HH.mm.ss).SDF, with dots in place of colons because Windows file names cannot
         ' contain colons.
-        Dim bkupPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander\" _
+        Dim bkupPath As String = dataFolder & "\" _
                                  & DateTime.Now.ToString("yyyy-MM-dd") & "(" & DateTime.Now.ToString("HH.mm.ss") & ").SDF"
 
         ' The folder is created before the copy because File.Copy will not create a missing target
         ' folder.
-        If Not System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander") Then
-            System.IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Obrevia Software\Driving School Commander")
+        If Not System.IO.Directory.Exists(dataFolder) Then
+            System.IO.Directory.CreateDirectory(dataFolder)
         End If
 
         ' File.Copy does not overwrite here, so a second backup started within the same second

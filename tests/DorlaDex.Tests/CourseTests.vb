@@ -46,6 +46,7 @@ Public Class CourseTests
             cef.PaymentsListView.Items(0).Selected = True
             cef.PaymentsListView.Items(0).Focused = True
             cef.RemovePaymentButton.PerformClick()
+            cef.AddPaymentButton.PerformClick()
             cef.TabControl.SelectedTab = cef.CertificatesTab
             cef.CertificatesListView.Items(0).Selected = True
             cef.CertificatesListView.Items(0).Focused = True

@@ -38,6 +38,10 @@ Public Class DmvTests
         Dim g As New DmvAppointmentEditForm(back)
         Host(g, Sub() g.PrintReport1Button.PerformClick())
         Assert.Equal(back.DMVAppointmentID, CType(ViewerData(), DmvAppointment).DMVAppointmentID)
+        Using l As New DmvListBrowse
+            l.Show()
+            Assert.Equal(back.DMVAppointmentID, CInt(l.DataGridView1.Rows(0).Cells(0).Value))
+        End Using
     End Sub
 
 End Class

@@ -61,6 +61,10 @@ Public Class EmployeeTests
         Dim ann As Integer = SaveEmployee("Ann", "Teach", EmployeeType.Instructor)
         Dim rob As Integer = SaveEmployee("Rob", "Desk", EmployeeType.Receptionist)
         Assert.Equal(CInt(EmployeeType.Receptionist), Employee.GetEmployee(rob).EmployeeTypeID)
+        Using lb As New EmployeesListBrowse
+            lb.Show()
+            Assert.Equal("Rob", lb.DataGridView1.Rows(1).Cells(1).Value)
+        End Using
         Dim tsf As New TrafficSchoolForm(TrafficSchool.NewTrafficSchool())
         Host(tsf, Sub()
                       Assert.Equal(ann, Assert.Single(CType(tsf.lkuInstructor.Properties.DataSource, EmployeeList)).Id)

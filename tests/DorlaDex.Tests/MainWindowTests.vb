@@ -25,6 +25,7 @@ Public Class MainWindowTests
         Dim uef As New UserEditForm
         InPane(uef, Sub()
                         Dim list As Users = CType(uef.UsersBindingSource.DataSource, Users)
+                        Assert.Equal("anna", uef.DataGridView1.Rows(0).Cells(0).Value)
                         list.GetUserById("anna").User = "ann"
                         list.Remove("bob")
                         uef.SaveButton.PerformClick()
@@ -68,7 +69,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub BackupCopiesTheDatabaseNextToIt()
-        Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "/Obrevia Software/Driving School Commander/"
+        Dim db As String = Mid(SolroVia.Library.Database.SolroViaDBConnection, Len("Data Source=") + 1).Replace("\", "/")
+        Dim folder As String = db.Substring(0, db.LastIndexOf("/"c) + 1)
         Dim before As String() = IO.Directory.GetFiles(folder, "*).SDF")
         Using f As New MainForm, t As Timer = Answer(DialogResult.OK)
             f.ZoomOutMenuItem.PerformClick()

@@ -29,6 +29,10 @@ Public Class TrafficSchoolTests
         Dim ann As Integer = SaveEmployee("Ann", "Teach", EmployeeType.Instructor)
         Dim inRange As Integer = Enrol(ann, #3/10/2025#)
         Enrol(ann, #5/20/2025#)
+        Using lb As New TrafficSchoolListBrowse
+            lb.Show()
+            Assert.Equal(inRange, lb.DataGridView1.Rows(0).Cells(0).Value)
+        End Using
         Dim saved As TrafficSchool = TrafficSchool.GetTrafficSchool(inRange)
         Assert.Equal(ann, saved.Instructor)
         Assert.Equal(#3/10/2025#, saved.FirstClassDate)
