@@ -59,7 +59,7 @@ Public Class AppointmentTypeList
 
             Using cm As SqlCeCommand = cn.CreateCommand
                 cm.CommandType = CommandType.Text
-                cm.CommandText = "SELECT LessonTypeID AS AppointmentTypeID,Name FROM LessonTypes"
+                cm.CommandText = "SELECT AppointmentTypeID,Name FROM  AppointmentTypes"
 
 
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader())

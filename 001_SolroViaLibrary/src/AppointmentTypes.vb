@@ -69,7 +69,7 @@ Public Class AppointmentTypes
             Using cm As SqlCeCommand = cn.CreateCommand
 
                 cm.CommandType = CommandType.Text
-                cm.CommandText = "SELECT LessonTypeID AS AppointmentTypeID,Name FROM LessonTypes Order By LessonTypeID;"
+                cm.CommandText = "SELECT AppointmentTypeID,Name FROM  AppointmentTypes Order By AppointmentTypeID;"
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader())
                     ' The list is writable only during the load and is locked again afterwards.
                     IsReadOnly = False

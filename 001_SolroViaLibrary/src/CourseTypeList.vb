@@ -28,8 +28,8 @@ Public Class CourseTypeList
     Private Shared mList As CourseTypeList
 
     ''' <summary>
-    ''' Loads from the database only on the first call, or after InvalidateCache. Later calls return
-    ''' the same instance, so added or edited course types are not seen until the cache is cleared.
+    ''' Loads from the database only on the first call, or after InvalidateCache, which saving
+    ''' CourseTypes calls. Later calls return the same instance.
     ''' </summary>
     Public Shared Function GetList() As CourseTypeList
 

@@ -26,8 +26,7 @@ Public Class Employees
 
     End Function
     Public Overloads Shared Function GetList() As Employees
-        ' Loaded on first use and kept until InvalidateCache is called. Employees added or changed
-        ' after that are not seen until the cache is invalidated.
+        ' Loaded on first use and kept until InvalidateCache is called; saving an Employee calls it.
         If mList Is Nothing Then
             mList = DataPortal.Fetch(Of Employees)(New Criteria(GetType(Employees)))
         End If

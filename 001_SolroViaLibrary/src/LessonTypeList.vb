@@ -40,8 +40,8 @@ Public Class LessonTypeList
     ''' </summary>
     Public Shared Function GetList() As LessonTypeList
 
-        ' Loaded once and then shared by every caller in the process. Edits saved through
-        ' LessonTypes are not seen here until InvalidateCache is called.
+        ' Loaded once and then shared by every caller in the process; saving LessonTypes calls
+        ' InvalidateCache.
         If mList Is Nothing Then
             mList = DataPortal.Fetch(Of LessonTypeList)(New Csla.NameValueListBase(Of Integer, String).Criteria(GetType(LessonTypeList)))
         End If

@@ -22,6 +22,8 @@ Public NotInheritable Class CertificateTypeEditor
             workingObjectMy = CertificateTypes.GetCertificateTypes()
             CertificateTypesBindingSource.DataSource = workingObjectMy
             DataGridView1.DataSource = Nothing : DataGridView1.DataSource = CertificateTypesBindingSource ' maps the columns to the loaded list
+            DataGridView1.AllowUserToAddRows = False ' Mono's grid breaks on its own new row: Insert adds rows (below)
+            FindForm().Activate() : DataGridView1.Select() ' keys reach the grid (Mono leaves the frame inactive once a pane closed)
         Catch ex As Csla.DataPortalException
             MessageBox.Show(ex.BusinessException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Catch ex As Exception
@@ -52,6 +54,10 @@ Public NotInheritable Class CertificateTypeEditor
 
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Close()
+    End Sub
+
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Insert Then CertificateTypesBindingSource.AddNew() : DataGridView1.CurrentCell = DataGridView1(NameDataGridViewTextBoxColumn.Index, DataGridView1.RowCount - 1)
     End Sub
 
 End Class

@@ -31,6 +31,8 @@ Public NotInheritable Class CourseTypesForm
         If Not _cts Is Nothing Then _
             CourseTypesBindingSource.DataSource = _cts
         DataGridView.DataSource = Nothing : DataGridView.DataSource = CourseTypesBindingSource ' maps the columns to the loaded list
+        DataGridView.AllowUserToAddRows = False ' Mono's grid breaks on its own new row: Insert adds rows (below)
+        FindForm().Activate() : DataGridView.Select() ' keys reach the grid (Mono leaves the frame inactive once a pane closed)
 
     End Sub
 
@@ -93,5 +95,9 @@ Public NotInheritable Class CourseTypesForm
     End Sub
 
 #End Region
+
+    Private Sub DataGridView_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DataGridView.KeyDown
+        If e.KeyCode = Keys.Insert Then CourseTypesBindingSource.AddNew() : DataGridView.CurrentCell = DataGridView(NameColumn.Index, DataGridView.RowCount - 1)
+    End Sub
 
 End Class

@@ -11,6 +11,8 @@ Public NotInheritable Class LessonTypesForm
             _lts = LessonTypes.GetLessonTypes()
             LessonTypesBindingSource.DataSource = _lts
             DataGridView.DataSource = Nothing : DataGridView.DataSource = LessonTypesBindingSource ' maps the columns to the loaded list
+            DataGridView.AllowUserToAddRows = False ' Mono's grid breaks on its own new row: Insert adds rows (below)
+            FindForm().Activate() : DataGridView.Select() ' keys reach the grid (Mono leaves the frame inactive once a pane closed)
         Catch ex As Csla.DataPortalException
             MessageBox.Show(ex.BusinessException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Catch ex As Exception
@@ -40,6 +42,10 @@ Public NotInheritable Class LessonTypesForm
 
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Close()
+    End Sub
+
+    Private Sub DataGridView_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DataGridView.KeyDown
+        If e.KeyCode = Keys.Insert Then LessonTypesBindingSource.AddNew() : DataGridView.CurrentCell = DataGridView(NameColumn.Index, DataGridView.RowCount - 1)
     End Sub
 
 End Class

@@ -17,6 +17,8 @@ Public Class UserEditForm
         If Not mList Is Nothing Then
             UsersBindingSource.DataSource = mList
             DataGridView1.DataSource = Nothing : DataGridView1.DataSource = UsersBindingSource ' maps the columns to the loaded list
+            DataGridView1.AllowUserToAddRows = False ' Mono's grid breaks on its own new row: Insert adds rows (below)
+            FindForm().Activate() : DataGridView1.Select() ' keys reach the grid (Mono leaves the frame inactive once a pane closed)
         End If
     End Sub
 
@@ -51,4 +53,9 @@ Public Class UserEditForm
             MyBase.Close()
         End If
     End Sub
+
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Insert Then UsersBindingSource.AddNew() : DataGridView1.CurrentCell = DataGridView1(UserDataGridViewTextBoxColumn.Index, DataGridView1.RowCount - 1)
+    End Sub
+
 End Class

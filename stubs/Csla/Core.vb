@@ -1,8 +1,4 @@
 ' Stand-in for the CSLA .NET framework, written from this project's callers: business object bases.
-Imports System.ComponentModel
-Imports System.Linq
-Imports System.Reflection
-Imports System.Runtime.CompilerServices
 
 Namespace Csla.Core
 

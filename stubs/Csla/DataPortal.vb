@@ -1,5 +1,4 @@
 ' Stand-in for the CSLA .NET framework, written from this project's callers: the local data portal.
-Imports System.Reflection
 
 Namespace Csla
 

@@ -1,6 +1,4 @@
 ' Stand-in for the CSLA .NET framework, written from this project's callers: bindable collections.
-Imports System.ComponentModel
-Imports System.Linq
 
 Namespace Csla.Core
 
@@ -114,11 +112,6 @@ Namespace Csla
         mCollectionType = collectionType
       End Sub
 
-      Public ReadOnly Property CollectionType() As Type
-        Get
-          Return mCollectionType
-        End Get
-      End Property
     End Class
 
   End Class

@@ -1,6 +1,4 @@
 ' Stand-in for the CSLA .NET framework, written from this project's callers: principal and user context.
-Imports System.Security.Principal
-Imports System.Threading
 
 Namespace Csla.Security
 

@@ -1,6 +1,4 @@
 ' Stand-in for the CSLA .NET framework, written from this project's callers: Windows Forms helper components.
-Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Csla.Windows
 

@@ -1,7 +1,3 @@
-Imports DorlaDex
-Imports SolroVia.Library
-Imports Xunit
-
 Public Class DmvTests
 
     Public Sub New()

@@ -1,8 +1,3 @@
-Imports System.Linq
-Imports DorlaDex
-Imports SolroVia.Library
-Imports Xunit
-
 ''' <summary>
 ''' Hosts the panes and dialogs of these tests and fills the data they need.
 ''' </summary>

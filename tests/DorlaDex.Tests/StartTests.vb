@@ -1,9 +1,3 @@
-Imports System.Linq
-Imports DorlaDex
-Imports SolroVia.Library
-Imports SolroVia.Library.Security
-Imports Xunit
-
 ''' <summary>
 ''' Answers the program's modal boxes (MsgBox, dialogs) with one result while a step runs.
 ''' </summary>

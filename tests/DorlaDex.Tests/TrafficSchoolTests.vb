@@ -1,8 +1,3 @@
-Imports System.Linq
-Imports DorlaDex
-Imports SolroVia.Library
-Imports Xunit
-
 Public Class TrafficSchoolTests
 
     Public Sub New()

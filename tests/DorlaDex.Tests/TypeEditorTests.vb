@@ -1,8 +1,3 @@
-Imports System.Linq
-Imports DorlaDex
-Imports SolroVia.Library
-Imports Xunit
-
 Public Class TypeEditorTests
 
     Public Sub New()
@@ -22,6 +17,18 @@ Public Class TypeEditorTests
         Dim f As New CourseTypesForm
         AddRow(f, f.CourseTypesBindingSource, f.SaveButton, "Night Course")
         Assert.Contains(CourseTypeList.GetList(), Function(t) t.Value = "Night Course")
+    End Sub
+
+    <Fact>
+    Public Sub CourseTypeAddedByInsertKeyInGridIsOffered()
+        Dim f As New CourseTypesForm, count = CourseTypes.GetCourseTypes().Count
+        Host(f, Sub()
+                    GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.DataGridView, {New KeyEventArgs(Keys.Insert)})
+                    f.DataGridView.CurrentCell.Value = "Weekend Course"
+                    f.SaveButton.PerformClick()
+                End Sub)
+        Assert.Equal(count + 1, CourseTypeList.GetList().Count)
+        Assert.Contains(CourseTypeList.GetList(), Function(t) t.Value = "Weekend Course")
     End Sub
 
     <Fact>

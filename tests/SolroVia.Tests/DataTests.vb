@@ -1,6 +1,3 @@
-Imports SolroVia.Library
-Imports Xunit
-
 Public Class DataTests
 
     Private Shared Function SaveStudent(ByVal firstName As String, ByVal lastName As String) As Student

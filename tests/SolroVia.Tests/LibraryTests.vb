@@ -1,7 +1,3 @@
-Imports SolroVia.Library
-Imports SolroVia.Library.Security
-Imports Xunit
-
 Public Class LibraryTests
 
     Public Sub New()

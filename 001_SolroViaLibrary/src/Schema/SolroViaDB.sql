@@ -16,6 +16,8 @@ CREATE TABLE Appointments (
   ReminderInfo TEXT, RecurrenceInfo TEXT, CustomField1 TEXT);
 CREATE TABLE AppointmentStatus (AppointmentStatusID INTEGER PRIMARY KEY, Name NVARCHAR(50) NOT NULL);
 CREATE TABLE LessonTypes (LessonTypeID INTEGER PRIMARY KEY AUTOINCREMENT, Name NVARCHAR(50), Description NVARCHAR(255));
+-- Lessons take their types from LessonTypes, and the appointment-type lists read the same rows.
+CREATE VIEW AppointmentTypes AS SELECT LessonTypeID AS AppointmentTypeID, Name FROM LessonTypes;
 CREATE TABLE LessonStatus (LessonStatusID INTEGER PRIMARY KEY, Name NVARCHAR(50) NOT NULL);
 CREATE TABLE Lessons (
   LessonID INTEGER PRIMARY KEY AUTOINCREMENT, UniqueID INT, DMVAppointmentID INT, CourseID INT, StudentID INT,
