@@ -82,7 +82,11 @@ Public Class CourseSelect
                 bBack = True
             End If
             item.Text = col(i).CourseID
-            item.SubItems.Add(Format(col(i).EnrollmentDate.ToString, "dd-MM-yyyy"))
+            If col(i).EnrollmentDate = String.Empty Then
+                item.SubItems.Add(String.Empty)
+            Else
+                item.SubItems.Add(Format(CDate(col(i).EnrollmentDate), "dd-MM-yyyy"))
+            End If
             item.SubItems.Add(col(i).StudentID)
             item.SubItems.Add(col(i).Name)
             If col(i).Telephone = String.Empty Then

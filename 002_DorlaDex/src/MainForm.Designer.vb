@@ -397,7 +397,7 @@ Partial Class MainForm
         Me.NewStudentToolStripMenuItem3.Name = ResourceStrings.GetString(-1516737332)
         Me.NewStudentToolStripMenuItem3.Size = New System.Drawing.Size(149, 22)
         Me.NewStudentToolStripMenuItem3.Text = "L&eave"
-        Me.NewStudentToolStripMenuItem3.Visible = True
+        Me.NewStudentToolStripMenuItem3.Visible = False
         '
         'EditDMVAppointmentToolStripMenuItem
         '

@@ -98,7 +98,6 @@ Partial Class VoidCertificateSelect
         'OK_Button
         '
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.OK_Button.Image = CType(ImageResources.GetBitmap003(), System.Drawing.Image)
         Me.OK_Button.ImageAlign = System.Drawing.ContentAlignment.TopLeft
         Me.OK_Button.Location = New System.Drawing.Point(8, 3)

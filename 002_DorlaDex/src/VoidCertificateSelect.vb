@@ -19,10 +19,11 @@ Public Class VoidCertificateSelect
             _VoidCertifcateID = 0
         End If
 
-        ' Zero means no row was selected, so the warning shows instead of Close.
+        ' Zero means no row was selected, so the warning shows and the dialog stays open.
         If _VoidCertifcateID <= 0 Then
             MsgBox("Please Select a voided certificate to Unvoid.", MsgBoxStyle.Exclamation, "Select a Voided Certificate")
         Else
+            Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
     End Sub

@@ -256,7 +256,8 @@ Namespace DevExpress.XtraEditors
         Inherits TextEdit
     End Class
 
-    ''' <summary>A text box holding a date: EditValue is a Date, or Nothing when empty or unreadable. Strings are parsed.</summary>
+    ''' <summary>A text box holding a date: EditValue is a Date, or Nothing when empty or unreadable. Strings are parsed.
+    ''' Date.MinValue is the empty date (NullDate) and shows as empty.</summary>
     Public Class DateEdit
         Inherits TextEdit
 
@@ -284,7 +285,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overrides Function Display(value As Object) As String
-            Return If(value Is Nothing, "", CDate(value).ToString(Pattern))
+            Return If(value Is Nothing OrElse CDate(value) = Date.MinValue, "", CDate(value).ToString(Pattern))
         End Function
     End Class
 

@@ -56,6 +56,22 @@ Public Class CourseTests
     End Sub
 
     <Fact>
+    Public Sub CoursePickerShowsEnrollmentDateOrNothing()
+        Dim s As Student = Student.NewStudent()
+        s.FirstName = "Ann" : s.LastName = "Lee" : s.Zipcode = "12345" : s.Address1 = "1 Main St" : s.HomePhone = "5550001234"
+        s = s.Save()
+        For Each enrolled As String In {CStr(#3/5/2025#), ""}
+            Dim c As Course = Course.NewCourse(s.StudentID)
+            c.ReceptionistID = 1 : c.CourseTypeID = 1 : c.EnrollmentDate = enrolled
+            c.Save()
+        Next
+        Using sel As New CourseSelect
+            sel.Show()
+            Assert.Equal({"05-03-2025", ""}, sel.CourseListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderByDescending(Function(t) t).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LessonEndingBeforeItStartsIsRefused()
         Dim l As Lesson = Course.NewCourse().Lessons.AddNew()
         Using f As New LessonEditForm(l)

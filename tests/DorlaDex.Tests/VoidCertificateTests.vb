@@ -44,4 +44,30 @@ Public Class VoidCertificateTests
         Assert.Equal(1000, rows(0).VoidCertificateTypeID)
     End Sub
 
+    <Fact>
+    Public Sub VoidCertificatePickerStaysOpenUntilARowIsPicked()
+        Dim id As Integer = SaveVoid("A100", #2/1/2025#, SaveEmployee("Ann", "Teach", EmployeeType.Instructor))
+        Dim warned As Boolean = False
+        Using sel As New VoidCertificateSelect, t As New Timer With {.Interval = 200}
+            ' Answers the warning; once it is answered, picks the row in the dialog if still open.
+            AddHandler t.Tick, Sub()
+                                   Dim boxes = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f IsNot sel).ToArray()
+                                   For Each f As Form In boxes
+                                       f.DialogResult = DialogResult.OK
+                                   Next
+                                   If boxes.Length = 0 AndAlso warned AndAlso sel.Visible Then
+                                       sel.lvwResults.Items(0).Selected = True
+                                       sel.OK_Button.PerformClick()
+                                   End If
+                               End Sub
+            AddHandler sel.Shown, Sub()
+                                      t.Start()
+                                      sel.OK_Button.PerformClick()
+                                      warned = True
+                                  End Sub
+            Assert.Equal(DialogResult.OK, sel.ShowDialog())
+            Assert.Equal(id, sel.VoidCertificateID)
+        End Using
+    End Sub
+
 End Class
