@@ -291,16 +291,17 @@ Imports System
             cm.CommandText = "INSERT INTO Appointments(Type, StartDate, EndDate, AllDay, Subject, Location, Description, Status, Label, ResourceID, ReminderInfo, RecurrenceInfo, CustomField1)  " & _
               "VALUES(@Type,@StartDate,@EndDate,@AllDay,@Subject,@Location,@Description,@Status,@Label,@ResourceID,@ReminderInfo,@RecurrenceInfo,@CustomField1);"
             DoInsert(cm)
-            Dim cmdIdentity As New System.Data.SqlServerCe.SqlCeCommand
-            cmdIdentity.Connection = cn
-            cmdIdentity.CommandType = System.Data.CommandType.Text
-            ' @@IDENTITY gives the last identity generated on this connection. It must therefore
-            ' run on the same connection, straight after the INSERT, with no other insert in
-            ' between.
-            cmdIdentity.CommandText = "Select @@IDENTITY"
-            Dim Id As Object = cmdIdentity.ExecuteScalar
-            ' If no identity was generated on this connection, Id is DBNull and CInt throws.
-            m_uniqueID = CInt(Id)
+            Using cmdIdentity As New System.Data.SqlServerCe.SqlCeCommand
+                cmdIdentity.Connection = cn
+                cmdIdentity.CommandType = System.Data.CommandType.Text
+                ' @@IDENTITY gives the last identity generated on this connection. It must therefore
+                ' run on the same connection, straight after the INSERT, with no other insert in
+                ' between.
+                cmdIdentity.CommandText = "Select @@IDENTITY"
+                Dim Id As Object = cmdIdentity.ExecuteScalar
+                ' If no identity was generated on this connection, Id is DBNull and CInt throws.
+                m_uniqueID = CInt(Id)
+            End Using
 
         End Using
     End Sub
