@@ -108,8 +108,8 @@ Public Class CertificateList
     Fetch(criteria.StartDate, criteria.EndDate, criteria.CertificateType)
   End Sub
   ''' <summary>
-  ''' Only the listed certType values build a query. Case 666 has no type condition, so it returns
-  ''' every type within the dates. The other cases add the type as an integer literal.
+  ''' Case 666 has no type condition, so it returns every type within the dates. Every other
+  ''' certType value adds the type as an integer literal.
   ''' </summary>
   Private Sub Fetch(ByVal StartDate As String, ByVal EndDate As String, ByVal certType As Integer)
     Dim mComm As String = String.Empty
@@ -137,6 +137,10 @@ Public Class CertificateList
         mComm = "SELECT Certificates.CertificateID, CertificateTypes.Name as CertificateType,Certificates.CertificateNumber,  Students.FirstName + ' ' + Students.LastName AS StudentName, Certificates.DateIssued " & _
             "FROM Certificates INNER JOIN CertificateTypes ON Certificates.CertificateTypeID = CertificateTypes.CertificateTypeID INNER JOIN Students ON Certificates.StudentID = Students.StudentID " & _
             "where DateIssued Between @StartDate and @EndDate;"
+      Case Else
+        mComm = "SELECT Certificates.CertificateID, CertificateTypes.Name as CertificateType, Certificates.CertificateNumber, Students.FirstName + ' ' + Students.LastName AS StudentName, Certificates.DateIssued " & _
+            "FROM Certificates INNER JOIN CertificateTypes ON Certificates.CertificateTypeID = CertificateTypes.CertificateTypeID INNER JOIN Students ON Certificates.StudentID = Students.StudentID " & _
+            "where DateIssued Between @StartDate and @EndDate and Certificates.CertificateTypeID=" & certType & ";"
     End Select
 
     ' Suppressing change events avoids one ListChanged per row while loading. They are switched
