@@ -123,6 +123,9 @@ Public Class CertificateType
       cm.Parameters.AddWithValue("@Name", mName)
       cm.Parameters.AddWithValue("@Description", mDescription)
       cm.ExecuteNonQuery()
+      cm.Parameters.Clear()
+      cm.CommandText = "SELECT @@IDENTITY"
+      mCertificateTypeID = CInt(cm.ExecuteScalar())
 
       ' After a successful insert the object counts as existing and clean.
       MarkOld()

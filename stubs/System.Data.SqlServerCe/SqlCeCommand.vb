@@ -101,5 +101,9 @@ Namespace System.Data.SqlServerCe
             Items.Add(p)
             Return p
         End Function
+
+        Public Sub Clear()
+            Items.Clear()
+        End Sub
     End Class
 End Namespace
