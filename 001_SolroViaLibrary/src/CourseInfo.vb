@@ -40,7 +40,7 @@ Public Class CourseInfo
         Get
             Return mEnrollmentDate.Text
         End Get
-        Set(ByVal value As String)
+        Friend Set(ByVal value As String)
             mEnrollmentDate.Text = value
 
         End Set
