@@ -141,9 +141,10 @@ Public Class CourseRO
 
     Private Sub FetchObject(ByVal dr As SafeDataReader)
 
-        ' The result of Read is not checked. With an unknown CourseID there is no current row, and
-        ' the reads below throw.
-        dr.Read()
+        ' With an unknown CourseID there is no current row, and a missing course is reported.
+        If Not dr.Read() Then
+            Throw New ArgumentException("Course not found")
+        End If
         _courseID = dr.GetInt32("CourseID")
         _name = dr.GetString("Name")
         ' A NULL enrollment date becomes an empty SmartDate that is treated as the minimum date.
