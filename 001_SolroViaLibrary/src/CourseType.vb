@@ -97,8 +97,8 @@ Public Class CourseType
     End Sub
 
     ''' <summary>
-    ''' Does nothing when there are no changes. The key the database assigns is not read back, so
-    ''' mCourseTypeID keeps its prior value (0 for an object from NewCourseType).
+    ''' Does nothing when there are no changes. The key the database assigns is read back into
+    ''' mCourseTypeID.
     ''' </summary>
     Friend Sub Insert(ByVal cn As SqlCeConnection)
 
@@ -109,6 +109,9 @@ Public Class CourseType
             cm.Parameters.AddWithValue("@Name", mName)
             cm.Parameters.AddWithValue("@Description", mDescription)
             cm.ExecuteNonQuery()
+            cm.Parameters.Clear()
+            cm.CommandText = "SELECT @@IDENTITY"
+            mCourseTypeID = Convert.ToInt32(cm.ExecuteScalar())
             MarkOld()
         End Using
 
