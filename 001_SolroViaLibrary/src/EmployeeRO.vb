@@ -194,7 +194,9 @@ Public Class EmployeeRO
     End Sub
 
     Private Sub FetchObject(ByVal dr As SafeDataReader)
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New System.Data.DataException("EmployeeRO not found")
+        End If
         ' SafeDataReader returns "" for NULL strings, so the string fields below are never
         ' Nothing.
         _employeeID = dr.GetInt32("EmployeeID")
