@@ -442,32 +442,34 @@ Public Class Lesson
     Private Sub ExecuteInsert(ByVal cn As SqlCeConnection, ByVal parent As Course)
         Dim tmpID As Object
         'insert Planning
-        Dim cmAppt As New SqlCeCommand
-        cmAppt.Connection = cn
-        cmAppt.CommandType = CommandType.Text
-        cmAppt.CommandText = "INSERT INTO Appointments" & _
-                  "(Type, StartDate, EndDate, AllDay, Subject, Description, Label, ResourceID)" & _
-                  " Values" & _
-                  "(@Type, @StartDate, @EndDate, @AllDay, @Subject, @Description, @Label, @ResourceID)"
-        ' Every insert sets Type and AllDay to 0. The label carries the lesson type ID, the
-        ' resource carries the instructor ID, and Subject is the parent course's FullName.
-        cmAppt.Parameters.AddWithValue("@Type", 0)
-        cmAppt.Parameters.AddWithValue("@StartDate", mStartTime)
-        cmAppt.Parameters.AddWithValue("@EndDate", mEndTime)
-        cmAppt.Parameters.AddWithValue("@AllDay", 0)
-        cmAppt.Parameters.AddWithValue("@Subject", parent.FullName)
-        cmAppt.Parameters.AddWithValue("@Description", mComment)
-        cmAppt.Parameters.AddWithValue("@Label", mLessonTypeID)
-        cmAppt.Parameters.AddWithValue("@ResourceID", mInstructorID)
-        cmAppt.ExecuteNonQuery()
+        Using cmAppt As New SqlCeCommand
+            cmAppt.Connection = cn
+            cmAppt.CommandType = CommandType.Text
+            cmAppt.CommandText = "INSERT INTO Appointments" & _
+                      "(Type, StartDate, EndDate, AllDay, Subject, Description, Label, ResourceID)" & _
+                      " Values" & _
+                      "(@Type, @StartDate, @EndDate, @AllDay, @Subject, @Description, @Label, @ResourceID)"
+            ' Every insert sets Type and AllDay to 0. The label carries the lesson type ID, the
+            ' resource carries the instructor ID, and Subject is the parent course's FullName.
+            cmAppt.Parameters.AddWithValue("@Type", 0)
+            cmAppt.Parameters.AddWithValue("@StartDate", mStartTime)
+            cmAppt.Parameters.AddWithValue("@EndDate", mEndTime)
+            cmAppt.Parameters.AddWithValue("@AllDay", 0)
+            cmAppt.Parameters.AddWithValue("@Subject", parent.FullName)
+            cmAppt.Parameters.AddWithValue("@Description", mComment)
+            cmAppt.Parameters.AddWithValue("@Label", mLessonTypeID)
+            cmAppt.Parameters.AddWithValue("@ResourceID", mInstructorID)
+            cmAppt.ExecuteNonQuery()
+        End Using
 
-        Dim cm1 As New SqlCeCommand
-        cm1.Connection = cn
-        cm1.CommandType = CommandType.Text
-        ' @@IDENTITY returns the last identity made on this connection, so it must run on cn
-        ' straight after the insert it belongs to.
-        cm1.CommandText = "Select @@IDENTITY"
-        tmpID = cm1.ExecuteScalar
+        Using cm1 As New SqlCeCommand
+            cm1.Connection = cn
+            cm1.CommandType = CommandType.Text
+            ' @@IDENTITY returns the last identity made on this connection, so it must run on cn
+            ' straight after the insert it belongs to.
+            cm1.CommandText = "Select @@IDENTITY"
+            tmpID = cm1.ExecuteScalar
+        End Using
         ' This goes through the property, so the object is marked dirty again; the MarkOld in
         ' Insert clears that.
         UniqueID = tmpID
@@ -482,13 +484,14 @@ Public Class Lesson
             AddInsertParameters(cm, parent)
             cm.ExecuteNonQuery()
 
-            Dim cm2 As New SqlCeCommand
-            cm2.Connection = cn
-            cm2.CommandType = CommandType.Text
-            ' The second identity read gives the new LessonID.
-            cm2.CommandText = "Select @@IDENTITY"
-            Dim tmpID1 As Object = cm2.ExecuteScalar
-            mLessonID = tmpID1
+            Using cm2 As New SqlCeCommand
+                cm2.Connection = cn
+                cm2.CommandType = CommandType.Text
+                ' The second identity read gives the new LessonID.
+                cm2.CommandText = "Select @@IDENTITY"
+                Dim tmpID1 As Object = cm2.ExecuteScalar
+                mLessonID = tmpID1
+            End Using
         End Using
     End Sub
 
@@ -526,19 +529,20 @@ Public Class Lesson
     ''' </summary>
     Private Sub ExecuteUpdate(ByVal cn As SqlCeConnection, ByVal parent As Course)
         'Update Appointments
-        Dim cm1 As New SqlCeCommand
-        cm1.Connection = cn
-        cm1.CommandType = CommandType.Text
-        cm1.CommandText = "Update Appointments Set StartDate=@StartDate, EndDate=@EndDate, Subject=@Subject, Description=@Description, Label=@Label, ResourceID=@ResourceID Where UniqueID=@UniqueID;"
+        Using cm1 As New SqlCeCommand
+            cm1.Connection = cn
+            cm1.CommandType = CommandType.Text
+            cm1.CommandText = "Update Appointments Set StartDate=@StartDate, EndDate=@EndDate, Subject=@Subject, Description=@Description, Label=@Label, ResourceID=@ResourceID Where UniqueID=@UniqueID;"
 
-        cm1.Parameters.AddWithValue("@StartDate", mStartTime)
-        cm1.Parameters.AddWithValue("@EndDate", mEndTime)
-        cm1.Parameters.AddWithValue("@Subject", parent.FullName)
-        cm1.Parameters.AddWithValue("@Description", mComment)
-        cm1.Parameters.AddWithValue("@Label", mLessonTypeID)
-        cm1.Parameters.AddWithValue("@ResourceID", mInstructorID)
-        cm1.Parameters.AddWithValue("@UniqueID", mUniqueID)
-        cm1.ExecuteNonQuery()
+            cm1.Parameters.AddWithValue("@StartDate", mStartTime)
+            cm1.Parameters.AddWithValue("@EndDate", mEndTime)
+            cm1.Parameters.AddWithValue("@Subject", parent.FullName)
+            cm1.Parameters.AddWithValue("@Description", mComment)
+            cm1.Parameters.AddWithValue("@Label", mLessonTypeID)
+            cm1.Parameters.AddWithValue("@ResourceID", mInstructorID)
+            cm1.Parameters.AddWithValue("@UniqueID", mUniqueID)
+            cm1.ExecuteNonQuery()
+        End Using
 
         'Update Lessons
         Using cm As SqlCeCommand = cn.CreateCommand()
@@ -587,6 +591,10 @@ Public Class Lesson
             cm.CommandType = CommandType.Text
             cm.CommandText = "Delete From Lessons Where LessonID=@LessonID"
             cm.Parameters.AddWithValue("@LessonID", mLessonID)
+            cm.ExecuteNonQuery()
+            cm.Parameters.Clear()
+            cm.CommandText = "Delete From Appointments Where UniqueID=@UniqueID"
+            cm.Parameters.AddWithValue("@UniqueID", mUniqueID)
             cm.ExecuteNonQuery()
         End Using
     End Sub
