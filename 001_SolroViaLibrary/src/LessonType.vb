@@ -151,6 +151,9 @@ Public Class LessonType
             cm.Parameters.AddWithValue("@Name", mName)
             cm.Parameters.AddWithValue("@Description", mDescription)
             cm.ExecuteNonQuery()
+            cm.CommandText = "SELECT @@IDENTITY"
+            cm.Parameters.Clear()
+            mLessonTypeID = Convert.ToInt32(cm.ExecuteScalar())
             ' The row now counts as existing, so the next save runs Update instead of Insert.
             MarkOld()
         End Using
