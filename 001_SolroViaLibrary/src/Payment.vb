@@ -261,7 +261,7 @@ Partial Public Class Payment
     ''' </summary>
     Protected Overrides Sub AddInstanceBusinessRules()
         AddCustomRules()
-        MyBase.AddBusinessRules()
+        MyBase.AddInstanceBusinessRules()
     End Sub
 
     Private Sub AddSharedCommonRules()
@@ -391,17 +391,18 @@ Partial Public Class Payment
             cm.ExecuteNonQuery()
 
             ' get new PaymentID value
-            Dim newIDcmd As New SqlCeCommand
-            newIDcmd.Connection = cn
-            newIDcmd.CommandType = CommandType.Text
-            ' @@IDENTITY returns the last identity made on this connection, which is the row
-            ' just inserted as long as nothing else inserts in between.
-            newIDcmd.CommandText = "Select @@IDENTITY"
-            Dim newID As Object = newIDcmd.ExecuteScalar
+            Using newIDcmd As New SqlCeCommand
+                newIDcmd.Connection = cn
+                newIDcmd.CommandType = CommandType.Text
+                ' @@IDENTITY returns the last identity made on this connection, which is the row
+                ' just inserted as long as nothing else inserts in between.
+                newIDcmd.CommandText = "Select @@IDENTITY"
+                Dim newID As Object = newIDcmd.ExecuteScalar
 
-            ' The identity comes back as a numeric value and is converted to Integer. Until
-            ' this line PaymentID is still zero.
-            mPaymentID = CType(newID, Integer)
+                ' The identity comes back as a numeric value and is converted to Integer. Until
+                ' this line PaymentID is still zero.
+                mPaymentID = CType(newID, Integer)
+            End Using
         End Using
     End Sub
 
