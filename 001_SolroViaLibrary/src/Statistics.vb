@@ -95,7 +95,7 @@ Imports Csla
             ' the next query runs.
             Using cm As SqlCeCommand = cn.CreateCommand
                 cm.CommandType = CommandType.Text
-                cm.CommandText = "Select Count(*) as TodayStudents from Students where convert(nvarChar(8), Entrydate)=convert(nvarChar(8),getdate())"
+                cm.CommandText = "Select Count(*) as TodayStudents from Students where convert(nvarChar(8), Entrydate, 112)=convert(nvarChar(8),getdate(), 112)"
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader)
                     ' Count(*) always returns exactly one row, so Read is not checked.
                     dr.Read()
@@ -104,7 +104,7 @@ Imports Csla
                     End With
                 End Using
 
-                cm.CommandText = "Select Count(*) as TodayLessons From Lessons Where Convert(nvarChar(8), StartTime)=Convert(nvarChar(8), Getdate())"
+                cm.CommandText = "Select Count(*) as TodayLessons From Lessons Where Convert(nvarChar(8), StartTime, 112)=Convert(nvarChar(8), Getdate(), 112)"
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader)
                     dr.Read()
                     With dr
@@ -114,7 +114,7 @@ Imports Csla
 
                 ' SUM over no rows gives NULL, which SafeDataReader reads as 0, so a day
                 ' without lessons shows 0.
-                cm.CommandText = "Select convert(money, sum(Paid)) as LessonPayments from Lessons Where Convert(nvarchar(8), lessons.StartTime) = convert(nvarChar(8), Getdate())"
+                cm.CommandText = "Select convert(money, sum(Paid)) as LessonPayments from Lessons Where Convert(nvarchar(8), lessons.StartTime, 112) = convert(nvarChar(8), Getdate(), 112)"
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader)
                     dr.Read()
                     With dr
@@ -122,7 +122,7 @@ Imports Csla
                     End With
                 End Using
 
-                cm.CommandText = "Select convert(money, sum(PaymentAmount)) as TodayPayments from Payments Where Convert(nvarchar(8), Payments.PaymentDate) = convert(nvarChar(8), Getdate())"
+                cm.CommandText = "Select convert(money, sum(PaymentAmount)) as TodayPayments from Payments Where Convert(nvarchar(8), Payments.PaymentDate, 112) = convert(nvarChar(8), Getdate(), 112)"
                 Using dr As New Csla.Data.SafeDataReader(cm.ExecuteReader)
                     dr.Read()
                     With dr

@@ -45,8 +45,10 @@ Namespace System.Data.SqlServerCe
             If CStr(args(0)) = "money" Then Return Math.Round(Convert.ToDouble(x), 4)
             Dim s = Convert.ToString(x, CultureInfo.InvariantCulture)
             If DateTime.TryParseExact(s, SqlCeCommand.IsoDate, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then
-                s = If(args.Length > 2 AndAlso Convert.ToInt32(args(2)) = 101, d.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture),
-                       String.Format(CultureInfo.InvariantCulture, "{0:MMM} {1,2} {0:yyyy} {2,2}{0::mmtt}", d, d.Day, d.ToString("%h", CultureInfo.InvariantCulture)))
+                Dim style = If(args.Length > 2, Convert.ToInt32(args(2)), 0)
+                s = If(style = 101, d.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture),
+                    If(style = 112, d.ToString("yyyyMMdd", CultureInfo.InvariantCulture),
+                       String.Format(CultureInfo.InvariantCulture, "{0:MMM} {1,2} {0:yyyy} {2,2}{0::mmtt}", d, d.Day, d.ToString("%h", CultureInfo.InvariantCulture))))
             End If
             Dim n = CInt(Regex.Match(CStr(args(0)), "\d+").Value)
             Return If(s.Length > n, s.Substring(0, n), s)
