@@ -76,12 +76,11 @@ Public Class Student
                         mFirstName = Value
                 End Select
                 ' Only position 10 holds the first name, as one upper-case letter, so the chosen
-                ' casing never reaches the match code. FirstName needs at least one character
-                ' here, since Substring(0, 1) throws on an empty string.
+                ' casing never reaches the match code. An empty FirstName gives X here.
                 Dim mFirstNameMatchcode As String = sMatchcode.ToString.Substring(10, 1).ToUpper
                 ' The old value is the slice's own text, so a Replace limited to that window swaps
                 ' exactly that slice and leaves the rest of the code where it is.
-                sMatchcode.Replace(mFirstNameMatchcode, mFirstName.Substring(0, 1).ToUpper, 10, 1)
+                sMatchcode.Replace(mFirstNameMatchcode, mFirstName.PadRight(1, "X"c).Substring(0, 1).ToUpper, 10, 1)
                 ' Assigned through the Matchcode property, not the field, so
                 ' PropertyHasChanged("Matchcode") runs and re-checks the duplicate-record rule
                 ' against the new code.
@@ -167,11 +166,11 @@ Public Class Student
             If Not mHomePhone.Equals(Value) Then
                 mHomePhone = Value
                 ' HomePhone is stored as typed, and its first six characters fill positions 18-23.
-                ' A value shorter than six characters makes Substring throw. Example: "5550001234"
+                ' A value shorter than six characters is padded with X. Example: "5550001234"
                 ' gives "555000".
                 Dim mHomePhoneMatchcode As String = sMatchcode.ToString.Substring(18, 6)
                 Dim mPhoneMatchcode As String
-                mPhoneMatchcode = mHomePhone.Substring(0, 6)
+                mPhoneMatchcode = mHomePhone.PadRight(6, "X"c).Substring(0, 6)
                 sMatchcode.Replace(mHomePhoneMatchcode, mPhoneMatchcode, 18, 6)
                 Matchcode = sMatchcode.ToString
                 PropertyHasChanged("HomePhone")
@@ -324,10 +323,10 @@ Public Class Student
                 mZipcode = Value
                 ' Positions 0-4 take the first five characters of the zip code as typed, so
                 ' anything after the fifth character does not reach the match code. A zip code
-                ' shorter than five characters makes Substring throw.
+                ' shorter than five characters is padded with X.
                 Dim mZipcodeMatchcode As String = sMatchcode.ToString.Substring(0, 5)
                 Dim mZipcodeCode As String
-                mZipcodeCode = mZipcode.Substring(0, 5)
+                mZipcodeCode = mZipcode.PadRight(5, "X"c).Substring(0, 5)
                 sMatchcode.Replace(mZipcodeMatchcode, mZipcodeCode, 0, 5)
                 Matchcode = sMatchcode.ToString
                 PropertyHasChanged("Zipcode")
@@ -999,12 +998,13 @@ Public Class Student
                 ' @@IDENTITY gives the last identity value made on this connection. It must run on
                 ' the same open connection right after the insert, before any other insert.
                 ' StudentID stays 0 until this assignment.
-                Dim iCmd As New SqlServerCe.SqlCeCommand
-                iCmd.Connection = cn
-                iCmd.CommandType = System.Data.CommandType.Text
-                iCmd.CommandText = "Select @@IDENTITY"
-                Dim oIdentity As Object = iCmd.ExecuteScalar()
-                mStudentID = CInt(oIdentity)
+                Using iCmd As New SqlServerCe.SqlCeCommand
+                    iCmd.Connection = cn
+                    iCmd.CommandType = System.Data.CommandType.Text
+                    iCmd.CommandText = "Select @@IDENTITY"
+                    Dim oIdentity As Object = iCmd.ExecuteScalar()
+                    mStudentID = CInt(oIdentity)
+                End Using
             End Using
         End Using
     End Sub
