@@ -222,9 +222,11 @@ Public Class StudentRO
     End Sub
 
     Private Sub FetchObject(ByVal dr As SafeDataReader)
-        ' The result of Read is not checked. If no student has this ID there is no current
-        ' row, and the reads below throw instead of leaving an empty object.
-        dr.Read()
+        ' If no student has this ID there is no current row, so a not-found exception is
+        ' thrown before any column is read.
+        If Not dr.Read() Then
+            Throw New System.Data.DataException("Student not found")
+        End If
         ' SafeDataReader turns NULL text columns into empty strings, so no string field is
         ' Nothing after a load.
         _studentID = dr.GetInt32("StudentID")
