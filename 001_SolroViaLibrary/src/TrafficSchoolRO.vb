@@ -439,10 +439,12 @@ Public Class TrafficSchoolRO
 
     Private Sub FetchObject(ByVal dr As SafeDataReader)
         'populating business object from datareader 
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New InvalidOperationException("TrafficSchool record not found.")
+        End If
         ' Columns are read by name, so SELECT column order does not matter, but every name read
-        ' here must be in the SELECT list. The id is expected to match a row, and only the first
-        ' row is read. SafeDataReader turns NULL into an empty string, 0 or 0D, so no field is
+        ' here must be in the SELECT list. An id that matches no row raises an error, and only the
+        ' first row is read. SafeDataReader turns NULL into an empty string, 0 or 0D, so no field is
         ' left Nothing.
         _id = dr.GetInt32("TrafficSchoolID")
         _instructorID = dr.GetInt32("InstructorID")
