@@ -436,7 +436,9 @@ Public Class dmvRO
     With dr
       ' Reads one row only. The filter is on the appointment id, and the row must exist, because
       ' the field reads below need a current row.
-      .Read()
+      If Not .Read() Then
+        Throw New System.Collections.Generic.KeyNotFoundException("dmvRO not found")
+      End If
       _studentID = .GetInt32("StudentID")
       _matchcode = .GetString("Matchcode")
       _firstName = .GetString("FirstName")
