@@ -45,7 +45,7 @@ Partial Public Class BaseUserControl
         Dim id As Object = GetIdValue()
         ' Equal only for the same runtime type with a non-null identifier matching the other's; a
         ' control without an identifier never equals anything, itself included.
-        Return obj IsNot Nothing AndAlso Me.GetType().Equals(obj.GetType()) AndAlso id IsNot Nothing AndAlso DirectCast(obj, BaseUserControl).GetIdValue().Equals(id)
+        Return obj IsNot Nothing AndAlso Me.GetType().Equals(obj.GetType()) AndAlso id IsNot Nothing AndAlso id.Equals(DirectCast(obj, BaseUserControl).GetIdValue())
     End Function
 
     Public Overrides Function GetHashCode() As Integer
