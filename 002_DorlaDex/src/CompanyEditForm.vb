@@ -16,8 +16,12 @@ Public NotInheritable Class CompanyEditForm
         ' to the unmasked Else branch.
         Dim tmpCult As String = System.Globalization.CultureInfo.CurrentCulture.EnglishName.ToString
         If tmpCult = "English (United States)" Then
-            Me.stateTextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-            Me.stateTextEdit.Properties.Mask.EditMask = gUSAPhoneFormat
+            Me.telephone1TextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+            Me.telephone1TextEdit.Properties.Mask.EditMask = gUSAPhoneFormat
+            Me.telephone2TextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+            Me.telephone2TextEdit.Properties.Mask.EditMask = gUSAPhoneFormat
+            Me.faxTextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+            Me.faxTextEdit.Properties.Mask.EditMask = gUSAPhoneFormat
 
 
             ' Mask literals are not written to the bound Zipcode value.
