@@ -73,7 +73,7 @@ Partial Class CoursesListBrowse
         'EnrollmentDate
         '
         Me.EnrollmentDate.DataPropertyName = "EnrollmentDate"
-        Me.EnrollmentDate.HeaderText = "Credits"
+        Me.EnrollmentDate.HeaderText = "Enrollment Date"
         Me.EnrollmentDate.Name = "EnrollmentDate"
         Me.EnrollmentDate.ReadOnly = True
         '
