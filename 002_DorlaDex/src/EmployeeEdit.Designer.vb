@@ -136,7 +136,7 @@ Partial Class EmployeeEdit
         Me.EmergencyPhoneBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "EmergencyTelephone", True))
         Me.EmergencyPhoneBox.Location = New System.Drawing.Point(128, 43)
         Me.EmergencyPhoneBox.Name = "txtEmergencyPhone"
-        Me.EmergencyPhoneBox.Properties.Mask.EditMask = "[A-Za-z]+"
+        Me.EmergencyPhoneBox.Properties.Mask.EditMask = "(000) 000-0000"
         Me.EmergencyPhoneBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
         Me.EmergencyPhoneBox.Properties.Mask.SaveLiteral = False
         Me.EmergencyPhoneBox.Properties.Mask.UseMaskAsDisplayFormat = True
@@ -234,7 +234,7 @@ Partial Class EmployeeEdit
         Me.CellPhoneBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "CellPhone", True))
         Me.CellPhoneBox.Location = New System.Drawing.Point(129, 71)
         Me.CellPhoneBox.Name = "txtCellPhone"
-        Me.CellPhoneBox.Properties.Mask.EditMask = "[A-Za-z]+"
+        Me.CellPhoneBox.Properties.Mask.EditMask = "(000) 000-0000"
         Me.CellPhoneBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
         Me.CellPhoneBox.Properties.Mask.SaveLiteral = False
         Me.CellPhoneBox.Properties.Mask.UseMaskAsDisplayFormat = True
@@ -247,7 +247,7 @@ Partial Class EmployeeEdit
         Me.OtherPhoneBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "OtherPhone", True))
         Me.OtherPhoneBox.Location = New System.Drawing.Point(129, 45)
         Me.OtherPhoneBox.Name = "txtOtherPhone"
-        Me.OtherPhoneBox.Properties.Mask.EditMask = "[A-Za-z]+"
+        Me.OtherPhoneBox.Properties.Mask.EditMask = "(000) 000-0000"
         Me.OtherPhoneBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
         Me.OtherPhoneBox.Properties.Mask.SaveLiteral = False
         Me.OtherPhoneBox.Properties.Mask.UseMaskAsDisplayFormat = True
@@ -260,7 +260,7 @@ Partial Class EmployeeEdit
         Me.HomePhoneBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "HomePhone", True))
         Me.HomePhoneBox.Location = New System.Drawing.Point(129, 20)
         Me.HomePhoneBox.Name = "txtHomePhone"
-        Me.HomePhoneBox.Properties.Mask.EditMask = "[A-Za-z]+"
+        Me.HomePhoneBox.Properties.Mask.EditMask = "(000) 000-0000"
         Me.HomePhoneBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
         Me.HomePhoneBox.Properties.Mask.SaveLiteral = False
         Me.HomePhoneBox.Properties.Mask.UseMaskAsDisplayFormat = True
@@ -515,7 +515,7 @@ Partial Class EmployeeEdit
         Me.SsnBox.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EmployeeSource, "SSN", True))
         Me.SsnBox.Location = New System.Drawing.Point(128, 20)
         Me.SsnBox.Name = "txtSSN"
-        Me.SsnBox.Properties.Mask.EditMask = "\d{3}-\d{3}-\d{3}"
+        Me.SsnBox.Properties.Mask.EditMask = "000-00-0000"
         Me.SsnBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Simple
         Me.SsnBox.Properties.Mask.SaveLiteral = False
         Me.SsnBox.Properties.Mask.ShowPlaceHolders = False
