@@ -57,8 +57,8 @@ Public Class LessonEdit
         Me.lkuInstructors.DataBindings.Add("EditValue", mLesson, "Instructor", False, DataSourceUpdateMode.OnPropertyChanged)
         Me.lkuLessonType.Properties.DataSource = SolroVia.Library.LessonTypeList.GetList()
         Me.lkuLessonType.EditValue = "0"
-        Me.lkuLessonType.Properties.DisplayMember = "ID"
-        Me.lkuLessonType.Properties.ValueMember = "LessonTypeName"
+        Me.lkuLessonType.Properties.DisplayMember = "LessonTypeName"
+        Me.lkuLessonType.Properties.ValueMember = "ID"
         Me.lkuLessonType.DataBindings.Add("EditValue", Child, "LessonType", False, DataSourceUpdateMode.OnPropertyChanged)
         Me.dtLessonDate.EditValue = FormatDateTime(Now, DateFormat.ShortDate)
         Me.tmStartTime.EditValue = FormatDateTime(Now, DateFormat.ShortTime)
