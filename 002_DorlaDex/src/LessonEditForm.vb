@@ -64,14 +64,14 @@ Public NotInheritable Class LessonEditForm
         Dim canEdit As Boolean = Student.CanEditObject()
         OKButton.Enabled = canEdit
         Cancel_Button.Enabled = canEdit
-        OKButton.Enabled = mLesson.IsValid
+        OKButton.Enabled = canEdit AndAlso mLesson.IsValid
     End Sub
 
     ''' <summary>
     ''' Keeps OK enabled only while the lesson passes its rules, re-checked after every bound edit.
     ''' </summary>
     Private Sub CslaDataSource_CurrentItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LessonBindingSource.CurrentItemChanged
-        OKButton.Enabled = mLesson.IsValid
+        OKButton.Enabled = Student.CanEditObject() AndAlso mLesson.IsValid
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
