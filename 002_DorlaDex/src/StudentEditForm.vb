@@ -60,8 +60,8 @@ Public NotInheritable Class StudentEditForm
         Me.Cancel_Button.Enabled = canEditObject
 
         'Button Validation
-        Me.OKButton.Enabled = Me.mStudent.IsValid
-        Me.ApplyButton.Enabled = Me.mStudent.IsValid
+        Me.OKButton.Enabled = canEditObject AndAlso Me.mStudent.IsValid
+        Me.ApplyButton.Enabled = canEditObject AndAlso Me.mStudent.IsValid
 
     End Sub
 
@@ -101,6 +101,9 @@ Public NotInheritable Class StudentEditForm
 
                     Me.StudentBindingSource.DataSource = Me.mStudent
 
+                    Me.lkuStudentType.DataBindings.Clear()
+                    Me.lkuStudentType.DataBindings.Add("EditValue", Me.mStudent, Constants.STUDENT_STUDENTTYPE, False, DataSourceUpdateMode.OnPropertyChanged)
+
                     Me.lblStudentData.Text = CStr(Me.mStudent.StudentID)
 
 
@@ -123,9 +126,13 @@ Public NotInheritable Class StudentEditForm
     Private Sub btnOK__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
 
 
+        Dim previousStudent As Student = Me.mStudent
+
         ApplySave(False)
 
-        Me.Close()
+        If Me.mStudent IsNot previousStudent Then
+            Me.Close()
+        End If
 
     End Sub
 
@@ -257,8 +264,8 @@ Public NotInheritable Class StudentEditForm
     ''' Fires on each edit of the bound student, so OK and Apply follow the current validity.
     ''' </summary>
     Private Sub Student_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudentBindingSource.CurrentItemChanged
-        Me.OKButton.Enabled = Me.mStudent.IsValid
-        Me.ApplyButton.Enabled = Me.mStudent.IsValid
+        Me.OKButton.Enabled = Student.CanEditObject AndAlso Me.mStudent.IsValid
+        Me.ApplyButton.Enabled = Student.CanEditObject AndAlso Me.mStudent.IsValid
 
         Me.btnCreateCourse.Enabled = IIf(Me.mStudent.IsNew = False, True, False)
     End Sub
