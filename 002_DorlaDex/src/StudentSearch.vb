@@ -89,9 +89,8 @@ Public Class StudentSearch
         Select Case ComboBoxEdit1.EditValue
 
             Case "Student#"
-                ' Val returns 0 for text that does not start with a number, so that input gets the
-                ' message.
-                If Val(TextEdit1.EditValue) > 0 Then
+                ' Text that is not a number above 0, such as "12ab", gets the message.
+                If Val(TextEdit1.EditValue) > 0 AndAlso IsNumeric(TextEdit1.Text) Then
                     FillListView(StudentList.GetStudentListByStudentNumber(CInt(TextEdit1.Text)))
                 Else
                     MsgBox("You must enter a valid student number.", MsgBoxStyle.Information, "Search Criteria Error")
