@@ -257,9 +257,13 @@ Partial Public Class MainForm
         End If
 
         ' File.Copy does not overwrite here, so a second backup started within the same second
-        ' throws instead of replacing the first.
-        System.IO.File.Copy(dataPath, bkupPath)       'copies it to it's new home
-        MsgBox("The database has been backed up to: " & vbNewLine & bkupPath, MsgBoxStyle.Information, Application.ProductName)
+        ' fails and the error is shown instead of replacing the first.
+        Try
+            System.IO.File.Copy(dataPath, bkupPath)       'copies it to it's new home
+            MsgBox("The database has been backed up to: " & vbNewLine & bkupPath, MsgBoxStyle.Information, Application.ProductName)
+        Catch ex As System.IO.IOException
+            MessageBox.Show(ex.ToString, "Backup Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub AddStudent(ByVal e As Object, ByVal a As EventArgs) Handles OptionsMenuItem.Click
