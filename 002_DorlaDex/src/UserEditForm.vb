@@ -58,4 +58,20 @@ Public Class UserEditForm
         If e.KeyCode = Keys.Insert Then UsersBindingSource.AddNew() : DataGridView1.CurrentCell = DataGridView1(UserDataGridViewTextBoxColumn.Index, DataGridView1.RowCount - 1)
     End Sub
 
+    Private Sub DataGridView1_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
+        If e.ColumnIndex = Me.PasswordDataGridViewTextBoxColumn.Index AndAlso e.Value IsNot Nothing Then
+            e.Value = New String("*"c, e.Value.ToString().Length)
+            e.FormattingApplied = True
+        End If
+    End Sub
+
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
+        Dim tb As TextBox = TryCast(e.Control, TextBox)
+        If tb IsNot Nothing AndAlso Me.DataGridView1.CurrentCell IsNot Nothing Then
+            Dim isPassword As Boolean = (Me.DataGridView1.CurrentCell.ColumnIndex = Me.PasswordDataGridViewTextBoxColumn.Index)
+            tb.UseSystemPasswordChar = isPassword
+            If isPassword Then tb.Text = Convert.ToString(Me.DataGridView1.CurrentCell.Value)
+        End If
+    End Sub
+
 End Class
