@@ -40,7 +40,7 @@ Public Class VoidCertificateSelect
     Private Sub GetList(ByVal theList As VoidCertificateList)
         Dim sortedList As New SortedBindingList(Of VoidCertificateInfo)(theList)
         sortedList.ApplySort("VoidedBy", ListSortDirection.Ascending)
-        FillListView(theList)
+        FillListView(sortedList)
     End Sub
 
     Private Sub GetListButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetListButton.Click
@@ -52,7 +52,7 @@ Public Class VoidCertificateSelect
         End If
     End Sub
 
-    Private Sub FillListView(ByVal theList As VoidCertificateList)
+    Private Sub FillListView(ByVal theList As IList(Of VoidCertificateInfo))
         Dim lvwItm As ListViewItem
 
         ' Clearing also drops the four blank items the designer adds.
