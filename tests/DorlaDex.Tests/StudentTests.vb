@@ -22,6 +22,8 @@ Public Class StudentTests
             enter(sef.txtHomePhone, "5550001234")
             Assert.True(sef.OKButton.Enabled)
             sef.ApplyButton.PerformClick()
+            sef.lkuStudentType.EditValue = 1
+            sef.ApplyButton.PerformClick()
         End Using
         Dim id As Integer = sef.Student.StudentID
         Assert.NotEqual(0, id)
@@ -29,6 +31,14 @@ Public Class StudentTests
         Dim s As Student = Student.GetStudent(id)
         Assert.Equal("Ann", s.FirstName)
         Assert.Equal("5550001234", s.HomePhone)
+        Assert.Equal(1, s.StudentTypeID)
+        Using search As New StudentSearch, t As Timer = Answer(DialogResult.OK)
+            search.Show()
+            search.ComboBoxEdit1.EditValue = "Student#"
+            search.TextEdit1.Text = id & "a"
+            search.FindButton.PerformClick()
+            Assert.Equal(1, search.StudentsListView.Items.Count)
+        End Using
     End Sub
 
 End Class

@@ -20,10 +20,12 @@ Public Class VoidCertificateTests
     Public Sub VoidCertificatesFoundByNumberAndDateAndReported()
         NameCompany()
         Dim ann As Integer = SaveEmployee("Ann", "Teach", EmployeeType.Instructor)
+        SaveVoid("C300", #1/15/2025#, SaveEmployee("Zed", "Zulu", EmployeeType.Instructor))
         SaveVoid("A100", #2/1/2025#, ann)
         Dim april As Integer = SaveVoid("B200", #4/1/2025#, ann)
         Using sel As New VoidCertificateSelect
             sel.Show()
+            Assert.Equal("C300", sel.lvwResults.Items.Cast(Of ListViewItem)().Last().SubItems(4).Text)
             sel.txtCertificateNumber.Text = "B200"
             sel.GetListButton.PerformClick()
             Assert.Equal(CStr(april), Assert.Single(sel.lvwResults.Items.Cast(Of ListViewItem)()).Text)

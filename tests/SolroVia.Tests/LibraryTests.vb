@@ -41,6 +41,10 @@ Public Class LibraryTests
         Assert.False(s.IsValid)
         Assert.ThrowsAny(Of Exception)(Function() s.Save())
         Assert.Empty(StudentList.GetStudentList("Ann", "", ""))
+        s.Zipcode = "123"
+        s.HomePhone = "555"
+        s.FirstName = ""
+        Assert.False(s.IsValid)
     End Sub
 
     <Fact>
@@ -73,6 +77,14 @@ Public Class LibraryTests
         Assert.Equal(10D, st.LessonPayments)
         Assert.Equal(25D, st.TodayPayments)
         Assert.Equal(35D, st.TotalPayments)
+        Assert.Single(Appointments.GetAppointments(7))
+        Dim lastYear As Payment = f.Payments.AddNew()
+        lastYear.PaymentDate = Date.Today.AddYears(-1)
+        lastYear.PaymentAmount = 40D
+        f.Lessons.RemoveAt(0)
+        f.Save()
+        Assert.Empty(Appointments.GetAppointments(7))
+        Assert.Equal(25D, Statistics.GetStatistics().TodayPayments)
     End Sub
 
     <Fact>
