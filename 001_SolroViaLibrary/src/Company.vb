@@ -503,7 +503,7 @@ Public Class Company
 
     Protected Overrides Sub AddInstanceBusinessRules()
         AddCustomRules()
-        MyBase.AddBusinessRules()
+        MyBase.AddInstanceBusinessRules()
     End Sub
 
     Private Sub AddSharedCommonRules()

@@ -356,7 +356,7 @@ Public Class Course
 
     Protected Overrides Sub AddInstanceBusinessRules()
         AddCustomRules()
-        MyBase.AddBusinessRules()
+        MyBase.AddInstanceBusinessRules()
     End Sub
 
     ''' <summary>

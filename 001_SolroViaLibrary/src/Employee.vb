@@ -574,7 +574,7 @@ Public Class Employee
 
     Protected Overrides Sub AddInstanceBusinessRules()
         Me.AddCustomRules()
-        MyBase.AddBusinessRules()
+        MyBase.AddInstanceBusinessRules()
     End Sub
 
     ''' <summary>

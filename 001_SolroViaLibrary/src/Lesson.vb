@@ -335,7 +335,7 @@ Public Class Lesson
 
     Protected Overrides Sub AddInstanceBusinessRules()
         AddCustomRules()
-        MyBase.AddBusinessRules()
+        MyBase.AddInstanceBusinessRules()
     End Sub
     Private Sub AddSharedCommonRules()
         ' Rules: Comment may be up to 100 characters, and start must not be after end, checked

@@ -651,7 +651,7 @@ Public Class Student
 #Region "Validation Rules"
     Protected Overrides Sub AddInstanceBusinessRules()
         AddCustomRules()
-        MyBase.AddBusinessRules()
+        MyBase.AddInstanceBusinessRules()
     End Sub
 
 #End Region
