@@ -348,12 +348,13 @@ Partial Public Class Certificate
             cm.ExecuteNonQuery()
             ' Must run on the same connection directly after the INSERT, since @@IDENTITY returns
             ' the last identity value generated on that connection.
-            Dim ncmTemp As New SqlCeCommand
-            ncmTemp.Connection = cn
-            ncmTemp.CommandType = CommandType.Text
-            ncmTemp.CommandText = "Select @@IDENTITY"
-            Dim id As Object = ncmTemp.ExecuteScalar
-            mCertificateID = CType(id, Integer)
+            Using ncmTemp As New SqlCeCommand
+                ncmTemp.Connection = cn
+                ncmTemp.CommandType = CommandType.Text
+                ncmTemp.CommandText = "Select @@IDENTITY"
+                Dim id As Object = ncmTemp.ExecuteScalar
+                mCertificateID = CType(id, Integer)
+            End Using
 
         End Using
     End Sub

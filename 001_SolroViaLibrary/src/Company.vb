@@ -712,30 +712,31 @@ Public Class Company
                 cm.ExecuteNonQuery()
 
                 'First create another command and set its connection
-                Dim cmd As New SqlCeCommand
-                ' @@IDENTITY has to be read on the same open connection right after the insert. It
-                ' runs as a separate command because SQL Server Compact executes one statement per
-                ' command.
-                cmd.Connection = cn
-                cmd.CommandType = CommandType.Text
-                'Set the command statement You must use the brackets around table names 
-                'that contain spaces
-                cmd.CommandText = "Select @@IDENTITY"
+                Using cmd As New SqlCeCommand
+                    ' @@IDENTITY has to be read on the same open connection right after the insert. It
+                    ' runs as a separate command because SQL Server Compact executes one statement per
+                    ' command.
+                    cmd.Connection = cn
+                    cmd.CommandType = CommandType.Text
+                    'Set the command statement You must use the brackets around table names 
+                    'that contain spaces
+                    cmd.CommandText = "Select @@IDENTITY"
 
-                'Since we are returning a single value, 
-                'we can skip the overhead of an SQLReader and just 
-                'execute ExecuteScalar Generally you would not use 
-                'ExecuteScalar for Inserts unless you were asking 
-                'for the primary key to be returned as below.  
-                'This is typically done when the primary key is 
-                'created by SQL server and not when the primary key is 
-                'created by the client. this is typically the ID Column
-                'and commonly used for an "Autonumber"
+                    'Since we are returning a single value, 
+                    'we can skip the overhead of an SQLReader and just 
+                    'execute ExecuteScalar Generally you would not use 
+                    'ExecuteScalar for Inserts unless you were asking 
+                    'for the primary key to be returned as below.  
+                    'This is typically done when the primary key is 
+                    'created by SQL server and not when the primary key is 
+                    'created by the client. this is typically the ID Column
+                    'and commonly used for an "Autonumber"
 
-                Dim newID = cmd.ExecuteScalar()
-                ' The new key is copied back so that GetIdValue, later updates and self-deletion
-                ' all refer to the row just inserted.
-                mCompanyID = CInt(newID)
+                    Dim newID = cmd.ExecuteScalar()
+                    ' The new key is copied back so that GetIdValue, later updates and self-deletion
+                    ' all refer to the row just inserted.
+                    mCompanyID = CInt(newID)
+                End Using
             End Using
         End Using
     End Sub

@@ -659,14 +659,15 @@ Public Class Course
             cm.ExecuteNonQuery()
 
             ' get the identity value
-            Dim cmd As New SqlCeCommand
-            cmd.Connection = cn
-            cmd.CommandType = CommandType.Text
-            cmd.CommandText = "Select @@IDENTITY"
-            Dim val As Object = cmd.ExecuteScalar()
-            ' The course ID must be set before the child collections are updated in
-            ' DataPortal_Insert.
-            mCourseID = CType(val, Integer)
+            Using cmd As New SqlCeCommand
+                cmd.Connection = cn
+                cmd.CommandType = CommandType.Text
+                cmd.CommandText = "Select @@IDENTITY"
+                Dim val As Object = cmd.ExecuteScalar()
+                ' The course ID must be set before the child collections are updated in
+                ' DataPortal_Insert.
+                mCourseID = CType(val, Integer)
+            End Using
 
         End Using
     End Sub

@@ -957,17 +957,18 @@ Public Class DmvAppointment
             cm.Parameters.AddWithValue("@EntryDate", Date.Now)
             cm.ExecuteNonQuery()
 
-            Dim cmdQuery As New SqlCeCommand
-            cmdQuery.Connection = cn
-            cmdQuery.CommandType = CommandType.Text
-            ' SQL Server Compact runs one statement per command, so the new key is read by a
-            ' second command. @@IDENTITY is scoped to the connection, so this must run on the same
-            ' open connection right after the insert.
-            cmdQuery.CommandText = "Select @@IDENTITY"
-            Dim x As Object = cmdQuery.ExecuteScalar
-            ' Storing the key here lets GetIdValue and any later update or delete target the
-            ' inserted row. Until this runs, a new object's key is 0.
-            mDMVAppointmentID = CInt(x)
+            Using cmdQuery As New SqlCeCommand
+                cmdQuery.Connection = cn
+                cmdQuery.CommandType = CommandType.Text
+                ' SQL Server Compact runs one statement per command, so the new key is read by a
+                ' second command. @@IDENTITY is scoped to the connection, so this must run on the same
+                ' open connection right after the insert.
+                cmdQuery.CommandText = "Select @@IDENTITY"
+                Dim x As Object = cmdQuery.ExecuteScalar
+                ' Storing the key here lets GetIdValue and any later update or delete target the
+                ' inserted row. Until this runs, a new object's key is 0.
+                mDMVAppointmentID = CInt(x)
+            End Using
 
 
         End Using

@@ -811,15 +811,16 @@ Public Class Employee
             cm.ExecuteNonQuery()
             ' SQL Server Compact runs one statement per command, so the identity query has to
             ' be a separate command instead of text appended to the INSERT.
-            Dim cm2 As New SqlCeCommand
-            cm2.Connection = cn
-            cm2.CommandType = CommandType.Text
-            cm2.CommandText = "Select @@IDENTITY"
-            Dim result As Object = cm2.ExecuteScalar
-            ' The new key is read back on the same open connection because @@IDENTITY reports
-            ' the last identity generated on this connection; a different connection would not
-            ' return it. Until this line runs, mEmployeeID stays 0 on a new object.
-            mEmployeeID = CType(result, Integer)
+            Using cm2 As New SqlCeCommand
+                cm2.Connection = cn
+                cm2.CommandType = CommandType.Text
+                cm2.CommandText = "Select @@IDENTITY"
+                Dim result As Object = cm2.ExecuteScalar
+                ' The new key is read back on the same open connection because @@IDENTITY reports
+                ' the last identity generated on this connection; a different connection would not
+                ' return it. Until this line runs, mEmployeeID stays 0 on a new object.
+                mEmployeeID = CType(result, Integer)
+            End Using
         End Using
     End Sub
 

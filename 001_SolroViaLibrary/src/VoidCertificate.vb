@@ -357,14 +357,15 @@ Public Class VoidCertificate
 
                 ' This runs on the same connection right after the insert, so @@IDENTITY gives the
                 ' ID just generated for this row.
-                Dim scmd As New SqlCeCommand
-                scmd.Connection = cn
-                scmd.CommandType = CommandType.Text
-                scmd.CommandText = "Select @@IDENTITY"
-                Dim newID As Object = scmd.ExecuteScalar()
-                ' After this the object's identity matches the database row, so later saves go to
-                ' DataPortal_Update.
-                mVoidCertificateID = CInt(newID)
+                Using scmd As New SqlCeCommand
+                    scmd.Connection = cn
+                    scmd.CommandType = CommandType.Text
+                    scmd.CommandText = "Select @@IDENTITY"
+                    Dim newID As Object = scmd.ExecuteScalar()
+                    ' After this the object's identity matches the database row, so later saves go to
+                    ' DataPortal_Update.
+                    mVoidCertificateID = CInt(newID)
+                End Using
 
             End Using
         End Using
