@@ -569,7 +569,9 @@ Public Class Course
                 cm.Parameters.AddWithValue("@CourseID", criteria.Id)
                 ' SafeDataReader returns empty strings and zeros in place of database nulls.
                 Using dr As New SafeDataReader(cm.ExecuteReader)
-                    dr.Read()
+                    If Not dr.Read() Then
+                        Throw New DataException("Course not found")
+                    End If
                     With dr
                         mCourseID = .GetInt32("CourseID")
 

@@ -873,7 +873,9 @@ Public Class DmvAppointment
 
 
     Private Sub FetchObject(ByVal dr As Csla.Data.SafeDataReader)
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New DataException("DMV appointment not found")
+        End If
         mStudentID = dr.GetInt32("StudentID")
         mFirstName = dr.GetString("FirstName")
         mMiddleName = dr.GetString("MiddleName")

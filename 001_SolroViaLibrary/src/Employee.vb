@@ -764,7 +764,9 @@ Public Class Employee
     ''' </summary>
     Private Sub FetchObject(ByVal dr As SafeDataReader)
         ' use .Item(columnNumber) or .Item("columnName") to access data from dr
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New DataException("Employee not found")
+        End If
         mEmployeeID = dr.GetInt32("EmployeeID")
         mEmployeeTypeID = dr.GetInt32("EmployeeTypeID")
         mEmployeeStatusID = dr.GetInt32("EmployeeStatusID")

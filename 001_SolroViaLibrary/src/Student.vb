@@ -866,7 +866,9 @@ Public Class Student
     End Sub
 
     Private Sub FetchObject(ByVal dr As SafeDataReader)
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New DataException("Student not found")
+        End If
         mStudentID = dr.GetInt32("StudentID")
         mMatchcode = dr.GetString("Matchcode")
         ' Seeds the working builder with the stored code, so later setters overwrite slices of the

@@ -1056,7 +1056,9 @@ Imports Csla.Validation
                         ' The fields are set straight from the reader and bypass the setters.
                         ' Casing is not reapplied to stored text, and the load does not mark
                         ' the object dirty.
-                        dr.Read()
+                        If Not dr.Read() Then
+                            Throw New DataException("Traffic school record not found")
+                        End If
 
                         With dr
                             mTrafficSchoolID = .GetInt32("TrafficSchoolID")

@@ -260,7 +260,9 @@ Public Class UserRoot
     End Sub
 
     Private Sub FetchObject(ByVal dr As SafeDataReader)
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New DataException("User not found")
+        End If
         mUserName = dr.GetString("username")
         mPassword = dr.GetString("password")
         mOldUserName = mUserName

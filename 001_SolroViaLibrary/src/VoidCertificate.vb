@@ -313,7 +313,9 @@ Public Class VoidCertificate
                     ' SafeDataReader returns 0, an empty string or an empty SmartDate for NULL
                     ' columns instead of throwing.
                     Using dr As Csla.Data.SafeDataReader = New Csla.Data.SafeDataReader(.ExecuteReader)
-                        dr.Read()
+                        If Not dr.Read() Then
+                            Throw New DataException("Void certificate not found")
+                        End If
                         With dr
                             mVoidCertificateID = .GetInt32("VoidCertificateID")
                             mCertificateTypeID = .GetInt32("CertificateTypeID")
