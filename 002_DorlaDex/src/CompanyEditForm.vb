@@ -197,10 +197,11 @@ Public NotInheritable Class CompanyEditForm
     Private Sub OKButton_Click(ByVal Sender As Object, ByVal e As System.EventArgs) _
         Handles okButton.Click
 
-        ' The parent form closes whether or not the save succeeded; a failure is only reported by
-        ' the message box.
+        ' A successful save replaces mCompany; after a failure the message box shows and the
+        ' edits stay open.
+        Dim previousCompany As SolroVia.Library.Company = mCompany
         SaveChanges(False)
-        Close()
+        If mCompany IsNot previousCompany Then Close()
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal Sender As Object, ByVal e As System.EventArgs) _
@@ -225,8 +226,8 @@ Public NotInheritable Class CompanyEditForm
     Private Sub Company_PropertyChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Handles mCompany.PropertyChanged
         ' Re-evaluated on every property change, so OK and Apply are off while any rule on the
         ' object is broken.
-        Me.okButton.Enabled = Me.mCompany.IsValid
-        Me.applyButton.Enabled = Me.mCompany.IsValid
+        Me.okButton.Enabled = SolroVia.Library.Company.CanEditObject() AndAlso Me.mCompany.IsValid
+        Me.applyButton.Enabled = SolroVia.Library.Company.CanEditObject() AndAlso Me.mCompany.IsValid
     End Sub
 
 #End Region

@@ -116,9 +116,11 @@ Public NotInheritable Class DmvAppointmentEditForm
     End Sub
 
     Private Sub SaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OKButton.Click
-        ' Passing False skips the rebind before Close runs.
+        ' Passing False skips the rebind before Close runs. Close runs only when the save
+        ' succeeded, which replaces mDMV.
+        Dim previousDMV As DmvAppointment = Me.mDMV
         TrySave(False)
-        Me.Close()
+        If Me.mDMV IsNot previousDMV Then Me.Close()
     End Sub
 
     Private Sub Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click

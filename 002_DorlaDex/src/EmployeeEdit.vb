@@ -118,10 +118,11 @@ Public Class EmployeeEdit
 
     ' 저장 후 창 닫기(종료 버튼 클릭과 같음)
     Private Sub Accept_Done(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        ' HandleSaveAction reports save errors itself, so Close() runs whether or not the save
-        ' succeeded.
+        ' HandleSaveAction reports save errors itself and replaces mEmployee only on success, so
+        ' Close() runs only then.
+        Dim previousEmployee As Employee = mEmployee
         HandleSaveAction(False)
-        Close()
+        If mEmployee IsNot previousEmployee Then Close()
     End Sub
 
     ' 저장하지만 창을 닫지 않음

@@ -105,8 +105,8 @@ Public NotInheritable Class TrafficSchoolForm
         Me.ApplyButton.Enabled = CanEdit
         Me.Cancel_Button.Enabled = CanEdit
 
-        Me.OKButton.Enabled = mTrafficSchool.IsValid
-        Me.ApplyButton.Enabled = mTrafficSchool.IsValid
+        Me.OKButton.Enabled = CanEdit AndAlso mTrafficSchool.IsValid
+        Me.ApplyButton.Enabled = CanEdit AndAlso mTrafficSchool.IsValid
     End Sub
 
 
@@ -173,10 +173,11 @@ Public NotInheritable Class TrafficSchoolForm
     End Sub
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        Dim previousSchool As SolroVia.Library.TrafficSchool = mTrafficSchool
         ApplySave(False)
-        ' Close runs whether or not the save succeeded, and no rebind is done because the panel is
-        ' closing.
-        Close()
+        ' A successful save replaces mTrafficSchool; only then does the panel close, so no rebind
+        ' is done.
+        If mTrafficSchool IsNot previousSchool Then Close()
 
     End Sub
 
@@ -202,8 +203,8 @@ Public NotInheritable Class TrafficSchoolForm
         ' enable or disable Save button based on
         ' business rules
         OKButton.Enabled = mTrafficSchool.IsSavable
-        Me.OKButton.Enabled = mTrafficSchool.IsValid
-        Me.ApplyButton.Enabled = mTrafficSchool.IsValid
+        Me.OKButton.Enabled = SolroVia.Library.TrafficSchool.CanEditObject() AndAlso mTrafficSchool.IsValid
+        Me.ApplyButton.Enabled = SolroVia.Library.TrafficSchool.CanEditObject() AndAlso mTrafficSchool.IsValid
 
     End Sub
 #End Region

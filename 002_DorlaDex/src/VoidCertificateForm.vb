@@ -110,8 +110,9 @@ Public NotInheritable Class VoidCertificateForm
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
 
+        Dim previousVoidCertificate As VoidCertificate = mVoidCertificate
         Apply(False)
-        Me.Close()
+        If mVoidCertificate IsNot previousVoidCertificate Then Me.Close()
 
     End Sub
 
