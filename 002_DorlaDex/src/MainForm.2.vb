@@ -19,49 +19,49 @@ Partial Public Class MainForm
     Friend WithEvents IconList As System.Windows.Forms.ImageList
     Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
     Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UndoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RedoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoginMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitProgramMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StudentListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CourseListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmployeeListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrafficSchoolListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartupFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DmvWebSiteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TrafficSchoolSecondMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FindMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MainToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolsDropDown As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddStudentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GovernmentRecordsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateCourseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents EditSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ViewDropDown As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents NewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenStudentMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CoursesMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RecentSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents HeaderLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents StatisticsLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolbarSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TitleLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents SaveButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents UserLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents LogoutButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ButtonSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents PrintButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ExitProgramButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents LanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DmvAppointmentListMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZoomInMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZoomOutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DatabaseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupDatabaseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RestoreDatabaseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WindowMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ArrangeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CascadeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TileMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MinimizeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CloseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CertificateReportsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DriverEducationCertificatesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtwCertificatesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StudentLicenseCertificatesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EdTrainingCertificatesMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DmvAppointmentsMenuItemTwo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusBarMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>

@@ -139,7 +139,7 @@ Partial Public Class MainForm
 	End Sub
 
 
-	Private Sub OnLogoutClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+	Private Sub OnLogoutClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoutButton.Click
 		ShowLogin()
 	End Sub
 
@@ -161,8 +161,8 @@ Partial Public Class MainForm
 			Dim p As System.Security.Principal.IPrincipal = Csla.ApplicationContext.User
 			If My.Forms.LoginForm.DialogResult = Windows.Forms.DialogResult.OK Then
 				If p.Identity.IsAuthenticated Then
-					TitleLabel.Text = "User:  " & p.Identity.Name
-					SaveButton.Text = "Logout"
+					UserLabel.Text = "User:  " & p.Identity.Name
+					LogoutButton.Text = "Logout"
 					Me.Show()
 					Exit For
 				Else
@@ -281,7 +281,7 @@ Partial Public Class MainForm
 		End Using
 	End Sub
 
-	Private Sub OnOpenStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewMenuItem.Click
+	Private Sub OnOpenStudentClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenStudentMenuItem.Click
 		Dim selStudent As StudentSearch = New StudentSearch
 		selStudent.Text = "Edit Student"
 		If selStudent.ShowDialog() = DialogResult.OK Then

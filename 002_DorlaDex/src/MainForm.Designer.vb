@@ -18,9 +18,9 @@ Partial Class MainForm
         Me.IconList = New System.Windows.Forms.ImageList(Me._components)
         Me.MainMenu = New System.Windows.Forms.MenuStrip
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LoginMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CompanyInformationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitProgramMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StudentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.NewStudentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -42,30 +42,30 @@ Partial Class MainForm
         Me.DmvAppointmentToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
         Me.NewDMVAppointmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SelectStudentToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem
-        Me.NewStudentToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.BlankDmvAppointmentMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditDMVAppointmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeleteDMVAppointmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.VoidCertificateToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
         Me.NewVoidCertificateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditVoidCertificateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeleteVoidCertificateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UndoMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RedoMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.LanguageMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ListsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StudentListMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CourseListMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EmployeeListMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrafficSchoolListMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DmvAppointmentListMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.VoidCertificatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReportsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TrafficSchoolSecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FindMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WordReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ReportViewerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ArrangeMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CascadeMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TileMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MinimizeMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CloseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CertificateReportsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DriverEducationCertificatesMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.BtwCertificatesMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StudentLicenseCertificatesMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EdTrainingCertificatesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DmvAppointmentsMenuItemTwo = New System.Windows.Forms.ToolStripMenuItem
         Me.StatusBarMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -79,8 +79,8 @@ Partial Class MainForm
         Me.PerDayMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PerWeekMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZoomInMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZoomOutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.BackupDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RestoreDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UsersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditUsersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -91,30 +91,30 @@ Partial Class MainForm
         Me.LessonTypesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditLessonTypesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WindowMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StartupFileMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DmvWebSiteMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CheckForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RegisterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip
         Me.ToolsDropDown = New System.Windows.Forms.ToolStripDropDownButton
-        Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AddStudentMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GovernmentRecordsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CreateCourseMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripDropDownButton2 = New System.Windows.Forms.ToolStripButton
+        Me.AppointmentSchedulerButton = New System.Windows.Forms.ToolStripButton
         Me.EditSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.ViewDropDown = New System.Windows.Forms.ToolStripDropDownButton
-        Me.NewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenStudentMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CoursesMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RecentSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.HeaderLabel = New System.Windows.Forms.ToolStripLabel
+        Me.StatisticsLabel = New System.Windows.Forms.ToolStripLabel
         Me.ToolbarSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.TitleLabel = New System.Windows.Forms.ToolStripLabel
-        Me.SaveButton = New System.Windows.Forms.ToolStripButton
+        Me.UserLabel = New System.Windows.Forms.ToolStripLabel
+        Me.LogoutButton = New System.Windows.Forms.ToolStripButton
         Me.ButtonSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.PrintButton = New System.Windows.Forms.ToolStripButton
+        Me.ExitProgramButton = New System.Windows.Forms.ToolStripButton
         Me.ContentPanel = New System.Windows.Forms.Panel
         Me.StatusBar.SuspendLayout()
         Me.MainMenu.SuspendLayout()
@@ -202,7 +202,7 @@ Partial Class MainForm
         '
         'MainMenu
         '
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.EditToolStripMenuItem, Me.EditMenuItem, Me.ViewMenuItem, Me.ToolsMenu, Me.WindowMenuItem, Me.CutMenuItem})
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.EditToolStripMenuItem, Me.ListsMenuItem, Me.ReportsMenuItem, Me.ToolsMenu, Me.WindowMenuItem, Me.HelpMenuItem})
         Me.MainMenu.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu.Name = "_menuStrip"
         Me.MainMenu.Size = New System.Drawing.Size(862, 24)
@@ -211,17 +211,17 @@ Partial Class MainForm
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.CompanyInformationToolStripMenuItem, Me.SaveMenuItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoginMenuItem, Me.CompanyInformationToolStripMenuItem, Me.ExitProgramMenuItem})
         Me.FileMenuItem.Name = "FileMenu"
         Me.FileMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileMenuItem.Text = "&File"
         '
-        'OpenMenuItem
+        'LoginMenuItem
         '
-        Me.OpenMenuItem.Image = ImageResources.GetBitmap059()
-        Me.OpenMenuItem.Name = "NewMDIWindowMenuItem"
-        Me.OpenMenuItem.Size = New System.Drawing.Size(192, 22)
-        Me.OpenMenuItem.Text = "&New MDI Window"
+        Me.LoginMenuItem.Image = ImageResources.GetBitmap059()
+        Me.LoginMenuItem.Name = "NewMDIWindowMenuItem"
+        Me.LoginMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.LoginMenuItem.Text = "&New MDI Window"
         '
         'CompanyInformationToolStripMenuItem
         '
@@ -230,12 +230,12 @@ Partial Class MainForm
         Me.CompanyInformationToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
         Me.CompanyInformationToolStripMenuItem.Text = "&Open MDI Window"
         '
-        'SaveMenuItem
+        'ExitProgramMenuItem
         '
-        Me.SaveMenuItem.Image = ImageResources.GetBitmap025()
-        Me.SaveMenuItem.Name = "_CloseMDIWindoToolStripMenuItem"
-        Me.SaveMenuItem.Size = New System.Drawing.Size(192, 22)
-        Me.SaveMenuItem.Text = "Close &MDI Window"
+        Me.ExitProgramMenuItem.Image = ImageResources.GetBitmap025()
+        Me.ExitProgramMenuItem.Name = "_CloseMDIWindoToolStripMenuItem"
+        Me.ExitProgramMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.ExitProgramMenuItem.Text = "Close &MDI Window"
         '
         'EditToolStripMenuItem
         '
@@ -378,7 +378,7 @@ Partial Class MainForm
         '
         'NewDMVAppointmentToolStripMenuItem
         '
-        Me.NewDMVAppointmentToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectStudentToolStripMenuItem4, Me.NewStudentToolStripMenuItem3})
+        Me.NewDMVAppointmentToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectStudentToolStripMenuItem4, Me.BlankDmvAppointmentMenuItem})
         Me.NewDMVAppointmentToolStripMenuItem.Image = ImageResources.GetBitmap036()
         Me.NewDMVAppointmentToolStripMenuItem.Name = ResourceStrings.GetString(-1516737369)
         Me.NewDMVAppointmentToolStripMenuItem.Size = New System.Drawing.Size(210, 22)
@@ -391,13 +391,13 @@ Partial Class MainForm
         Me.SelectStudentToolStripMenuItem4.Size = New System.Drawing.Size(149, 22)
         Me.SelectStudentToolStripMenuItem4.Text = ResourceStrings.GetString(-1516740156)
         '
-        'NewStudentToolStripMenuItem3
+        'BlankDmvAppointmentMenuItem
         '
-        Me.NewStudentToolStripMenuItem3.Image = ImageResources.GetBitmap089()
-        Me.NewStudentToolStripMenuItem3.Name = ResourceStrings.GetString(-1516737332)
-        Me.NewStudentToolStripMenuItem3.Size = New System.Drawing.Size(149, 22)
-        Me.NewStudentToolStripMenuItem3.Text = "L&eave"
-        Me.NewStudentToolStripMenuItem3.Visible = False
+        Me.BlankDmvAppointmentMenuItem.Image = ImageResources.GetBitmap089()
+        Me.BlankDmvAppointmentMenuItem.Name = ResourceStrings.GetString(-1516737332)
+        Me.BlankDmvAppointmentMenuItem.Size = New System.Drawing.Size(149, 22)
+        Me.BlankDmvAppointmentMenuItem.Text = "L&eave"
+        Me.BlankDmvAppointmentMenuItem.Visible = False
         '
         'EditDMVAppointmentToolStripMenuItem
         '
@@ -442,48 +442,48 @@ Partial Class MainForm
         Me.DeleteVoidCertificateToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
         Me.DeleteVoidCertificateToolStripMenuItem.Text = ResourceStrings.GetString(-1516737894)
         '
-        'EditMenuItem
+        'ListsMenuItem
         '
-        Me.EditMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem, Me.PrintMenuItem, Me.UndoMenuItem, Me.RedoMenuItem, Me.LanguageMenuItem, Me.VoidCertificatesToolStripMenuItem})
-        Me.EditMenuItem.Name = "ViewMenu"
-        Me.EditMenuItem.Size = New System.Drawing.Size(44, 20)
-        Me.EditMenuItem.Text = "&View"
+        Me.ListsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StudentListMenuItem, Me.CourseListMenuItem, Me.EmployeeListMenuItem, Me.TrafficSchoolListMenuItem, Me.DmvAppointmentListMenuItem, Me.VoidCertificatesToolStripMenuItem})
+        Me.ListsMenuItem.Name = "ViewMenu"
+        Me.ListsMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.ListsMenuItem.Text = "&View"
         '
-        'ExitMenuItem
+        'StudentListMenuItem
         '
-        Me.ExitMenuItem.Image = ImageResources.GetBitmap053()
-        Me.ExitMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.ExitMenuItem.Name = ResourceStrings.GetString(-1516737828)
-        Me.ExitMenuItem.Size = New System.Drawing.Size(179, 22)
-        Me.ExitMenuItem.Text = ResourceStrings.GetString(-1516737757)
+        Me.StudentListMenuItem.Image = ImageResources.GetBitmap053()
+        Me.StudentListMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.StudentListMenuItem.Name = ResourceStrings.GetString(-1516737828)
+        Me.StudentListMenuItem.Size = New System.Drawing.Size(179, 22)
+        Me.StudentListMenuItem.Text = ResourceStrings.GetString(-1516737757)
         '
-        'PrintMenuItem
+        'CourseListMenuItem
         '
-        Me.PrintMenuItem.Image = ImageResources.GetBitmap047()
-        Me.PrintMenuItem.Name = ResourceStrings.GetString(-1516737769)
-        Me.PrintMenuItem.Size = New System.Drawing.Size(179, 22)
-        Me.PrintMenuItem.Text = ResourceStrings.GetString(-1516737675)
+        Me.CourseListMenuItem.Image = ImageResources.GetBitmap047()
+        Me.CourseListMenuItem.Name = ResourceStrings.GetString(-1516737769)
+        Me.CourseListMenuItem.Size = New System.Drawing.Size(179, 22)
+        Me.CourseListMenuItem.Text = ResourceStrings.GetString(-1516737675)
         '
-        'UndoMenuItem
+        'EmployeeListMenuItem
         '
-        Me.UndoMenuItem.Image = ImageResources.GetBitmap048()
-        Me.UndoMenuItem.Name = ResourceStrings.GetString(-1516737688)
-        Me.UndoMenuItem.Size = New System.Drawing.Size(179, 22)
-        Me.UndoMenuItem.Text = ResourceStrings.GetString(-1516737716)
+        Me.EmployeeListMenuItem.Image = ImageResources.GetBitmap048()
+        Me.EmployeeListMenuItem.Name = ResourceStrings.GetString(-1516737688)
+        Me.EmployeeListMenuItem.Size = New System.Drawing.Size(179, 22)
+        Me.EmployeeListMenuItem.Text = ResourceStrings.GetString(-1516737716)
         '
-        'RedoMenuItem
+        'TrafficSchoolListMenuItem
         '
-        Me.RedoMenuItem.Image = ImageResources.GetBitmap052()
-        Me.RedoMenuItem.Name = ResourceStrings.GetString(-1516737631)
-        Me.RedoMenuItem.Size = New System.Drawing.Size(179, 22)
-        Me.RedoMenuItem.Text = ResourceStrings.GetString(-1516737650)
+        Me.TrafficSchoolListMenuItem.Image = ImageResources.GetBitmap052()
+        Me.TrafficSchoolListMenuItem.Name = ResourceStrings.GetString(-1516737631)
+        Me.TrafficSchoolListMenuItem.Size = New System.Drawing.Size(179, 22)
+        Me.TrafficSchoolListMenuItem.Text = ResourceStrings.GetString(-1516737650)
         '
-        'LanguageMenuItem
+        'DmvAppointmentListMenuItem
         '
-        Me.LanguageMenuItem.Image = ImageResources.GetBitmap050()
-        Me.LanguageMenuItem.Name = ResourceStrings.GetString(-1516737563)
-        Me.LanguageMenuItem.Size = New System.Drawing.Size(179, 22)
-        Me.LanguageMenuItem.Text = ResourceStrings.GetString(-1516737588)
+        Me.DmvAppointmentListMenuItem.Image = ImageResources.GetBitmap050()
+        Me.DmvAppointmentListMenuItem.Name = ResourceStrings.GetString(-1516737563)
+        Me.DmvAppointmentListMenuItem.Size = New System.Drawing.Size(179, 22)
+        Me.DmvAppointmentListMenuItem.Text = ResourceStrings.GetString(-1516737588)
         '
         'VoidCertificatesToolStripMenuItem
         '
@@ -493,12 +493,12 @@ Partial Class MainForm
         Me.VoidCertificatesToolStripMenuItem.Text = ResourceStrings.GetString(-1516738548)
         Me.VoidCertificatesToolStripMenuItem.Visible = False
         '
-        'ViewMenuItem
+        'ReportsMenuItem
         '
-        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrafficSchoolSecondMenuItem, Me.ArrangeMenuItem, Me.DmvAppointmentsMenuItemTwo, Me.ExtraMenuItem, Me.VoidCertificatesToolStripMenuItem1, Me.PaymentsReportToolStripMenuItem, Me.AppointmentsReportMenuItem})
-        Me.ViewMenuItem.Name = "FavoritesMenu"
-        Me.ViewMenuItem.Size = New System.Drawing.Size(59, 20)
-        Me.ViewMenuItem.Text = "&Library"
+        Me.ReportsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrafficSchoolSecondMenuItem, Me.CertificateReportsMenuItem, Me.DmvAppointmentsMenuItemTwo, Me.ExtraMenuItem, Me.VoidCertificatesToolStripMenuItem1, Me.PaymentsReportToolStripMenuItem, Me.AppointmentsReportMenuItem})
+        Me.ReportsMenuItem.Name = "FavoritesMenu"
+        Me.ReportsMenuItem.Size = New System.Drawing.Size(59, 20)
+        Me.ReportsMenuItem.Text = "&Library"
         '
         'TrafficSchoolSecondMenuItem
         '
@@ -530,41 +530,41 @@ Partial Class MainForm
         Me.ReportViewerToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
         Me.ReportViewerToolStripMenuItem.Text = "&Table"
         '
-        'ArrangeMenuItem
+        'CertificateReportsMenuItem
         '
-        Me.ArrangeMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CascadeMenuItem, Me.TileMenuItem, Me.MinimizeMenuItem, Me.CloseMenuItem, Me.AllToolStripMenuItem})
-        Me.ArrangeMenuItem.Image = ImageResources.GetBitmap088()
-        Me.ArrangeMenuItem.Name = ResourceStrings.GetString(-1516738193)
-        Me.ArrangeMenuItem.Size = New System.Drawing.Size(205, 22)
-        Me.ArrangeMenuItem.Text = ResourceStrings.GetString(-1516738225)
+        Me.CertificateReportsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DriverEducationCertificatesMenuItem, Me.BtwCertificatesMenuItem, Me.StudentLicenseCertificatesMenuItem, Me.EdTrainingCertificatesMenuItem, Me.AllToolStripMenuItem})
+        Me.CertificateReportsMenuItem.Image = ImageResources.GetBitmap088()
+        Me.CertificateReportsMenuItem.Name = ResourceStrings.GetString(-1516738193)
+        Me.CertificateReportsMenuItem.Size = New System.Drawing.Size(205, 22)
+        Me.CertificateReportsMenuItem.Text = ResourceStrings.GetString(-1516738225)
         '
-        'CascadeMenuItem
+        'DriverEducationCertificatesMenuItem
         '
-        Me.CascadeMenuItem.Image = ImageResources.GetBitmap005()
-        Me.CascadeMenuItem.Name = ResourceStrings.GetString(-1516738113)
-        Me.CascadeMenuItem.Size = New System.Drawing.Size(226, 22)
-        Me.CascadeMenuItem.Text = ResourceStrings.GetString(-1516742068)
+        Me.DriverEducationCertificatesMenuItem.Image = ImageResources.GetBitmap005()
+        Me.DriverEducationCertificatesMenuItem.Name = ResourceStrings.GetString(-1516738113)
+        Me.DriverEducationCertificatesMenuItem.Size = New System.Drawing.Size(226, 22)
+        Me.DriverEducationCertificatesMenuItem.Text = ResourceStrings.GetString(-1516742068)
         '
-        'TileMenuItem
+        'BtwCertificatesMenuItem
         '
-        Me.TileMenuItem.Image = ImageResources.GetBitmap021()
-        Me.TileMenuItem.Name = ResourceStrings.GetString(-1516738173)
-        Me.TileMenuItem.Size = New System.Drawing.Size(226, 22)
-        Me.TileMenuItem.Text = ResourceStrings.GetString(-1516741988)
+        Me.BtwCertificatesMenuItem.Image = ImageResources.GetBitmap021()
+        Me.BtwCertificatesMenuItem.Name = ResourceStrings.GetString(-1516738173)
+        Me.BtwCertificatesMenuItem.Size = New System.Drawing.Size(226, 22)
+        Me.BtwCertificatesMenuItem.Text = ResourceStrings.GetString(-1516741988)
         '
-        'MinimizeMenuItem
+        'StudentLicenseCertificatesMenuItem
         '
-        Me.MinimizeMenuItem.Image = ImageResources.GetBitmap035()
-        Me.MinimizeMenuItem.Name = ResourceStrings.GetString(-1516738080)
-        Me.MinimizeMenuItem.Size = New System.Drawing.Size(226, 22)
-        Me.MinimizeMenuItem.Text = ResourceStrings.GetString(-1516741936)
+        Me.StudentLicenseCertificatesMenuItem.Image = ImageResources.GetBitmap035()
+        Me.StudentLicenseCertificatesMenuItem.Name = ResourceStrings.GetString(-1516738080)
+        Me.StudentLicenseCertificatesMenuItem.Size = New System.Drawing.Size(226, 22)
+        Me.StudentLicenseCertificatesMenuItem.Text = ResourceStrings.GetString(-1516741936)
         '
-        'CloseMenuItem
+        'EdTrainingCertificatesMenuItem
         '
-        Me.CloseMenuItem.Image = ImageResources.GetBitmap036()
-        Me.CloseMenuItem.Name = ResourceStrings.GetString(-1516738102)
-        Me.CloseMenuItem.Size = New System.Drawing.Size(226, 22)
-        Me.CloseMenuItem.Text = ResourceStrings.GetString(-1516759512)
+        Me.EdTrainingCertificatesMenuItem.Image = ImageResources.GetBitmap036()
+        Me.EdTrainingCertificatesMenuItem.Name = ResourceStrings.GetString(-1516738102)
+        Me.EdTrainingCertificatesMenuItem.Size = New System.Drawing.Size(226, 22)
+        Me.EdTrainingCertificatesMenuItem.Text = ResourceStrings.GetString(-1516759512)
         '
         'AllToolStripMenuItem
         '
@@ -658,25 +658,25 @@ Partial Class MainForm
         '
         'ToolsMenu
         '
-        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomInMenuItem, Me.UsersToolStripMenuItem, Me.CourseTypesToolStripMenuItem, Me.CertificateTypesToolStripMenuItem, Me.LessonTypesMenuItem})
+        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DatabaseMenuItem, Me.UsersToolStripMenuItem, Me.CourseTypesToolStripMenuItem, Me.CertificateTypesToolStripMenuItem, Me.LessonTypesMenuItem})
         Me.ToolsMenu.Name = ResourceStrings.GetString(-1516759979)
         Me.ToolsMenu.Size = New System.Drawing.Size(48, 20)
         Me.ToolsMenu.Text = ResourceStrings.GetString(-1516759882)
         '
-        'ZoomInMenuItem
+        'DatabaseMenuItem
         '
-        Me.ZoomInMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomOutMenuItem, Me.RestoreDatabaseMenuItem})
-        Me.ZoomInMenuItem.Image = ImageResources.GetBitmap026()
-        Me.ZoomInMenuItem.Name = ResourceStrings.GetString(-1516759901)
-        Me.ZoomInMenuItem.Size = New System.Drawing.Size(162, 22)
-        Me.ZoomInMenuItem.Text = ResourceStrings.GetString(-1516759933)
+        Me.DatabaseMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BackupDatabaseMenuItem, Me.RestoreDatabaseMenuItem})
+        Me.DatabaseMenuItem.Image = ImageResources.GetBitmap026()
+        Me.DatabaseMenuItem.Name = ResourceStrings.GetString(-1516759901)
+        Me.DatabaseMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.DatabaseMenuItem.Text = ResourceStrings.GetString(-1516759933)
         '
-        'ZoomOutMenuItem
+        'BackupDatabaseMenuItem
         '
-        Me.ZoomOutMenuItem.Image = ImageResources.GetBitmap029()
-        Me.ZoomOutMenuItem.Name = ResourceStrings.GetString(-1516759822)
-        Me.ZoomOutMenuItem.Size = New System.Drawing.Size(164, 22)
-        Me.ZoomOutMenuItem.Text = ResourceStrings.GetString(-1516759852)
+        Me.BackupDatabaseMenuItem.Image = ImageResources.GetBitmap029()
+        Me.BackupDatabaseMenuItem.Name = ResourceStrings.GetString(-1516759822)
+        Me.BackupDatabaseMenuItem.Size = New System.Drawing.Size(164, 22)
+        Me.BackupDatabaseMenuItem.Text = ResourceStrings.GetString(-1516759852)
         '
         'RestoreDatabaseMenuItem
         '
@@ -748,26 +748,26 @@ Partial Class MainForm
         Me.WindowMenuItem.Size = New System.Drawing.Size(80, 20)
         Me.WindowMenuItem.Text = "Help/About"
         '
-        'CutMenuItem
+        'HelpMenuItem
         '
-        Me.CutMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem, Me.CheckForUpdatesToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.DeleteMenuItem})
-        Me.CutMenuItem.Name = ResourceStrings.GetString(-1516760367)
-        Me.CutMenuItem.Size = New System.Drawing.Size(44, 20)
-        Me.CutMenuItem.Text = ResourceStrings.GetString(-1516760371)
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartupFileMenuItem, Me.DmvWebSiteMenuItem, Me.CheckForUpdatesToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.AboutMenuItem})
+        Me.HelpMenuItem.Name = ResourceStrings.GetString(-1516760367)
+        Me.HelpMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.HelpMenuItem.Text = ResourceStrings.GetString(-1516760371)
         '
-        'CopyMenuItem
+        'StartupFileMenuItem
         '
-        Me.CopyMenuItem.Image = ImageResources.GetBitmap055()
-        Me.CopyMenuItem.Name = ResourceStrings.GetString(-1516760263)
-        Me.CopyMenuItem.Size = New System.Drawing.Size(183, 22)
-        Me.CopyMenuItem.Text = ResourceStrings.GetString(-1516760318)
+        Me.StartupFileMenuItem.Image = ImageResources.GetBitmap055()
+        Me.StartupFileMenuItem.Name = ResourceStrings.GetString(-1516760263)
+        Me.StartupFileMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.StartupFileMenuItem.Text = ResourceStrings.GetString(-1516760318)
         '
-        'PasteMenuItem
+        'DmvWebSiteMenuItem
         '
-        Me.PasteMenuItem.Image = ImageResources.GetBitmap013()
-        Me.PasteMenuItem.Name = ResourceStrings.GetString(-1516760201)
-        Me.PasteMenuItem.Size = New System.Drawing.Size(183, 22)
-        Me.PasteMenuItem.Text = ResourceStrings.GetString(-1516760236)
+        Me.DmvWebSiteMenuItem.Image = ImageResources.GetBitmap013()
+        Me.DmvWebSiteMenuItem.Name = ResourceStrings.GetString(-1516760201)
+        Me.DmvWebSiteMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.DmvWebSiteMenuItem.Text = ResourceStrings.GetString(-1516760236)
         '
         'CheckForUpdatesToolStripMenuItem
         '
@@ -784,16 +784,16 @@ Partial Class MainForm
         Me.RegisterToolStripMenuItem.Text = ResourceStrings.GetString(-1516760083)
         Me.RegisterToolStripMenuItem.Visible = False
         '
-        'DeleteMenuItem
+        'AboutMenuItem
         '
-        Me.DeleteMenuItem.Image = ImageResources.GetBitmap058()
-        Me.DeleteMenuItem.Name = ResourceStrings.GetString(-1516760128)
-        Me.DeleteMenuItem.Size = New System.Drawing.Size(183, 22)
-        Me.DeleteMenuItem.Text = ResourceStrings.GetString(-1516761048)
+        Me.AboutMenuItem.Image = ImageResources.GetBitmap058()
+        Me.AboutMenuItem.Name = ResourceStrings.GetString(-1516760128)
+        Me.AboutMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.AboutMenuItem.Text = ResourceStrings.GetString(-1516761048)
         '
         'MainToolStrip
         '
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsDropDown, Me.FileSeparator, Me.ToolStripDropDownButton2, Me.EditSeparator, Me.ViewDropDown, Me.RecentSeparator, Me.HeaderLabel, Me.ToolbarSeparator, Me.TitleLabel, Me.SaveButton, Me.ButtonSeparator, Me.PrintButton})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsDropDown, Me.FileSeparator, Me.AppointmentSchedulerButton, Me.EditSeparator, Me.ViewDropDown, Me.RecentSeparator, Me.StatisticsLabel, Me.ToolbarSeparator, Me.UserLabel, Me.LogoutButton, Me.ButtonSeparator, Me.ExitProgramButton})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 24)
         Me.MainToolStrip.Name = "_toolStrip"
         Me.MainToolStrip.Size = New System.Drawing.Size(862, 25)
@@ -802,47 +802,47 @@ Partial Class MainForm
         '
         'ToolsDropDown
         '
-        Me.ToolsDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsMenuItem, Me.AboutMenuItem})
+        Me.ToolsDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddStudentMenuItem, Me.GovernmentRecordsMenuItem})
         Me.ToolsDropDown.Image = ImageResources.GetBitmap079()
         Me.ToolsDropDown.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolsDropDown.Name = "_ActionDropDownButton"
         Me.ToolsDropDown.Size = New System.Drawing.Size(60, 22)
         Me.ToolsDropDown.Text = "&Action"
         '
-        'OptionsMenuItem
+        'AddStudentMenuItem
         '
-        Me.OptionsMenuItem.Image = ImageResources.GetBitmap088()
-        Me.OptionsMenuItem.Name = "_NewToolStripMenuItem1"
-        Me.OptionsMenuItem.Size = New System.Drawing.Size(115, 22)
-        Me.OptionsMenuItem.Text = "Atten&dance"
+        Me.AddStudentMenuItem.Image = ImageResources.GetBitmap088()
+        Me.AddStudentMenuItem.Name = "_NewToolStripMenuItem1"
+        Me.AddStudentMenuItem.Size = New System.Drawing.Size(115, 22)
+        Me.AddStudentMenuItem.Text = "Atten&dance"
         '
-        'AboutMenuItem
+        'GovernmentRecordsMenuItem
         '
-        Me.AboutMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpMenuItem})
-        Me.AboutMenuItem.Image = ImageResources.GetBitmap009()
-        Me.AboutMenuItem.Name = "_OpenToolStripMenuItem1"
-        Me.AboutMenuItem.Size = New System.Drawing.Size(115, 22)
-        Me.AboutMenuItem.Text = "Gove&rnment Records"
+        Me.GovernmentRecordsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateCourseMenuItem})
+        Me.GovernmentRecordsMenuItem.Image = ImageResources.GetBitmap009()
+        Me.GovernmentRecordsMenuItem.Name = "_OpenToolStripMenuItem1"
+        Me.GovernmentRecordsMenuItem.Size = New System.Drawing.Size(115, 22)
+        Me.GovernmentRecordsMenuItem.Text = "Gove&rnment Records"
         '
-        'HelpMenuItem
+        'CreateCourseMenuItem
         '
-        Me.HelpMenuItem.Image = ImageResources.GetBitmap062()
-        Me.HelpMenuItem.Name = ResourceStrings.GetString(-1516760941)
-        Me.HelpMenuItem.Size = New System.Drawing.Size(149, 22)
-        Me.HelpMenuItem.Text = ResourceStrings.GetString(-1516740156)
+        Me.CreateCourseMenuItem.Image = ImageResources.GetBitmap062()
+        Me.CreateCourseMenuItem.Name = ResourceStrings.GetString(-1516760941)
+        Me.CreateCourseMenuItem.Size = New System.Drawing.Size(149, 22)
+        Me.CreateCourseMenuItem.Text = ResourceStrings.GetString(-1516740156)
         '
         'FileSeparator
         '
         Me.FileSeparator.Name = "_toolStripSeparator"
         Me.FileSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolStripDropDownButton2
+        'AppointmentSchedulerButton
         '
-        Me.ToolStripDropDownButton2.Image = ImageResources.GetBitmap018()
-        Me.ToolStripDropDownButton2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripDropDownButton2.Name = "_SaveToolStripButton"
-        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(133, 22)
-        Me.ToolStripDropDownButton2.Text = "&Save and Report"
+        Me.AppointmentSchedulerButton.Image = ImageResources.GetBitmap018()
+        Me.AppointmentSchedulerButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.AppointmentSchedulerButton.Name = "_SaveToolStripButton"
+        Me.AppointmentSchedulerButton.Size = New System.Drawing.Size(133, 22)
+        Me.AppointmentSchedulerButton.Text = "&Save and Report"
         '
         'EditSeparator
         '
@@ -851,19 +851,19 @@ Partial Class MainForm
         '
         'ViewDropDown
         '
-        Me.ViewDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewMenuItem, Me.CoursesMenuItem})
+        Me.ViewDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenStudentMenuItem, Me.CoursesMenuItem})
         Me.ViewDropDown.Image = CType(resources.GetObject("HelpToolBarDropDownButton.Image"), System.Drawing.Image)
         Me.ViewDropDown.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ViewDropDown.Name = "HelpToolBarDropDownButton"
         Me.ViewDropDown.Size = New System.Drawing.Size(71, 22)
         Me.ViewDropDown.Text = ResourceStrings.GetString(-1516760653)
         '
-        'NewMenuItem
+        'OpenStudentMenuItem
         '
-        Me.NewMenuItem.Image = ImageResources.GetBitmap088()
-        Me.NewMenuItem.Name = "_TopicsToolStripMenuItem"
-        Me.NewMenuItem.Size = New System.Drawing.Size(120, 22)
-        Me.NewMenuItem.Text = "&Permission"
+        Me.OpenStudentMenuItem.Image = ImageResources.GetBitmap088()
+        Me.OpenStudentMenuItem.Name = "_TopicsToolStripMenuItem"
+        Me.OpenStudentMenuItem.Size = New System.Drawing.Size(120, 22)
+        Me.OpenStudentMenuItem.Text = "&Permission"
         '
         'CoursesMenuItem
         '
@@ -877,46 +877,46 @@ Partial Class MainForm
         Me.RecentSeparator.Name = "_helpToolStripLabel"
         Me.RecentSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'HeaderLabel
+        'StatisticsLabel
         '
-        Me.HeaderLabel.Image = CType(resources.GetObject("_GoToolStripButton1.Image"), System.Drawing.Image)
-        Me.HeaderLabel.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.HeaderLabel.Name = "_GoToolStripButton1"
-        Me.HeaderLabel.Size = New System.Drawing.Size(69, 22)
-        Me.HeaderLabel.Text = "Search for"
+        Me.StatisticsLabel.Image = CType(resources.GetObject("_GoToolStripButton1.Image"), System.Drawing.Image)
+        Me.StatisticsLabel.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.StatisticsLabel.Name = "_GoToolStripButton1"
+        Me.StatisticsLabel.Size = New System.Drawing.Size(69, 22)
+        Me.StatisticsLabel.Text = "Search for"
         '
         'ToolbarSeparator
         '
         Me.ToolbarSeparator.Name = "_toolStripSeparator1"
         Me.ToolbarSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'TitleLabel
+        'UserLabel
         '
-        Me.TitleLabel.Image = ImageResources.GetBitmap060()
-        Me.TitleLabel.Name = ResourceStrings.GetString(-1516757313)
-        Me.TitleLabel.Size = New System.Drawing.Size(99, 22)
-        Me.TitleLabel.Text = ResourceStrings.GetString(-1516757355)
+        Me.UserLabel.Image = ImageResources.GetBitmap060()
+        Me.UserLabel.Name = ResourceStrings.GetString(-1516757313)
+        Me.UserLabel.Size = New System.Drawing.Size(99, 22)
+        Me.UserLabel.Text = ResourceStrings.GetString(-1516757355)
         '
-        'SaveButton
+        'LogoutButton
         '
-        Me.SaveButton.Image = ImageResources.GetBitmap059()
-        Me.SaveButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.SaveButton.Name = "_HelpToolStripButton"
-        Me.SaveButton.Size = New System.Drawing.Size(57, 22)
-        Me.SaveButton.Text = "&Search"
+        Me.LogoutButton.Image = ImageResources.GetBitmap059()
+        Me.LogoutButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.LogoutButton.Name = "_HelpToolStripButton"
+        Me.LogoutButton.Size = New System.Drawing.Size(57, 22)
+        Me.LogoutButton.Text = "&Search"
         '
         'ButtonSeparator
         '
         Me.ButtonSeparator.Name = "_toolStripSeparator5"
         Me.ButtonSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'PrintButton
+        'ExitProgramButton
         '
-        Me.PrintButton.Image = ImageResources.GetBitmap025()
-        Me.PrintButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.PrintButton.Name = "_BrowseLabel"
-        Me.PrintButton.Size = New System.Drawing.Size(97, 22)
-        Me.PrintButton.Text = "&Browse Windows"
+        Me.ExitProgramButton.Image = ImageResources.GetBitmap025()
+        Me.ExitProgramButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ExitProgramButton.Name = "_BrowseLabel"
+        Me.ExitProgramButton.Size = New System.Drawing.Size(97, 22)
+        Me.ExitProgramButton.Text = "&Browse Windows"
         '
         'ContentPanel
         '

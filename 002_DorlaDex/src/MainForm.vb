@@ -87,7 +87,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' This is a plain ToolStripButton, so it has no drop-down items.
     ''' </summary>
-    Friend WithEvents ToolStripDropDownButton2 As ToolStripButton
+    Friend WithEvents AppointmentSchedulerButton As ToolStripButton
     Friend WithEvents VoidByDateToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents UsersToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents EditUsersToolStripMenuItem As ToolStripMenuItem
@@ -118,7 +118,7 @@ Partial Public Class MainForm
     Friend WithEvents DeleteVoidCertificateToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SelectStudentToolStripMenuItem3 As ToolStripMenuItem
     Friend WithEvents SelectStudentToolStripMenuItem4 As ToolStripMenuItem
-    Friend WithEvents NewStudentToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents BlankDmvAppointmentMenuItem As ToolStripMenuItem
     Friend WithEvents WordReportToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ReportViewerToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents CompanyInformationToolStripMenuItem As ToolStripMenuItem

@@ -164,7 +164,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub AddDmvAppointment(ByVal e As Object, ByVal a As EventArgs) Handles NewStudentToolStripMenuItem3.Click
+    Private Sub AddDmvAppointment(ByVal e As Object, ByVal a As EventArgs) Handles BlankDmvAppointmentMenuItem.Click
 
         Using ws As New WaitCursorScope("Creating New DMV Appointment Form...")
             AddChildForm(New DmvAppointmentEditForm(DmvAppointment.NewDmvAppointment))
@@ -199,7 +199,7 @@ Partial Public Class MainForm
 #End Region
 
 #Region " Misc UI  "
-    Private Sub OpenBdlWindow(ByVal e As Object, ByVal a As EventArgs) Handles ExitMenuItem.Click
+    Private Sub ShowStudentList(ByVal e As Object, ByVal a As EventArgs) Handles StudentListMenuItem.Click
         Using ws As New WaitCursorScope("")
             My.Forms.StudentsListBrowse.Show()
         End Using
@@ -213,35 +213,35 @@ Partial Public Class MainForm
         Me.Close()
     End Sub
 
-    Private Sub OpenBdbWindow(ByVal e As Object, ByVal a As EventArgs) Handles PrintMenuItem.Click
+    Private Sub ShowCourseList(ByVal e As Object, ByVal a As EventArgs) Handles CourseListMenuItem.Click
         My.Forms.CoursesListBrowse.Show()
     End Sub
 
-    Private Sub OpenHelpFile(ByVal e As Object, ByVal a As EventArgs) Handles PasteMenuItem.Click
+    Private Sub OpenDmvWebSite(ByVal e As Object, ByVal a As EventArgs) Handles DmvWebSiteMenuItem.Click
         System.Diagnostics.Process.Start("www.dmv.org")
     End Sub
 
-    Private Sub OpenAemWindow(ByVal e As Object, ByVal a As EventArgs) Handles UndoMenuItem.Click
+    Private Sub ShowEmployeeList(ByVal e As Object, ByVal a As EventArgs) Handles EmployeeListMenuItem.Click
         My.Forms.EmployeesListBrowse.Show()
     End Sub
 
-    Private Sub InvokeStartupTask(ByVal e As Object, ByVal a As EventArgs) Handles OpenMenuItem.Click
+    Private Sub OnLoginClicked(ByVal e As Object, ByVal a As EventArgs) Handles LoginMenuItem.Click
         ShowLogin()
     End Sub
 
-    Private Sub OpenBdfWindow(ByVal e As Object, ByVal a As EventArgs) Handles RedoMenuItem.Click
+    Private Sub ShowTrafficSchoolList(ByVal e As Object, ByVal a As EventArgs) Handles TrafficSchoolListMenuItem.Click
         My.Forms.TrafficSchoolListBrowse.Show()
     End Sub
 
-    Private Sub OpenBdqWindow(ByVal e As Object, ByVal a As EventArgs) Handles LanguageMenuItem.Click
+    Private Sub ShowDmvAppointmentList(ByVal e As Object, ByVal a As EventArgs) Handles DmvAppointmentListMenuItem.Click
         My.Forms.DmvListBrowse.Show()
     End Sub
 
-    Private Sub OpenBddWindow(ByVal e As Object, ByVal a As EventArgs) Handles VoidByDateToolStripMenuItem.Click
+    Private Sub ShowVoidCertificatesByDate(ByVal e As Object, ByVal a As EventArgs) Handles VoidByDateToolStripMenuItem.Click
         My.Forms.VoidDateSelect.Show()
     End Sub
 
-    Private Sub BackupDatabase(ByVal e As Object, ByVal a As EventArgs) Handles ZoomOutMenuItem.Click
+    Private Sub BackupDatabase(ByVal e As Object, ByVal a As EventArgs) Handles BackupDatabaseMenuItem.Click
         Dim dataPath As String = Mid(SolroVia.Library.Database.SolroViaDBConnection, Len("Data Source=") + 1)
         Dim dataFolder As String = dataPath.Substring(0, dataPath.LastIndexOf("\"c))
         ' The backup sits next to the source file and is named from the current time as
@@ -266,13 +266,13 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub AddStudent(ByVal e As Object, ByVal a As EventArgs) Handles OptionsMenuItem.Click
+    Private Sub AddStudent(ByVal e As Object, ByVal a As EventArgs) Handles AddStudentMenuItem.Click
         Using ws As New WaitCursorScope("Creating New Student")
             AddChildForm(New StudentEditForm(Student.NewStudent))
         End Using
     End Sub
 
-    Private Sub ShowStartPanel(ByVal e As Object, ByVal a As EventArgs) Handles ToolStripDropDownButton2.Click
+    Private Sub ShowAppointmentScheduler(ByVal e As Object, ByVal a As EventArgs) Handles AppointmentSchedulerButton.Click
         'make sure there isn't a form already created
         For Each ctl As Control In ContentPanel.Controls
             ' At most one scheduler is kept; asking again brings the existing one to the front.
@@ -291,17 +291,17 @@ Partial Public Class MainForm
         MsgBox("", MsgBoxStyle.Information, Application.ProductName)
     End Sub
 
-    Private Sub OpenBdbPanel(ByVal e As Object, ByVal a As EventArgs) Handles PaymentsPerDateToolStripMenuItem.Click
+    Private Sub ShowPaymentsPerDate(ByVal e As Object, ByVal a As EventArgs) Handles PaymentsPerDateToolStripMenuItem.Click
         My.Forms.PaymentsPerDate.Show()
     End Sub
 
-    Private Sub OpenBdvWindow(ByVal e As Object, ByVal a As EventArgs) Handles PerDayMenuItem.Click
+    Private Sub ShowAppointmentsPerDay(ByVal e As Object, ByVal a As EventArgs) Handles PerDayMenuItem.Click
         Using ws As New WaitCursorScope("")
             My.Forms.AppointmentDaySelect.Show()
         End Using
     End Sub
 
-    Private Sub ShowRosterWindow(ByVal e As Object, ByVal a As EventArgs) Handles EditUsersToolStripMenuItem.Click
+    Private Sub ShowUsers(ByVal e As Object, ByVal a As EventArgs) Handles EditUsersToolStripMenuItem.Click
         For Each ctl As Control In ContentPanel.Controls
             ' Only one UserEditForm is kept open; it takes no record, so any open instance is
             ' reused.
@@ -313,11 +313,11 @@ Partial Public Class MainForm
         AddChildForm(New UserEditForm)
     End Sub
 
-    Private Sub OpenBdpWindow(ByVal e As Object, ByVal a As EventArgs) Handles PerWeekMenuItem.Click
+    Private Sub ShowAppointmentsPerWeek(ByVal e As Object, ByVal a As EventArgs) Handles PerWeekMenuItem.Click
         My.Forms.AppointmentWeekSelect.Show()
     End Sub
 
-    Private Sub CreateCourseForStudent(ByVal e As Object, ByVal a As EventArgs) Handles HelpMenuItem.Click
+    Private Sub CreateCourseForStudent(ByVal e As Object, ByVal a As EventArgs) Handles CreateCourseMenuItem.Click
         Dim f As StudentSelect = New StudentSelect
         f.Text = "Add Student to Current Traffic School"
         If f.ShowDialog = DialogResult.OK Then
@@ -447,7 +447,7 @@ Partial Public Class MainForm
         ToolStripStatusTime.Text = DateTime.Now.ToString("MMMM d, yyyy    hh:mm:ss")
     End Sub
 
-    Private Sub OpenAuxiliaryWindow(ByVal e As Object, ByVal a As EventArgs) Handles EditCourseTypesToolStripMenuItem.Click
+    Private Sub ShowCourseTypes(ByVal e As Object, ByVal a As EventArgs) Handles EditCourseTypesToolStripMenuItem.Click
         For Each ctl As Control In ContentPanel.Controls
             ' The same single-instance rule applies to the course types editor.
             If TypeOf ctl Is CourseTypesForm Then
@@ -458,7 +458,7 @@ Partial Public Class MainForm
         AddChildForm(New CourseTypesForm)
     End Sub
 
-    Private Sub OpenSecondaryWindow(ByVal e As Object, ByVal a As EventArgs) Handles EditCertificateTypesToolStripMenuItem.Click
+    Private Sub ShowCertificateTypes(ByVal e As Object, ByVal a As EventArgs) Handles EditCertificateTypesToolStripMenuItem.Click
         For Each ctl As Control In ContentPanel.Controls
             ' The same single-instance rule applies to the certificate type editor.
             If TypeOf ctl Is CertificateTypeEditor Then
@@ -469,7 +469,7 @@ Partial Public Class MainForm
         AddChildForm(New CertificateTypeEditor)
     End Sub
 
-    Private Sub ShowCertificateOption1(ByVal e As Object, ByVal a As EventArgs) Handles CascadeMenuItem.Click
+    Private Sub ShowDriverEducationCertificates(ByVal e As Object, ByVal a As EventArgs) Handles DriverEducationCertificatesMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             ' The radio button is set before Show so the form opens with this certificate type
@@ -479,7 +479,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption2(ByVal e As Object, ByVal a As EventArgs) Handles TileMenuItem.Click
+    Private Sub ShowBtwCertificates(ByVal e As Object, ByVal a As EventArgs) Handles BtwCertificatesMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.BtwRadio.Checked = True
@@ -487,7 +487,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption3(ByVal e As Object, ByVal a As EventArgs) Handles MinimizeMenuItem.Click
+    Private Sub ShowStudentLicenseCertificates(ByVal e As Object, ByVal a As EventArgs) Handles StudentLicenseCertificatesMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.StudentLicenseRadio.Checked = True
@@ -495,7 +495,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption4(ByVal e As Object, ByVal a As EventArgs) Handles CloseMenuItem.Click
+    Private Sub ShowEdTrainingCertificates(ByVal e As Object, ByVal a As EventArgs) Handles EdTrainingCertificatesMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.EdTrainingRadio.Checked = True
@@ -503,7 +503,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ShowCertificateOption5(ByVal e As Object, ByVal a As EventArgs) Handles AllToolStripMenuItem.Click
+    Private Sub ShowAllCertificates(ByVal e As Object, ByVal a As EventArgs) Handles AllToolStripMenuItem.Click
         Dim frm As New CertificateSelect
         Using ws As New WaitCursorScope("Adjusting Form")
             frm.AllRadio.Checked = True
@@ -511,7 +511,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Sub ConfirmExit(ByVal e As Object, ByVal a As EventArgs) Handles SaveMenuItem.Click, PrintButton.Click
+    Private Sub ConfirmExit(ByVal e As Object, ByVal a As EventArgs) Handles ExitProgramMenuItem.Click, ExitProgramButton.Click
         Dim key As String
         Dim answer As String = String.Empty
         key = ""
@@ -536,11 +536,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OpenBdjWindow(ByVal e As Object, ByVal a As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+    Private Sub ShowUpdateForm(ByVal e As Object, ByVal a As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
         My.Forms.UpdateForm.Show()
     End Sub
 
-    Private Sub LaunchStartupFile(ByVal e As Object, ByVal a As EventArgs) Handles CopyMenuItem.Click
+    Private Sub LaunchStartupFile(ByVal e As Object, ByVal a As EventArgs) Handles StartupFileMenuItem.Click
         Dim path As String = Application.StartupPath.ToLower() & ""
         If System.IO.File.Exists(path) Then
             System.Diagnostics.Process.Start(path)
@@ -549,15 +549,15 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OpenBcuWindow(ByVal e As Object, ByVal a As EventArgs) Handles DeleteMenuItem.Click
+    Private Sub ShowAboutBox(ByVal e As Object, ByVal a As EventArgs) Handles AboutMenuItem.Click
         My.Forms.AboutBox.Show()
     End Sub
 
-    Private Sub OpenBcwWindow(ByVal e As Object, ByVal a As EventArgs) Handles HeaderLabel.Click
+    Private Sub ShowStatistics(ByVal e As Object, ByVal a As EventArgs) Handles StatisticsLabel.Click
         My.Forms.Statistics.Show()
     End Sub
 
-    Private Sub OpenReportPanel(ByVal e As Object, ByVal a As EventArgs) Handles EditLessonTypesMenuItem.Click
+    Private Sub ShowLessonTypes(ByVal e As Object, ByVal a As EventArgs) Handles EditLessonTypesMenuItem.Click
         For Each ctl As Control In ContentPanel.Controls
             ' The same single-instance rule applies to the lesson types editor.
             If TypeOf ctl Is LessonTypesForm Then

@@ -68,7 +68,7 @@ Public Class MainWindowTests
         Dim folder As String = db.Substring(0, db.LastIndexOf("/"c) + 1)
         Dim before As String() = IO.Directory.GetFiles(folder, "*).SDF")
         Using f As New MainForm, t As Timer = Answer(DialogResult.OK)
-            f.ZoomOutMenuItem.PerformClick()
+            f.BackupDatabaseMenuItem.PerformClick()
         End Using
         Dim copy As String = Assert.Single(IO.Directory.GetFiles(folder, "*).SDF").Except(before))
         Assert.Equal(IO.File.ReadAllBytes(folder & "SolroViaDB.SDF"), IO.File.ReadAllBytes(copy))
@@ -78,7 +78,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ExitAsksAndStaysOpenOnNo()
         Using f As New MainForm, t As Timer = Answer(DialogResult.No)
-            f.SaveMenuItem.PerformClick()
+            f.ExitProgramMenuItem.PerformClick()
             Assert.False(f.IsDisposed)
         End Using
     End Sub
