@@ -24,7 +24,7 @@ Public Class AppointmentDaySelect
         ' setup report days selezionati
         Dim reportView As New ReportViewer
         Me.Cursor = Cursors.WaitCursor
-        reportView.Valor = 7
+        reportView.ReportKind = 7
 
         ' With nothing checked this gives an empty array and the loop below never runs.
         ReDim anInstructors(Me.chkListboxInstructors.CheckedItems.Count - 1)

@@ -23,7 +23,7 @@ Public Class AppointmentWeekSelect
         Me.Cursor = Cursors.WaitCursor
 
         'send instructors.
-        Report.Valor = 8
+        Report.ReportKind = 8
 
         ' With nothing checked this makes an empty array, and the loop below is skipped.
         ReDim arrayinstructors(chkListboxInstructors.CheckedItems.Count - 1)

@@ -28,7 +28,7 @@ Public Class AppointmentsReportSelect
 
         Cursor = Cursors.WaitCursor
 
-        r.Valor = 4
+        r.ReportKind = 4
         ' Val reads only the leading number of "Key --- Value", so "42 --- Smith" gives 42. No
         ' selection or a non-numeric key gives 0.
         r.Instructor = Val(InstructorComboBox.EditValue)

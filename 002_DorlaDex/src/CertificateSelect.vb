@@ -3,7 +3,7 @@ Public Class CertificateSelect
 
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Dim reportView As New ReportViewer
-        reportView.Valor = 5
+        reportView.ReportKind = 5
         ' The radios share the form, so only one is checked; DriverEducationRadio starts checked.
         If Me.DriverEducationRadio.Checked Then
             reportView.CertificateType = 999

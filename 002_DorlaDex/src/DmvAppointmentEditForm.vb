@@ -211,9 +211,9 @@ Public NotInheritable Class DmvAppointmentEditForm
 
     Private Sub PrintReport1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintReport1Button.Click
         Dim frm As New DorlaDex.ReportViewer()
-        frm.Valor = 1
+        frm.ReportKind = 1
         ' CLng throws on a non-numeric string, and this runs before the validity check below.
-        frm.StudentNumber = CLng(Me.AppointmentBindingSource.Item(0).ToString)
+        frm.DmvAppointmentID = CLng(Me.AppointmentBindingSource.Item(0).ToString)
         ' The viewer is shown only when the appointment passes its validation rules. Otherwise it
         ' is dropped without being shown.
         If GetAppointment.IsValid Then
@@ -225,8 +225,8 @@ Public NotInheritable Class DmvAppointmentEditForm
 
     Private Sub PrintReport2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintReport2Button.Click
         Dim frm As New DorlaDex.ReportViewer()
-        frm.Valor = 2
-        frm.StudentNumber = CLng(Me.AppointmentBindingSource.Item(0).ToString)
+        frm.ReportKind = 2
+        frm.DmvAppointmentID = CLng(Me.AppointmentBindingSource.Item(0).ToString)
         If GetAppointment.IsValid Then
             frm.Show()
         Else

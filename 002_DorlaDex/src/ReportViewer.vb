@@ -5,14 +5,14 @@ Imports Microsoft.Reporting.WinForms
 Imports System.Globalization
 
 ''' <summary>
-''' Shows one of eight reports, picked by Valor. The settings are write-only and are read only in
+''' Shows one of eight reports, picked by ReportKind. The settings are write-only and are read only in
 ''' Load, so set them before the form is shown. Setting them afterwards has no effect on the report
 ''' already loaded.
 ''' </summary>
 Public Class ReportViewer
 
-    Private m_nValor As Integer
-    Private _StudentNumber As Long
+    Private m_nReportKind As Integer
+    Private _DmvAppointmentID As Long
     ''' <summary>
     ''' The company record is fetched when the form is constructed. Every report header uses it.
     ''' </summary>
@@ -49,15 +49,15 @@ Public Class ReportViewer
             Exit Sub
         End If
 
-        ' Valor picks the report. Any value outside 1 to 8 matches no case and leaves the viewer
+        ' ReportKind picks the report. Any value outside 1 to 8 matches no case and leaves the viewer
         ' blank.
-        Select Case m_nValor
+        Select Case m_nReportKind
             Case 1 'Driver License Report
 
                 Me.Cursor = Cursors.WaitCursor
                 ' CInt narrows the Long student number and raises OverflowException above
                 ' Integer.MaxValue. The same conversion is made for the Permis report.
-                Me.BindingSource.DataSource = DmvAppointment.GetDmvAppointment(CInt(_StudentNumber))
+                Me.BindingSource.DataSource = DmvAppointment.GetDmvAppointment(CInt(_DmvAppointmentID))
 
                 ' The name must match the dataset name defined inside the .rdlc, or the report
                 ' finds no rows for that dataset.
@@ -101,7 +101,7 @@ Public Class ReportViewer
             Case 2 'Permis Report
 
                 Me.Cursor = Cursors.WaitCursor
-                Me.BindingSource.DataSource = DmvAppointment.GetDmvAppointment(CInt(_StudentNumber))
+                Me.BindingSource.DataSource = DmvAppointment.GetDmvAppointment(CInt(_DmvAppointmentID))
 
                 MyDataSource.Name = "DmvAppointment"
                 MyDataSource.Value = Me.BindingSource
@@ -281,11 +281,11 @@ Public Class ReportViewer
                 Me.Cursor = Cursors.Default
 
 
-            Case 7 'Appointment List Weekly
+            Case 7 'Appointment List Daily
 
                 Me.Cursor = Cursors.WaitCursor
 
-                ' The weekly list uses only the start date. EndRoster is ignored here, and the
+                ' The daily list uses only the start date. EndRoster is ignored here, and the
                 ' title shows just one date.
                 Me.Text = My.Resources.AppointmentsTo & _StartRoster
                 ' If Instructors was never set, the array passed here is Nothing.
@@ -319,13 +319,13 @@ Public Class ReportViewer
                 ReportViewer1.RefreshReport()
                 Me.Cursor = Cursors.Default
 
-            Case 8 'Appointment List Daily
+            Case 8 'Appointment List Weekly
 
                 Me.Cursor = Cursors.WaitCursor
 
                 Me.Text = My.Resources.AppointmentsTo & _StartRoster & My.Resources.DateTitleTo & _EndRoster
 
-                ' The daily list uses both roster dates, matching the two-date title.
+                ' The weekly list uses both roster dates, matching the two-date title.
                 Me.BindingSource.DataSource = AppointmentList.GetAppointmentList(_Instructors, _StartRoster, _EndRoster)
 
                 MyDataSource.Name = "AppointmentList"
@@ -360,11 +360,11 @@ Public Class ReportViewer
 
     ''' <summary>
     ''' 1 Driver License, 2 Permis, 3 Void Certificate, 4 Traffic School, 5 Certificate, 6 Payment
-    ''' List, 7 weekly appointments, 8 daily appointments.
+    ''' List, 7 daily appointments, 8 weekly appointments.
     ''' </summary>
-    Public WriteOnly Property Valor() As Integer
+    Public WriteOnly Property ReportKind() As Integer
         Set(ByVal Value As Integer)
-            m_nValor = Value
+            m_nReportKind = Value
         End Set
     End Property
 
@@ -382,9 +382,9 @@ Public Class ReportViewer
     ''' <summary>
     ''' Used by reports 1 and 2. It must fit in an Integer when the report loads.
     ''' </summary>
-    Public WriteOnly Property StudentNumber() As Long
+    Public WriteOnly Property DmvAppointmentID() As Long
         Set(ByVal Value As Long)
-            _StudentNumber = Value
+            _DmvAppointmentID = Value
         End Set
 
     End Property
