@@ -60,7 +60,7 @@ Partial Public NotInheritable Class CourseEditForm
 		Me.makePaymentButton.Enabled = canEdit
 	End Sub
 
-	Private Sub RunSave(ByVal showErrors As Boolean)
+	Private Sub RunSave(ByVal rebind As Boolean)
 
 		Using New WaitCursorScope(My.Resources.MessageRunSave)
 
@@ -90,7 +90,7 @@ Partial Public NotInheritable Class CourseEditForm
 				Me.currentCourse.BeginEdit()
 
 				' Reload the data for the items form.
-				If showErrors Then
+				If rebind Then
 
 					' Clearing the source first forces a full rebind to the new saved instance
 					' rather than the old one.

@@ -79,7 +79,7 @@ Public NotInheritable Class DmvAppointmentEditForm
 
 #Region " Save/Apply "
 
-    Private Sub TrySave(ByVal saveitClose As Boolean)
+    Private Sub TrySave(ByVal rebind As Boolean)
         Using _busyDialog As New WaitCursorScope("Saving...")
             ' List-change events stay off while the object is cloned, saved and swapped. The
             ' Finally block turns them back on even when the save throws.
@@ -87,17 +87,17 @@ Public NotInheritable Class DmvAppointmentEditForm
             ' The save runs on a clone, so a failed save leaves mDMV and its edit state as they
             ' were. ApplyEdit commits the clone's pending edits first, because Save is called on
             ' the clone.
-            Dim clonedOrderForEdit As DmvAppointment = CType(Me.mDMV.Clone(), DmvAppointment)
-            clonedOrderForEdit.ApplyEdit()
+            Dim appointmentClone As DmvAppointment = CType(Me.mDMV.Clone(), DmvAppointment)
+            appointmentClone.ApplyEdit()
             Try
                 ' Save returns a new object, so mDMV is replaced only when Save succeeds. On any
                 ' exception mDMV still holds the unsaved original.
-                Me.mDMV = CType(clonedOrderForEdit.Save(), DmvAppointment)
+                Me.mDMV = CType(appointmentClone.Save(), DmvAppointment)
                 ' start a new edit session
                 Me.mDMV.BeginEdit()
-                ' The binding source is pointed at the saved object only when saveitClose is True.
+                ' The binding source is pointed at the saved object only when rebind is True.
                 ' Clearing DataSource first makes it drop the old instance before rebinding.
-                If saveitClose Then
+                If rebind Then
                     ' rebind the saved object to the binding source
                     Me.AppointmentBindingSource.DataSource = Nothing
                     Me.AppointmentBindingSource.DataSource = Me.mDMV

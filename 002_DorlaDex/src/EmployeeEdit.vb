@@ -4,7 +4,7 @@ Public Class EmployeeEdit
     Inherits BaseUserControl
 
     Public Sub New(ByVal emp As Employee)
-        br(New System.EventHandler(AddressOf EmployeeEdit_Load))
+        br(New System.EventHandler(AddressOf EmployeeEdit_CurrentPrincipalChanged))
 
         ' 이 호출은 디자이너에 필요합니다.
         InitializeComponent()
@@ -56,7 +56,7 @@ Public Class EmployeeEdit
     End Function
 
 
-    Private Sub EmployeeEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeeEdit_CurrentPrincipalChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlState()
     End Sub
 
@@ -79,7 +79,7 @@ Public Class EmployeeEdit
     End Sub
 
     ' 변경 사항을 DB에 저장하는 일반 루틴
-    Private Sub HandleSaveAction(ByVal closeOnDone As Boolean)
+    Private Sub HandleSaveAction(ByVal rebind As Boolean)
         Using New WaitCursorScope("")
             ' List-change events stay off while the object is swapped, and Finally turns them back
             ' on whether the save succeeds or throws.
@@ -87,16 +87,16 @@ Public Class EmployeeEdit
             ' Save works on a clone so a failed save leaves mEmployee and its pending edits
             ' untouched. ApplyEdit closes the clone's edit level because CSLA will not save an
             ' object that is still being edited.
-            Dim savedObject As Employee = mEmployee.Clone()
-            savedObject.ApplyEdit()
+            Dim employeeClone As Employee = mEmployee.Clone()
+            employeeClone.ApplyEdit()
             Try
                 ' Save returns a new instance, so the field must be replaced or the screen would
                 ' keep editing the pre-save copy.
-                mEmployee = savedObject.Save()
+                mEmployee = employeeClone.Save()
                 ' BeginEdit 동안 취소할 수 있도록 유지
                 mEmployee.BeginEdit()
                 ' 바인딩 갱신
-                If closeOnDone Then
+                If rebind Then
                     ' Apply passes True and OK passes False, so only Apply rebinds. Clearing
                     ' DataSource first drops the bindings to the old instance.
                     EmployeeSource.DataSource = Nothing
@@ -117,7 +117,7 @@ Public Class EmployeeEdit
 
 
     ' 저장 후 창 닫기(종료 버튼 클릭과 같음)
-    Private Sub Accept_Done(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
         ' HandleSaveAction reports save errors itself and replaces mEmployee only on success, so
         ' Close() runs only then.
         Dim previousEmployee As Employee = mEmployee
@@ -126,18 +126,18 @@ Public Class EmployeeEdit
     End Sub
 
     ' 저장하지만 창을 닫지 않음
-    Private Sub Accept_Apply(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
+    Private Sub ApplyButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
         ' 저장 수행
         HandleSaveAction(True)
     End Sub
 
-    Private Sub Cancel_didit(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         ' Rolls back to the latest BeginEdit. After a save that is the one taken right after Save,
         ' so saved values are not undone.
         Me.mEmployee.CancelEdit()
     End Sub
 
-    Private Sub Cancel_done(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         Me.mEmployee.CancelEdit()
         Close()
     End Sub
@@ -148,7 +148,7 @@ Public Class EmployeeEdit
     End Sub
 
 
-    Private Sub EmployeeEdit_LoadCC(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EmployeeEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Matching is on the exact English culture name. Any name not listed, such as another
         ' English region, falls to Case Else.
