@@ -12,10 +12,10 @@ Public NotInheritable Class AppointmentScheduler
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Load, AddressOf AppointmentDaySelect_Load
+        AddHandler Me.Load, AddressOf AppointmentScheduler_Load
     End Sub
 
-    Private Sub AppointmentDaySelect_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AppointmentScheduler_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             EmployeesBindingSource.DataSource = EmployeesRO.GetEmployeesRO(EmployeeType.Instructor)
             objAppointments = Appointments.GetAppointments()

@@ -24,11 +24,11 @@ Partial Public Class BaseUserControl
     ''' <summary>
     ''' The frame calls this when the user changes; the pane re-checks its rights.
     ''' </summary>
-    Public Sub AddFrameTitle(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub RaiseCurrentPrincipalChanged(ByVal sender As Object, ByVal e As EventArgs)
         RaiseEvent CurrentPrincipalChanged(sender, e)
     End Sub
 
-    Protected Sub br(ByVal handler As EventHandler)
+    Protected Sub AddCurrentPrincipalChangedHandler(ByVal handler As EventHandler)
         AddHandler CurrentPrincipalChanged, handler
     End Sub
 

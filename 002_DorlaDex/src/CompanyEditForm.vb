@@ -111,7 +111,7 @@ Public NotInheritable Class CompanyEditForm
         Return "Company Profile Master - " & Me.mCompany.CompanyName
     End Function
 
-    Private Sub Company_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.CurrentPrincipalChanged
+    Private Sub CompanyEditForm_CurrentPrincipalChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.CurrentPrincipalChanged
         Me.SetupAuthorization()
     End Sub
 

@@ -36,7 +36,7 @@ Partial Public NotInheritable Class CourseEditForm
 
 #Region " Form "
 
-	Private Sub CourseEditForm_ReadWriteAuthorizationChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub CourseEditForm_CurrentPrincipalChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		Me.UpdateControlAuthorization()
 	End Sub
 

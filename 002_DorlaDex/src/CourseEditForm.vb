@@ -124,7 +124,7 @@ Partial Public NotInheritable Class CourseEditForm
     Public Sub New(ByVal objCourse As Course)
         MyBase.New()
 
-        br(New EventHandler(AddressOf CourseEditForm_ReadWriteAuthorizationChanged))
+        AddCurrentPrincipalChangedHandler(New EventHandler(AddressOf CourseEditForm_CurrentPrincipalChanged))
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -89,7 +89,7 @@ Public NotInheritable Class CourseTypesForm
         Close()
     End Sub
 
-    Private Sub CourseTypesForm_IsReadOnly(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.CurrentPrincipalChanged
+    Private Sub CourseTypesForm_CurrentPrincipalChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.CurrentPrincipalChanged
         ' Leave if user has no edit permission
         If Not CourseTypes.CanEditObject() Then Close()
     End Sub

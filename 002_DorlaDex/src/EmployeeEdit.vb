@@ -4,7 +4,7 @@ Public Class EmployeeEdit
     Inherits BaseUserControl
 
     Public Sub New(ByVal emp As Employee)
-        br(New System.EventHandler(AddressOf EmployeeEdit_CurrentPrincipalChanged))
+        AddCurrentPrincipalChangedHandler(New System.EventHandler(AddressOf EmployeeEdit_CurrentPrincipalChanged))
 
         ' 이 호출은 디자이너에 필요합니다.
         InitializeComponent()

@@ -181,12 +181,12 @@ Partial Public Class MainForm
 		Next
 
 		' Rights change with the user, so menus are refreshed and each open pane is asked to
-		' update its frame title.
+		' check its rights again.
 		UpdateMenuState()
 
 		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is BaseUserControl Then
-				DirectCast(ctl, BaseUserControl).AddFrameTitle(Me, EventArgs.Empty)
+				DirectCast(ctl, BaseUserControl).RaiseCurrentPrincipalChanged(Me, EventArgs.Empty)
 			End If
 		Next
 	End Sub

@@ -47,7 +47,7 @@ Public Class UserEditForm
         MyBase.Close()
     End Sub
 
-    Private Sub UserEditForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CloseIfNotAllowed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If Not SolroVia.Library.Users.CanEditObject Then
             MyBase.Close()

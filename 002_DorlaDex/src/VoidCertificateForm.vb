@@ -6,7 +6,7 @@ Public NotInheritable Class VoidCertificateForm
     Private WithEvents mVoidCertificate As VoidCertificate
 
     Public Sub New(ByVal VoidCertificate As VoidCertificate)
-        Me.br(New System.EventHandler(AddressOf BaseUserControl_Changed))
+        Me.AddCurrentPrincipalChangedHandler(New System.EventHandler(AddressOf VoidCertificateForm_CurrentPrincipalChanged))
         InitializeComponent()
 
         mVoidCertificate = VoidCertificate
@@ -44,7 +44,7 @@ Public NotInheritable Class VoidCertificateForm
 
 #Region " Authorization "
 
-    Private Sub BaseUserControl_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub VoidCertificateForm_CurrentPrincipalChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ApplyAuthorization()
     End Sub
 
