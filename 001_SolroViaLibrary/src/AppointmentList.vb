@@ -140,16 +140,16 @@ Imports CSLA
                               "Appointments.Label FROM  Appointments INNER JOIN Employees ON Appointments.ResourceID = Employees.EmployeeID order by StartDate;"
                     .CommandText = strSQL
                     Using dr As New CSLA.Data.SafeDataReader(.ExecuteReader)
-                        Dim Notes As AppointmentInfo
+                        Dim info As AppointmentInfo
 
                         ' Add throws on a read-only list, so IsReadOnly is lifted only while rows
                         ' are loaded.
                         IsReadOnly = False
 
                         Do While dr.Read
-                            Notes = New AppointmentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetDateTime(2), dr.GetString(3), dr.GetString(4), _
+                            info = New AppointmentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetDateTime(2), dr.GetString(3), dr.GetString(4), _
                             dr.GetString(5), dr.GetInt32(6))
-                            Me.Add(Notes)
+                            Me.Add(info)
                         Loop
                         IsReadOnly = True
                     End Using
@@ -191,10 +191,10 @@ Imports CSLA
 
         If Len(StartDate) > 0 Then
             ' Both sides become MM/dd/yyyy text (style 101), so the time of day is ignored. For
-            ' example, an appointment at 3:15 PM on the requested day matches.
+            ' example, an info at 3:15 PM on the requested day matches.
             WhereClause = "convert(nvarchar(10), StartDate,101)=Convert(nvarchar(10),  '" & Format(CDate(StartDate), "MM/dd/yyyy") & "', 101)"
         End If
-        ' With no instructor terms, neither WHERE nor ORDER BY is added, so every appointment
+        ' With no instructor terms, neither WHERE nor ORDER BY is added, so every info
         ' comes back unfiltered and unsorted.
         If Len(WhereData) > 0 Then
             strSQL = strSQL & " WHERE (" & WhereData & ") and (" & WhereClause & ") Order By StartDate, Employees.LastName, Appointments.Label;"
@@ -203,7 +203,7 @@ Imports CSLA
         Using cn = New SqlServerCe.SqlCeConnection(SolroVia.Library.Database.SolroViaDBConnection)
             Using cm As SqlServerCe.SqlCeCommand = cn.CreateCommand
                 cn.Open()
-                Dim Notes As AppointmentInfo
+                Dim info As AppointmentInfo
                 With cm
                     .CommandText = strSQL
                     .CommandType = CommandType.Text
@@ -214,9 +214,9 @@ Imports CSLA
                         IsReadOnly = False
 
                         Do While dr.Read
-                            Notes = New AppointmentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetDateTime(2), dr.GetString(3), dr.GetString(4), _
+                            info = New AppointmentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetDateTime(2), dr.GetString(3), dr.GetString(4), _
                             dr.GetString(5), dr.GetInt32(6))
-                            Me.Add(Notes)
+                            Me.Add(info)
                         Loop
                         IsReadOnly = True
                     End Using
@@ -266,7 +266,7 @@ Imports CSLA
         Using cn = New SqlServerCe.SqlCeConnection(SolroVia.Library.Database.SolroViaDBConnection)
             Using cm As SqlServerCe.SqlCeCommand = cn.CreateCommand
                 cn.Open()
-                Dim Notes As AppointmentInfo
+                Dim info As AppointmentInfo
                 With cm
                     .CommandText = strSQL
                     .CommandType = CommandType.Text
@@ -277,9 +277,9 @@ Imports CSLA
                         IsReadOnly = False
 
                         Do While dr.Read
-                            Notes = New AppointmentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetDateTime(2), dr.GetString(3), dr.GetString(4), _
+                            info = New AppointmentInfo(dr.GetInt32(0), dr.GetString(1), dr.GetDateTime(2), dr.GetString(3), dr.GetString(4), _
                             dr.GetString(5), dr.GetInt32(6))
-                            Me.Add(Notes)
+                            Me.Add(info)
                         Loop
                         IsReadOnly = True
                     End Using

@@ -156,11 +156,11 @@ Public Class CertificateType
   Friend Sub DeleteSelf(ByVal cn As SqlCeConnection)
     If Not IsDirty Then Exit Sub
     If IsNew Then Exit Sub
-    CertificateType.DeleteAppointment(cn, CStr(mCertificateTypeID))
+    CertificateType.DeleteCertificateType(cn, CStr(mCertificateTypeID))
     ' MarkNew after deletion means saving this object again would insert it.
     MarkNew()
   End Sub
-  Friend Shared Sub DeleteAppointment(ByVal cn As SqlCeConnection, ByVal id As String)
+  Friend Shared Sub DeleteCertificateType(ByVal cn As SqlCeConnection, ByVal id As String)
     Using cmd As SqlCeCommand = cn.CreateCommand
       cmd.CommandType = CommandType.Text
       cmd.CommandText = "Delete From CertificateTypes Where CertificateTypeID=@CertificateTypeID"

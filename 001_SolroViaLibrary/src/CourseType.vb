@@ -143,7 +143,7 @@ Public Class CourseType
     Friend Sub DeleteSelf(ByVal cn As SqlCeConnection)
         If Not IsDirty Then Exit Sub
         If IsNew Then Exit Sub
-        DeleteAppointment(cn, CStr(mCourseTypeID))
+        DeleteCourseType(cn, CStr(mCourseTypeID))
         MarkNew()
 
     End Sub
@@ -152,7 +152,7 @@ Public Class CourseType
     ''' The id arrives as text, the CourseTypeID converted by CStr, and is bound as the CourseTypeID
     ''' parameter.
     ''' </summary>
-    Friend Shared Sub DeleteAppointment(ByVal cn As SqlCeConnection, ByVal id As String)
+    Friend Shared Sub DeleteCourseType(ByVal cn As SqlCeConnection, ByVal id As String)
         Using cm As SqlCeCommand = cn.CreateCommand
             cm.CommandType = CommandType.Text
             cm.CommandText = "Delete From CourseTypes Where CourseTypeID=@CourseTypeID"

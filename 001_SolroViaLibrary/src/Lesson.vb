@@ -294,7 +294,7 @@ Public Class Lesson
             Dim Start As Date = FormatDateTime(mStartTime, DateFormat.ShortTime)
             Dim End1 As Date = FormatDateTime(mEndTime, DateFormat.ShortTime)
             'Asign de timespan to dur
-            Dim dur As String = TimeSpan(Start, End1)
+            Dim dur As String = FormatDuration(Start, End1)
             Return dur
         End Get
     End Property
@@ -604,25 +604,25 @@ Public Class Lesson
     ''' Example: 125 minutes gives "02:05". Both times are cut down to short-time strings first,
     ''' so only the clock part counts.
     ''' </summary>
-    Friend Function TimeSpan(ByVal Inicio As Date, ByVal Termino As Date)
+    Friend Function FormatDuration(ByVal lessonStart As Date, ByVal lessonEnd As Date)
         'inicio es la variable que almacena la hora inicial
         'termino es la variable que almacena la hora final
         'dHrs almacena la duracion en horas
         'dMin almacena la duracion en minutos
         'Declara las variable
         Dim dHrs As Integer, dMin As Integer
-        Dim Inicio1 As String, Termino1 As String
+        Dim startText As String, endText As String
         'Guarda el valor de hora en la variable inicio y termino
-        Inicio1 = Format(Inicio, "Short Time")
-        Termino1 = Format(Termino, "Short Time")
+        startText = Format(lessonStart, "Short Time")
+        endText = Format(lessonEnd, "Short Time")
 
         'Calcula la diferencia en minutos y la almacena en dMin
-        dMin = DateDiff("n", Inicio1, Termino1)
+        dMin = DateDiff("n", startText, endText)
         'Calcula las horas y las almacena en dHrs
         dHrs = dMin \ 60
         dMin = dMin Mod 60
 
-        TimeSpan = Format(dHrs, "00") & ":" & Format(dMin, "00")
+        FormatDuration = Format(dHrs, "00") & ":" & Format(dMin, "00")
     End Function
 
     ''' <summary>

@@ -184,7 +184,7 @@ Public Class LessonType
         ' if we're new then don't update the database.
         If IsNew Then Return
 
-        DeleteAppointment(cn, mLessonTypeID)
+        DeleteLessonType(cn, mLessonTypeID)
         ' Marked new so a later save would insert it again rather than update a missing row.
         MarkNew()
     End Sub
@@ -192,7 +192,7 @@ Public Class LessonType
     ''' <summary>
     ''' Shared, so a row can be deleted by key without loading the object first.
     ''' </summary>
-    Friend Shared Sub DeleteAppointment(ByVal cn As SqlCeConnection, ByVal id As String)
+    Friend Shared Sub DeleteLessonType(ByVal cn As SqlCeConnection, ByVal id As String)
         Using cm As SqlCeCommand = cn.CreateCommand()
             cm.CommandType = CommandType.Text
             cm.CommandText = "Delete From LessonTypes Where LessonTypeID=@LessonTypeID"

@@ -18,7 +18,7 @@ Public Class LessonTypeList
     ''' Returns the key of the first row in load order. The query has no ORDER BY, so the
     ''' database decides which row is first.
     ''' </summary>
-    Public Shared Function DefaultCertificate() As Integer
+    Public Shared Function DefaultLessonType() As Integer
         'get the collection of values
         Dim list As LessonTypeList = GetList()
 

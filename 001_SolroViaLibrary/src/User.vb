@@ -139,11 +139,11 @@ Public Class User
         If Not IsDirty Then Exit Sub
         'Check if New object
         If IsNew Then Exit Sub
-        DeleteAppointment(cn, mOldUser)
+        DeleteUser(cn, mOldUser)
         MarkNew()
     End Sub
 
-    Friend Shared Sub DeleteAppointment(ByVal cn As SqlCeConnection, ByVal id As String)
+    Friend Shared Sub DeleteUser(ByVal cn As SqlCeConnection, ByVal id As String)
         Using cmd As SqlCeCommand = cn.CreateCommand
             cmd.CommandType = CommandType.Text
             cmd.CommandText = "Delete From Users Where UserName=@User"

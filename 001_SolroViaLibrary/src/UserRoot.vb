@@ -331,8 +331,8 @@ Public Class UserRoot
 
 #Region "Validations"
 
-    Public Shared Function Exists(ByVal mMatch As String) As Boolean
-        Dim Command = DataPortal.Execute(New ExistsCommand(mMatch))
+    Public Shared Function Exists(ByVal userName As String) As Boolean
+        Dim Command = DataPortal.Execute(New ExistsCommand(userName))
         Return Command.Exists
     End Function
 
@@ -355,8 +355,8 @@ Public Class UserRoot
     Private Shared Function CheckPasswords(Of T As UserRoot) _
         (ByVal target As T, ByVal e As RuleArgs) As Boolean
         If (target.IsNew) Then
-            Dim itExists As Boolean = ((target.Password <> target.PasswordConfirmation) And target.Password <> "")
-            If itExists Then
+            Dim passwordsDiffer As Boolean = ((target.Password <> target.PasswordConfirmation) And target.Password <> "")
+            If passwordsDiffer Then
                 e.Description = "Password doesn't match password confirmation ..."
                 e.Severity = Validation.RuleSeverity.Error
                 Return False
@@ -381,8 +381,8 @@ Public Class UserRoot
             End Get
         End Property
 
-        Public Sub New(ByVal mUser As String)
-            mUName = mUser
+        Public Sub New(ByVal userName As String)
+            mUName = userName
         End Sub
 
         Protected Overrides Sub DataPortal_Execute()

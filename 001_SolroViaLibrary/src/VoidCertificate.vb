@@ -735,10 +735,10 @@ Public Class VoidCertificateList
     ''' </summary>
     Private Sub Fetch(ByVal StartDate As String, ByVal EndDate As String)
 
-        Dim cnString As String = String.Empty
+        Dim selectSql As String = String.Empty
         ' BETWEEN includes both ends. An EndDate with no time part matches only rows at midnight
         ' on that day, not later ones.
-        cnString = "SELECT VoidCertificateID, CertificateTypeID, VoidBy, DateVoid, CertificateNumber, Comment FROM VoidCertificates " & _
+        selectSql = "SELECT VoidCertificateID, CertificateTypeID, VoidBy, DateVoid, CertificateNumber, Comment FROM VoidCertificates " & _
                    "Where DateVoid Between @StartDate and @EndDate"
 
         ' Suppresses a ListChanged event for every added row; it is switched back on once loading
@@ -747,7 +747,7 @@ Public Class VoidCertificateList
         Using cn As New SqlCeConnection(Database.SolroViaDBConnection)
             Using command As SqlCeCommand = cn.CreateCommand
                 cn.Open()
-                command.CommandText = cnString
+                command.CommandText = selectSql
                 command.CommandType = CommandType.Text
                 command.Connection = cn
                 command.Parameters.AddWithValue("@StartDate", StartDate)
