@@ -34,13 +34,13 @@ Partial Class DmvAppointmentEditForm
         Me.AppointmentBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.ReceptionistLookUp = New DevExpress.XtraEditors.LookUpEdit
         Me.PaymentMethodLookUp = New DevExpress.XtraEditors.LookUpEdit
-        Me.PaymentEdit = New DevExpress.XtraEditors.TextEdit
-        Me.AmountEdit = New DevExpress.XtraEditors.TextEdit
+        Me.PaidEdit = New DevExpress.XtraEditors.TextEdit
+        Me.DueEdit = New DevExpress.XtraEditors.TextEdit
         Me.ReceptionistLabel = New System.Windows.Forms.Label
         Me.PaymentMethodLabel = New System.Windows.Forms.Label
-        Me.PaymentLabel = New System.Windows.Forms.Label
-        Me.AmountLabel = New System.Windows.Forms.Label
-        Me.PaymentGroup = New System.Windows.Forms.GroupBox
+        Me.PaidLabel = New System.Windows.Forms.Label
+        Me.DueLabel = New System.Windows.Forms.Label
+        Me.AppointmentGroup = New System.Windows.Forms.GroupBox
         Me.InstructorLookUp = New DevExpress.XtraEditors.LookUpEdit
         Me.InstructorLabel = New System.Windows.Forms.Label
         Me.lkuAppointmentStatus = New DevExpress.XtraEditors.LookUpEdit
@@ -49,7 +49,7 @@ Partial Class DmvAppointmentEditForm
         Me.ArrivingTimeLabel = New System.Windows.Forms.Label
         Me.AppointmentTimeLabel = New System.Windows.Forms.Label
         Me.AppointmentDateLabel = New System.Windows.Forms.Label
-        Me.AppointmentGroup = New System.Windows.Forms.GroupBox
+        Me.PickupLocationGroup = New System.Windows.Forms.GroupBox
         Me.CopyAddressButton = New System.Windows.Forms.Button
         Me.ButtonImages = New System.Windows.Forms.ImageList(Me.components)
         Me.PickupStateEdit = New DevExpress.XtraEditors.TextEdit
@@ -62,7 +62,7 @@ Partial Class DmvAppointmentEditForm
         Me.lblPickupStreet = New System.Windows.Forms.Label
         Me.PickupCrossStreetEdit = New DevExpress.XtraEditors.TextEdit
         Me.lblPickupCrossStreet = New System.Windows.Forms.Label
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.StudentGroup = New System.Windows.Forms.GroupBox
         Me.SelectStudentButton = New System.Windows.Forms.Button
         Me.CellPhoneEdit = New DevExpress.XtraEditors.TextEdit
         Me.WorkPhoneEdit = New DevExpress.XtraEditors.TextEdit
@@ -87,21 +87,21 @@ Partial Class DmvAppointmentEditForm
         CType(Me.AppointmentBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ReceptionistLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PaymentMethodLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PaymentEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.AmountEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.PaymentGroup.SuspendLayout()
+        CType(Me.PaidEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DueEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.AppointmentGroup.SuspendLayout()
         CType(Me.InstructorLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lkuAppointmentStatus.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.AppointmentDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.AppointmentDateEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.AppointmentGroup.SuspendLayout()
+        Me.PickupLocationGroup.SuspendLayout()
         CType(Me.PickupStateEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PickupZipcodeEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PickupCityEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PickupAddress2Edit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PickupAddress1Edit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PickupCrossStreetEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox1.SuspendLayout()
+        Me.StudentGroup.SuspendLayout()
         CType(Me.CellPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.WorkPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.HomePhoneEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -174,12 +174,12 @@ Partial Class DmvAppointmentEditForm
         Me.NotesGroup.Controls.Add(Me.NotesMemo)
         Me.NotesGroup.Controls.Add(Me.ReceptionistLookUp)
         Me.NotesGroup.Controls.Add(Me.PaymentMethodLookUp)
-        Me.NotesGroup.Controls.Add(Me.PaymentEdit)
-        Me.NotesGroup.Controls.Add(Me.AmountEdit)
+        Me.NotesGroup.Controls.Add(Me.PaidEdit)
+        Me.NotesGroup.Controls.Add(Me.DueEdit)
         Me.NotesGroup.Controls.Add(Me.ReceptionistLabel)
         Me.NotesGroup.Controls.Add(Me.PaymentMethodLabel)
-        Me.NotesGroup.Controls.Add(Me.PaymentLabel)
-        Me.NotesGroup.Controls.Add(Me.AmountLabel)
+        Me.NotesGroup.Controls.Add(Me.PaidLabel)
+        Me.NotesGroup.Controls.Add(Me.DueLabel)
         Me.NotesGroup.Location = New System.Drawing.Point(415, 241)
         Me.NotesGroup.Name = "NotesGroup"
         Me.NotesGroup.Size = New System.Drawing.Size(343, 157)
@@ -231,31 +231,31 @@ Partial Class DmvAppointmentEditForm
         Me.PaymentMethodLookUp.Size = New System.Drawing.Size(101, 20)
         Me.PaymentMethodLookUp.TabIndex = 3
         '
-        'PaymentEdit
+        'PaidEdit
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.PaymentEdit, False)
-        Me.PaymentEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Paid", True))
-        Me.PaymentEdit.Location = New System.Drawing.Point(132, 45)
-        Me.PaymentEdit.Name = "PaymentEdit"
-        Me.PaymentEdit.Properties.Mask.EditMask = "c"
-        Me.PaymentEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.PaymentEdit.Properties.Mask.SaveLiteral = False
-        Me.PaymentEdit.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.PaymentEdit.Size = New System.Drawing.Size(100, 20)
-        Me.PaymentEdit.TabIndex = 2
+        Me.AuthorizationRules.SetApplyAuthorization(Me.PaidEdit, False)
+        Me.PaidEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Paid", True))
+        Me.PaidEdit.Location = New System.Drawing.Point(132, 45)
+        Me.PaidEdit.Name = "PaymentEdit"
+        Me.PaidEdit.Properties.Mask.EditMask = "c"
+        Me.PaidEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.PaidEdit.Properties.Mask.SaveLiteral = False
+        Me.PaidEdit.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.PaidEdit.Size = New System.Drawing.Size(100, 20)
+        Me.PaidEdit.TabIndex = 2
         '
-        'AmountEdit
+        'DueEdit
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.AmountEdit, False)
-        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Due", True))
-        Me.AmountEdit.Location = New System.Drawing.Point(132, 20)
-        Me.AmountEdit.Name = "AmountEdit"
-        Me.AmountEdit.Properties.Mask.EditMask = "c"
-        Me.AmountEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.AmountEdit.Properties.Mask.SaveLiteral = False
-        Me.AmountEdit.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.AmountEdit.Size = New System.Drawing.Size(100, 20)
-        Me.AmountEdit.TabIndex = 1
+        Me.AuthorizationRules.SetApplyAuthorization(Me.DueEdit, False)
+        Me.DueEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.AppointmentBindingSource, "Due", True))
+        Me.DueEdit.Location = New System.Drawing.Point(132, 20)
+        Me.DueEdit.Name = "AmountEdit"
+        Me.DueEdit.Properties.Mask.EditMask = "c"
+        Me.DueEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.DueEdit.Properties.Mask.SaveLiteral = False
+        Me.DueEdit.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.DueEdit.Size = New System.Drawing.Size(100, 20)
+        Me.DueEdit.TabIndex = 1
         '
         'ReceptionistLabel
         '
@@ -279,47 +279,47 @@ Partial Class DmvAppointmentEditForm
         Me.PaymentMethodLabel.TabIndex = 0
         Me.PaymentMethodLabel.Text = "Payment Metod:"
         '
-        'PaymentLabel
+        'PaidLabel
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.PaymentLabel, False)
-        Me.PaymentLabel.AutoSize = True
-        Me.PaymentLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.PaymentLabel.Location = New System.Drawing.Point(19, 48)
-        Me.PaymentLabel.Name = "PaymentLabel"
-        Me.PaymentLabel.Size = New System.Drawing.Size(31, 13)
-        Me.PaymentLabel.TabIndex = 0
-        Me.PaymentLabel.Text = "Paid:"
+        Me.AuthorizationRules.SetApplyAuthorization(Me.PaidLabel, False)
+        Me.PaidLabel.AutoSize = True
+        Me.PaidLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.PaidLabel.Location = New System.Drawing.Point(19, 48)
+        Me.PaidLabel.Name = "PaymentLabel"
+        Me.PaidLabel.Size = New System.Drawing.Size(31, 13)
+        Me.PaidLabel.TabIndex = 0
+        Me.PaidLabel.Text = "Paid:"
         '
-        'AmountLabel
+        'DueLabel
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.AmountLabel, False)
-        Me.AmountLabel.AutoSize = True
-        Me.AmountLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.AmountLabel.Location = New System.Drawing.Point(19, 23)
-        Me.AmountLabel.Name = "AmountLabel"
-        Me.AmountLabel.Size = New System.Drawing.Size(30, 13)
-        Me.AmountLabel.TabIndex = 0
-        Me.AmountLabel.Text = "Cost:"
+        Me.AuthorizationRules.SetApplyAuthorization(Me.DueLabel, False)
+        Me.DueLabel.AutoSize = True
+        Me.DueLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.DueLabel.Location = New System.Drawing.Point(19, 23)
+        Me.DueLabel.Name = "AmountLabel"
+        Me.DueLabel.Size = New System.Drawing.Size(30, 13)
+        Me.DueLabel.TabIndex = 0
+        Me.DueLabel.Text = "Cost:"
         '
-        'PaymentGroup
+        'AppointmentGroup
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.PaymentGroup, False)
-        Me.PaymentGroup.Controls.Add(Me.ArrivingTimeEdit)
-        Me.PaymentGroup.Controls.Add(Me.AppointmentTimeEdit)
-        Me.PaymentGroup.Controls.Add(Me.InstructorLookUp)
-        Me.PaymentGroup.Controls.Add(Me.InstructorLabel)
-        Me.PaymentGroup.Controls.Add(Me.lkuAppointmentStatus)
-        Me.PaymentGroup.Controls.Add(Me.AppointmentStatusLabel)
-        Me.PaymentGroup.Controls.Add(Me.AppointmentDateEdit)
-        Me.PaymentGroup.Controls.Add(Me.ArrivingTimeLabel)
-        Me.PaymentGroup.Controls.Add(Me.AppointmentTimeLabel)
-        Me.PaymentGroup.Controls.Add(Me.AppointmentDateLabel)
-        Me.PaymentGroup.Location = New System.Drawing.Point(35, 241)
-        Me.PaymentGroup.Name = "PaymentGroup"
-        Me.PaymentGroup.Size = New System.Drawing.Size(343, 157)
-        Me.PaymentGroup.TabIndex = 2
-        Me.PaymentGroup.TabStop = False
-        Me.PaymentGroup.Text = "Appointment Information :"
+        Me.AuthorizationRules.SetApplyAuthorization(Me.AppointmentGroup, False)
+        Me.AppointmentGroup.Controls.Add(Me.ArrivingTimeEdit)
+        Me.AppointmentGroup.Controls.Add(Me.AppointmentTimeEdit)
+        Me.AppointmentGroup.Controls.Add(Me.InstructorLookUp)
+        Me.AppointmentGroup.Controls.Add(Me.InstructorLabel)
+        Me.AppointmentGroup.Controls.Add(Me.lkuAppointmentStatus)
+        Me.AppointmentGroup.Controls.Add(Me.AppointmentStatusLabel)
+        Me.AppointmentGroup.Controls.Add(Me.AppointmentDateEdit)
+        Me.AppointmentGroup.Controls.Add(Me.ArrivingTimeLabel)
+        Me.AppointmentGroup.Controls.Add(Me.AppointmentTimeLabel)
+        Me.AppointmentGroup.Controls.Add(Me.AppointmentDateLabel)
+        Me.AppointmentGroup.Location = New System.Drawing.Point(35, 241)
+        Me.AppointmentGroup.Name = "PaymentGroup"
+        Me.AppointmentGroup.Size = New System.Drawing.Size(343, 157)
+        Me.AppointmentGroup.TabIndex = 2
+        Me.AppointmentGroup.TabStop = False
+        Me.AppointmentGroup.Text = "Appointment Information :"
         '
         'InstructorLookUp
         '
@@ -406,26 +406,26 @@ Partial Class DmvAppointmentEditForm
         Me.AppointmentDateLabel.TabIndex = 0
         Me.AppointmentDateLabel.Text = "Appointment Date:"
         '
-        'AppointmentGroup
+        'PickupLocationGroup
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.AppointmentGroup, False)
-        Me.AppointmentGroup.Controls.Add(Me.CopyAddressButton)
-        Me.AppointmentGroup.Controls.Add(Me.PickupStateEdit)
-        Me.AppointmentGroup.Controls.Add(Me.PickupZipcodeEdit)
-        Me.AppointmentGroup.Controls.Add(Me.PickupCityEdit)
-        Me.AppointmentGroup.Controls.Add(Me.PickupAddress2Edit)
-        Me.AppointmentGroup.Controls.Add(Me.PickupAddress1Edit)
-        Me.AppointmentGroup.Controls.Add(Me.PickupStateZipcodeLabel)
-        Me.AppointmentGroup.Controls.Add(Me.PickupCityLabel)
-        Me.AppointmentGroup.Controls.Add(Me.lblPickupStreet)
-        Me.AppointmentGroup.Controls.Add(Me.PickupCrossStreetEdit)
-        Me.AppointmentGroup.Controls.Add(Me.lblPickupCrossStreet)
-        Me.AppointmentGroup.Location = New System.Drawing.Point(415, 49)
-        Me.AppointmentGroup.Name = "AppointmentGroup"
-        Me.AppointmentGroup.Size = New System.Drawing.Size(343, 173)
-        Me.AppointmentGroup.TabIndex = 1
-        Me.AppointmentGroup.TabStop = False
-        Me.AppointmentGroup.Text = "Appointment Pickup Location : "
+        Me.AuthorizationRules.SetApplyAuthorization(Me.PickupLocationGroup, False)
+        Me.PickupLocationGroup.Controls.Add(Me.CopyAddressButton)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupStateEdit)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupZipcodeEdit)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupCityEdit)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupAddress2Edit)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupAddress1Edit)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupStateZipcodeLabel)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupCityLabel)
+        Me.PickupLocationGroup.Controls.Add(Me.lblPickupStreet)
+        Me.PickupLocationGroup.Controls.Add(Me.PickupCrossStreetEdit)
+        Me.PickupLocationGroup.Controls.Add(Me.lblPickupCrossStreet)
+        Me.PickupLocationGroup.Location = New System.Drawing.Point(415, 49)
+        Me.PickupLocationGroup.Name = "AppointmentGroup"
+        Me.PickupLocationGroup.Size = New System.Drawing.Size(343, 173)
+        Me.PickupLocationGroup.TabIndex = 1
+        Me.PickupLocationGroup.TabStop = False
+        Me.PickupLocationGroup.Text = "Appointment Pickup Location : "
         '
         'CopyAddressButton
         '
@@ -553,26 +553,26 @@ Partial Class DmvAppointmentEditForm
         Me.lblPickupCrossStreet.TabIndex = 0
         Me.lblPickupCrossStreet.Text = "Cross Street:"
         '
-        'GroupBox1
+        'StudentGroup
         '
-        Me.AuthorizationRules.SetApplyAuthorization(Me.GroupBox1, False)
-        Me.GroupBox1.Controls.Add(Me.SelectStudentButton)
-        Me.GroupBox1.Controls.Add(Me.CellPhoneEdit)
-        Me.GroupBox1.Controls.Add(Me.WorkPhoneEdit)
-        Me.GroupBox1.Controls.Add(Me.HomePhoneEdit)
-        Me.GroupBox1.Controls.Add(Me.FullAddressMemo)
-        Me.GroupBox1.Controls.Add(Me.StudentNameEdit)
-        Me.GroupBox1.Controls.Add(Me.CellPhoneLabel)
-        Me.GroupBox1.Controls.Add(Me.WorkPhoneLabel)
-        Me.GroupBox1.Controls.Add(Me.HomePhoneLabel)
-        Me.GroupBox1.Controls.Add(Me.StudentAddressLabel)
-        Me.GroupBox1.Controls.Add(Me.NameLabel)
-        Me.GroupBox1.Location = New System.Drawing.Point(35, 49)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(343, 173)
-        Me.GroupBox1.TabIndex = 0
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "Student Information :"
+        Me.AuthorizationRules.SetApplyAuthorization(Me.StudentGroup, False)
+        Me.StudentGroup.Controls.Add(Me.SelectStudentButton)
+        Me.StudentGroup.Controls.Add(Me.CellPhoneEdit)
+        Me.StudentGroup.Controls.Add(Me.WorkPhoneEdit)
+        Me.StudentGroup.Controls.Add(Me.HomePhoneEdit)
+        Me.StudentGroup.Controls.Add(Me.FullAddressMemo)
+        Me.StudentGroup.Controls.Add(Me.StudentNameEdit)
+        Me.StudentGroup.Controls.Add(Me.CellPhoneLabel)
+        Me.StudentGroup.Controls.Add(Me.WorkPhoneLabel)
+        Me.StudentGroup.Controls.Add(Me.HomePhoneLabel)
+        Me.StudentGroup.Controls.Add(Me.StudentAddressLabel)
+        Me.StudentGroup.Controls.Add(Me.NameLabel)
+        Me.StudentGroup.Location = New System.Drawing.Point(35, 49)
+        Me.StudentGroup.Name = "GroupBox1"
+        Me.StudentGroup.Size = New System.Drawing.Size(343, 173)
+        Me.StudentGroup.TabIndex = 0
+        Me.StudentGroup.TabStop = False
+        Me.StudentGroup.Text = "Student Information :"
         '
         'SelectStudentButton
         '
@@ -782,10 +782,10 @@ Partial Class DmvAppointmentEditForm
         Me.Controls.Add(Me.PrintReport2Button)
         Me.Controls.Add(Me.PrintReport1Button)
         Me.Controls.Add(Me.DmvAppointmentLabel)
-        Me.Controls.Add(Me.GroupBox1)
-        Me.Controls.Add(Me.AppointmentGroup)
+        Me.Controls.Add(Me.StudentGroup)
+        Me.Controls.Add(Me.PickupLocationGroup)
         Me.Controls.Add(Me.NotesGroup)
-        Me.Controls.Add(Me.PaymentGroup)
+        Me.Controls.Add(Me.AppointmentGroup)
         Me.Controls.Add(Me.CloseButton)
         Me.Controls.Add(Me.ApplyButton)
         Me.Controls.Add(Me.CancelButton)
@@ -798,24 +798,24 @@ Partial Class DmvAppointmentEditForm
         CType(Me.AppointmentBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ReceptionistLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PaymentMethodLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PaymentEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.AmountEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.PaymentGroup.ResumeLayout(False)
-        Me.PaymentGroup.PerformLayout()
+        CType(Me.PaidEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DueEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.AppointmentGroup.ResumeLayout(False)
+        Me.AppointmentGroup.PerformLayout()
         CType(Me.InstructorLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lkuAppointmentStatus.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.AppointmentDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.AppointmentDateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.AppointmentGroup.ResumeLayout(False)
-        Me.AppointmentGroup.PerformLayout()
+        Me.PickupLocationGroup.ResumeLayout(False)
+        Me.PickupLocationGroup.PerformLayout()
         CType(Me.PickupStateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PickupZipcodeEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PickupCityEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PickupAddress2Edit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PickupAddress1Edit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PickupCrossStreetEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox1.ResumeLayout(False)
-        Me.GroupBox1.PerformLayout()
+        Me.StudentGroup.ResumeLayout(False)
+        Me.StudentGroup.PerformLayout()
         CType(Me.CellPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.WorkPhoneEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HomePhoneEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -837,13 +837,13 @@ Partial Class DmvAppointmentEditForm
     Friend WithEvents NotesMemo As DevExpress.XtraEditors.MemoExEdit
     Friend WithEvents ReceptionistLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents PaymentMethodLookUp As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents PaymentEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents AmountEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PaidEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DueEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents ReceptionistLabel As System.Windows.Forms.Label
     Friend WithEvents PaymentMethodLabel As System.Windows.Forms.Label
-    Friend WithEvents PaymentLabel As System.Windows.Forms.Label
-    Friend WithEvents AmountLabel As System.Windows.Forms.Label
-    Friend WithEvents PaymentGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents PaidLabel As System.Windows.Forms.Label
+    Friend WithEvents DueLabel As System.Windows.Forms.Label
+    Friend WithEvents AppointmentGroup As System.Windows.Forms.GroupBox
     Friend WithEvents InstructorLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents InstructorLabel As System.Windows.Forms.Label
     Friend WithEvents lkuAppointmentStatus As DevExpress.XtraEditors.LookUpEdit
@@ -852,7 +852,7 @@ Partial Class DmvAppointmentEditForm
     Friend WithEvents ArrivingTimeLabel As System.Windows.Forms.Label
     Friend WithEvents AppointmentTimeLabel As System.Windows.Forms.Label
     Friend WithEvents AppointmentDateLabel As System.Windows.Forms.Label
-    Friend WithEvents AppointmentGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents PickupLocationGroup As System.Windows.Forms.GroupBox
     Friend WithEvents PickupStateEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents PickupZipcodeEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents PickupCityEdit As DevExpress.XtraEditors.TextEdit
@@ -863,7 +863,7 @@ Partial Class DmvAppointmentEditForm
     Friend WithEvents lblPickupStreet As System.Windows.Forms.Label
     Friend WithEvents PickupCrossStreetEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents lblPickupCrossStreet As System.Windows.Forms.Label
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents StudentGroup As System.Windows.Forms.GroupBox
     Friend WithEvents FullAddressMemo As DevExpress.XtraEditors.MemoEdit
     Friend WithEvents StudentNameEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents CellPhoneLabel As System.Windows.Forms.Label

@@ -21,7 +21,7 @@ Public Class DmvTests
                     Put(f, f.AppointmentTimeEdit, #6/15/2025 9:30:00 AM#)
                     Put(f, f.ArrivingTimeEdit, #6/15/2025 9:00:00 AM#)
                     Put(f, f.InstructorLookUp, ann)
-                    Put(f, f.AmountEdit, 40D)
+                    Put(f, f.DueEdit, 40D)
                     f.OKButton.PerformClick()
                 End Sub)
         Dim back As DmvAppointment = DmvAppointment.GetDmvAppointment(f.GetAppointment().DMVAppointmentID)
