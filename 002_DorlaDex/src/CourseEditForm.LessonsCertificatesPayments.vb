@@ -459,7 +459,7 @@ Partial Public NotInheritable Class CourseEditForm
     ''' The three buttons follow IsValid, so they stay off while the course breaks any validation
     ''' rule.
     ''' </summary>
-    Private Sub UpdateButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrimaryBindingSource.CurrentItemChanged
+    Private Sub UpdateButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CourseBindingSource.CurrentItemChanged
 
         Dim bv As Boolean = False
         bv = currentCourse.IsValid

@@ -65,12 +65,12 @@ Partial Public NotInheritable Class CourseEditForm
 		Using New WaitCursorScope(My.Resources.MessageRunSave)
 
 			' This is a local instance to break the bidning between the form control and the edit object
-			Me.PrimaryBindingSource.RaiseListChangedEvents = False
+			Me.CourseBindingSource.RaiseListChangedEvents = False
 			' Grids stop reacting while the object is swapped; the Finally block turns events back
 			' on even when the save throws.
-			Me.SecondBindingSource.RaiseListChangedEvents = False
-			Me.ThirdBindingSource.RaiseListChangedEvents = False
-			Me.FourthBindingSource.RaiseListChangedEvents = False
+			Me.LessonsBindingSource.RaiseListChangedEvents = False
+			Me.CertificatesBindingSource.RaiseListChangedEvents = False
+			Me.PaymentsBindingSource.RaiseListChangedEvents = False
 
 			' Save works on a clone, so currentCourse is replaced only when Save succeeds; on
 			' failure the form keeps the original with its pending edits.
@@ -94,23 +94,23 @@ Partial Public NotInheritable Class CourseEditForm
 
 					' Clearing the source first forces a full rebind to the new saved instance
 					' rather than the old one.
-					Me.PrimaryBindingSource.DataSource = Nothing
-					Me.PrimaryBindingSource.DataSource = Me.currentCourse
+					Me.CourseBindingSource.DataSource = Nothing
+					Me.CourseBindingSource.DataSource = Me.currentCourse
 
 					Me.courseIdEdit.Text = Me.currentCourse.CourseID
 
-					Me.SecondBindingSource.DataSource = Nothing
-					Me.SecondBindingSource.DataSource = Me.currentCourse.Lessons
+					Me.LessonsBindingSource.DataSource = Nothing
+					Me.LessonsBindingSource.DataSource = Me.currentCourse.Lessons
 
-					Me.ThirdBindingSource.DataSource = Nothing
-					Me.ThirdBindingSource.DataSource = Me.currentCourse.Certificates
+					Me.CertificatesBindingSource.DataSource = Nothing
+					Me.CertificatesBindingSource.DataSource = Me.currentCourse.Certificates
 
-					Me.FourthBindingSource.DataSource = Nothing
-					Me.FourthBindingSource.DataSource = Me.currentCourse.Payments
+					Me.PaymentsBindingSource.DataSource = Nothing
+					Me.PaymentsBindingSource.DataSource = Me.currentCourse.Payments
 
 					' Two decimals in the current culture, e.g. 150.5 shows as $150.50 under
 					' en-US.
-					Me.totalAmountEdit.Text = FormatCurrency(Me.currentCourse.TotalPayments, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+					Me.TotalPaymentsEdit.Text = FormatCurrency(Me.currentCourse.TotalPayments, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
 					Me.balanceEdit.Text = FormatCurrency(Me.currentCourse.Balance, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
 
 					' Permissions and validity are re-evaluated against the saved instance.
@@ -127,13 +127,13 @@ Partial Public NotInheritable Class CourseEditForm
 				MessageBox.Show(ex.ToString, My.Resources.MessageTitleError, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			Finally
 				' Course Edits
-				Me.PrimaryBindingSource.RaiseListChangedEvents = True
+				Me.CourseBindingSource.RaiseListChangedEvents = True
 				' Lesson Edits
-				Me.SecondBindingSource.RaiseListChangedEvents = True
+				Me.LessonsBindingSource.RaiseListChangedEvents = True
 				' Certificate Edits
-				Me.ThirdBindingSource.RaiseListChangedEvents = True
+				Me.CertificatesBindingSource.RaiseListChangedEvents = True
 				' Payment Edits
-				Me.FourthBindingSource.RaiseListChangedEvents = True
+				Me.PaymentsBindingSource.RaiseListChangedEvents = True
 			End Try
 
 		End Using

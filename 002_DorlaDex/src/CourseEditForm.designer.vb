@@ -48,11 +48,11 @@ Partial Public NotInheritable Class CourseEditForm
         Me.CommentsTab = New DevExpress.XtraTab.XtraTabPage
         Me.FreeFormCommentsLabel = New System.Windows.Forms.Label
         Me.CommentsMemo = New DevExpress.XtraEditors.MemoEdit
-        Me.PrimaryBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.CourseBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.BindingSourceRefresh = New Csla.Windows.BindingSourceRefresh(Me._components)
-        Me.SecondBindingSource = New System.Windows.Forms.BindingSource(Me._components)
-        Me.ThirdBindingSource = New System.Windows.Forms.BindingSource(Me._components)
-        Me.FourthBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.LessonsBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.CertificatesBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.PaymentsBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.ReadWriteAuthorization = New Csla.Windows.ReadWriteAuthorization(Me._components)
         Me.ScreenLabel = New System.Windows.Forms.Label
         Me.CloseButton = New System.Windows.Forms.Button
@@ -76,11 +76,11 @@ Partial Public NotInheritable Class CourseEditForm
         Me.NameLabel = New System.Windows.Forms.Label
         Me.PaymentGroupBox = New System.Windows.Forms.GroupBox
         Me.MakePaymentButton = New System.Windows.Forms.Button
-        Me.EmployeeLookUp = New DevExpress.XtraEditors.LookUpEdit
+        Me.ReceptionistLookUp = New DevExpress.XtraEditors.LookUpEdit
         Me.CourseTypeLookUp = New DevExpress.XtraEditors.LookUpEdit
         Me.BalanceEdit = New DevExpress.XtraEditors.TextEdit
-        Me.TotalAmountEdit = New DevExpress.XtraEditors.TextEdit
-        Me.AmountEdit = New DevExpress.XtraEditors.TextEdit
+        Me.TotalPaymentsEdit = New DevExpress.XtraEditors.TextEdit
+        Me.PriceEdit = New DevExpress.XtraEditors.TextEdit
         Me.EnrollmentDateEdit = New DevExpress.XtraEditors.DateEdit
         Me.InfoLabel7 = New System.Windows.Forms.Label
         Me.InfoLabel6 = New System.Windows.Forms.Label
@@ -112,10 +112,10 @@ Partial Public NotInheritable Class CourseEditForm
         Me.PaymentsTab.SuspendLayout()
         Me.CommentsTab.SuspendLayout()
         CType(Me.CommentsMemo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PrimaryBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ThirdBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.FourthBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CourseBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LessonsBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CertificatesBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PaymentsBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.CourseGroupBox.SuspendLayout()
         CType(Me.StudentIdEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CourseIdEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -125,11 +125,11 @@ Partial Public NotInheritable Class CourseEditForm
         CType(Me.FullAddressMemo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StudentNameEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PaymentGroupBox.SuspendLayout()
-        CType(Me.EmployeeLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReceptionistLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CourseTypeLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BalanceEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TotalAmountEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.AmountEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TotalPaymentsEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PriceEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnrollmentDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnrollmentDateEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ValidationProvider, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -480,31 +480,31 @@ Partial Public NotInheritable Class CourseEditForm
         'NotesMemo
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CommentsMemo, False)
-        Me.CommentsMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Comments", True))
+        Me.CommentsMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "Comments", True))
         Me.CommentsMemo.Location = New System.Drawing.Point(9, 27)
         Me.CommentsMemo.Name = "DescriptionET"
         Me.CommentsMemo.Size = New System.Drawing.Size(653, 228)
         Me.CommentsMemo.TabIndex = 0
         '
-        'PrimaryBindingSource
+        'CourseBindingSource
         '
-        Me.PrimaryBindingSource.DataSource = GetType(SolroVia.Library.Course)
-        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.PrimaryBindingSource, True)
+        Me.CourseBindingSource.DataSource = GetType(SolroVia.Library.Course)
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.CourseBindingSource, True)
         '
-        'SecondBindingSource
+        'LessonsBindingSource
         '
-        Me.SecondBindingSource.DataSource = Me.PrimaryBindingSource
-        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.SecondBindingSource, True)
+        Me.LessonsBindingSource.DataSource = Me.CourseBindingSource
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.LessonsBindingSource, True)
         '
-        'ThirdBindingSource
+        'CertificatesBindingSource
         '
-        Me.ThirdBindingSource.DataSource = Me.PrimaryBindingSource
-        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.ThirdBindingSource, True)
+        Me.CertificatesBindingSource.DataSource = Me.CourseBindingSource
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.CertificatesBindingSource, True)
         '
-        'FourthBindingSource
+        'PaymentsBindingSource
         '
-        Me.FourthBindingSource.DataSource = Me.PrimaryBindingSource
-        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.FourthBindingSource, True)
+        Me.PaymentsBindingSource.DataSource = Me.CourseBindingSource
+        Me.BindingSourceRefresh.SetReadValuesOnChange(Me.PaymentsBindingSource, True)
         '
         'ThirdLabel
         '
@@ -598,7 +598,7 @@ Partial Public NotInheritable Class CourseEditForm
         'BlockET
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.StudentIdEdit, False)
-        Me.StudentIdEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "StudentID", True))
+        Me.StudentIdEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "StudentID", True))
         Me.StudentIdEdit.Location = New System.Drawing.Point(193, 19)
         Me.StudentIdEdit.Name = "BlockET"
         Me.StudentIdEdit.Size = New System.Drawing.Size(98, 20)
@@ -607,7 +607,7 @@ Partial Public NotInheritable Class CourseEditForm
         'CitzTxt
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CourseIdEdit, False)
-        Me.CourseIdEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "CourseID", True))
+        Me.CourseIdEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "CourseID", True))
         Me.CourseIdEdit.Location = New System.Drawing.Point(92, 19)
         Me.CourseIdEdit.Name = "CitzTxt"
         Me.CourseIdEdit.Size = New System.Drawing.Size(98, 20)
@@ -638,7 +638,7 @@ Partial Public NotInheritable Class CourseEditForm
         'ChangeTextBtn
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.CellPhoneEdit, False)
-        Me.CellPhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "CellPhone", True))
+        Me.CellPhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "CellPhone", True))
         Me.CellPhoneEdit.Location = New System.Drawing.Point(92, 158)
         Me.CellPhoneEdit.Name = "ChangeTextBtn"
         Me.CellPhoneEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
@@ -652,7 +652,7 @@ Partial Public NotInheritable Class CourseEditForm
         'FullCourseLengthET
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.WorkPhoneEdit, False)
-        Me.WorkPhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "WorkPhone", True))
+        Me.WorkPhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "WorkPhone", True))
         Me.WorkPhoneEdit.Location = New System.Drawing.Point(92, 134)
         Me.WorkPhoneEdit.Name = "FullCourseLengthET"
         Me.WorkPhoneEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
@@ -666,7 +666,7 @@ Partial Public NotInheritable Class CourseEditForm
         'TextEdit1
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.HomePhoneEdit, False)
-        Me.HomePhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "HomePhone", True))
+        Me.HomePhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "HomePhone", True))
         Me.HomePhoneEdit.Location = New System.Drawing.Point(92, 110)
         Me.HomePhoneEdit.Name = "TextEdit1"
         Me.HomePhoneEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
@@ -680,7 +680,7 @@ Partial Public NotInheritable Class CourseEditForm
         'FirstSemesterET
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.FullAddressMemo, False)
-        Me.FullAddressMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "FullAddress", True))
+        Me.FullAddressMemo.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "FullAddress", True))
         Me.FullAddressMemo.Location = New System.Drawing.Point(92, 67)
         Me.FullAddressMemo.Name = "FirstSemesterET"
         Me.FullAddressMemo.Properties.ReadOnly = True
@@ -690,7 +690,7 @@ Partial Public NotInheritable Class CourseEditForm
         'SecondSemesterET
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.StudentNameEdit, False)
-        Me.StudentNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "FullName", True))
+        Me.StudentNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "FullName", True))
         Me.StudentNameEdit.Location = New System.Drawing.Point(92, 43)
         Me.StudentNameEdit.Name = "SecondSemesterET"
         Me.StudentNameEdit.Properties.ReadOnly = True
@@ -756,11 +756,11 @@ Partial Public NotInheritable Class CourseEditForm
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.PaymentGroupBox, False)
         Me.PaymentGroupBox.Controls.Add(Me.MakePaymentButton)
-        Me.PaymentGroupBox.Controls.Add(Me.EmployeeLookUp)
+        Me.PaymentGroupBox.Controls.Add(Me.ReceptionistLookUp)
         Me.PaymentGroupBox.Controls.Add(Me.CourseTypeLookUp)
         Me.PaymentGroupBox.Controls.Add(Me.BalanceEdit)
-        Me.PaymentGroupBox.Controls.Add(Me.TotalAmountEdit)
-        Me.PaymentGroupBox.Controls.Add(Me.AmountEdit)
+        Me.PaymentGroupBox.Controls.Add(Me.TotalPaymentsEdit)
+        Me.PaymentGroupBox.Controls.Add(Me.PriceEdit)
         Me.PaymentGroupBox.Controls.Add(Me.EnrollmentDateEdit)
         Me.PaymentGroupBox.Controls.Add(Me.InfoLabel7)
         Me.PaymentGroupBox.Controls.Add(Me.InfoLabel6)
@@ -786,12 +786,12 @@ Partial Public NotInheritable Class CourseEditForm
         '
         'TermLUE
         '
-        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EmployeeLookUp, False)
-        Me.EmployeeLookUp.Location = New System.Drawing.Point(131, 68)
-        Me.EmployeeLookUp.Name = "TermLUE"
-        Me.EmployeeLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.EmployeeLookUp.Size = New System.Drawing.Size(124, 20)
-        Me.EmployeeLookUp.TabIndex = 249
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.ReceptionistLookUp, False)
+        Me.ReceptionistLookUp.Location = New System.Drawing.Point(131, 68)
+        Me.ReceptionistLookUp.Name = "TermLUE"
+        Me.ReceptionistLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ReceptionistLookUp.Size = New System.Drawing.Size(124, 20)
+        Me.ReceptionistLookUp.TabIndex = 249
         '
         'DepartmentLUE
         '
@@ -806,7 +806,7 @@ Partial Public NotInheritable Class CourseEditForm
         'CourseFullNameET
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.BalanceEdit, False)
-        Me.BalanceEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Balance", True))
+        Me.BalanceEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "Balance", True))
         Me.BalanceEdit.Location = New System.Drawing.Point(131, 143)
         Me.BalanceEdit.Name = "CourseFullNameET"
         Me.BalanceEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
@@ -818,36 +818,36 @@ Partial Public NotInheritable Class CourseEditForm
         '
         'CourseNumberET
         '
-        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.TotalAmountEdit, False)
-        Me.TotalAmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "TotalPayments", True))
-        Me.TotalAmountEdit.Location = New System.Drawing.Point(131, 118)
-        Me.TotalAmountEdit.Name = "CourseNumberET"
-        Me.TotalAmountEdit.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
-        Me.TotalAmountEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.TotalAmountEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.TotalAmountEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.TotalAmountEdit.Size = New System.Drawing.Size(88, 20)
-        Me.TotalAmountEdit.TabIndex = 243
-        Me.TotalAmountEdit.Tag = String.Empty
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.TotalPaymentsEdit, False)
+        Me.TotalPaymentsEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "TotalPayments", True))
+        Me.TotalPaymentsEdit.Location = New System.Drawing.Point(131, 118)
+        Me.TotalPaymentsEdit.Name = "CourseNumberET"
+        Me.TotalPaymentsEdit.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
+        Me.TotalPaymentsEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TotalPaymentsEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.TotalPaymentsEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TotalPaymentsEdit.Size = New System.Drawing.Size(88, 20)
+        Me.TotalPaymentsEdit.TabIndex = 243
+        Me.TotalPaymentsEdit.Tag = String.Empty
         '
         'CourseNameET
         '
-        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.AmountEdit, False)
-        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "Price", True))
-        Me.AmountEdit.Location = New System.Drawing.Point(131, 93)
-        Me.AmountEdit.Name = "CourseNameET"
-        Me.AmountEdit.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
-        Me.AmountEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.AmountEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
-        Me.AmountEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.AmountEdit.Size = New System.Drawing.Size(88, 20)
-        Me.AmountEdit.TabIndex = 242
-        Me.AmountEdit.Tag = String.Empty
+        Me.ReadWriteAuthorization.SetApplyAuthorization(Me.PriceEdit, False)
+        Me.PriceEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "Price", True))
+        Me.PriceEdit.Location = New System.Drawing.Point(131, 93)
+        Me.PriceEdit.Name = "CourseNameET"
+        Me.PriceEdit.Properties.DisplayFormat.FormatString = "MMM dd, yyyy"
+        Me.PriceEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.PriceEdit.Properties.Mask.EditMask = "MMM dd, yyyy"
+        Me.PriceEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.PriceEdit.Size = New System.Drawing.Size(88, 20)
+        Me.PriceEdit.TabIndex = 242
+        Me.PriceEdit.Tag = String.Empty
         '
         'CourseStartDateET
         '
         Me.ReadWriteAuthorization.SetApplyAuthorization(Me.EnrollmentDateEdit, False)
-        Me.EnrollmentDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PrimaryBindingSource, "EnrollmentDate", True))
+        Me.EnrollmentDateEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.CourseBindingSource, "EnrollmentDate", True))
         Me.EnrollmentDateEdit.DataBindings("EditValue").DataSourceNullValue = String.Empty
         Me.EnrollmentDateEdit.EditValue = Nothing
         Me.EnrollmentDateEdit.Location = New System.Drawing.Point(131, 43)
@@ -1025,7 +1025,7 @@ Partial Public NotInheritable Class CourseEditForm
         '
         Me.ValidationProvider.BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.NeverBlink
         Me.ValidationProvider.ContainerControl = Me
-        Me.ValidationProvider.DataSource = Me.PrimaryBindingSource
+        Me.ValidationProvider.DataSource = Me.CourseBindingSource
         '
         'CourseEditForm
         '
@@ -1051,10 +1051,10 @@ Partial Public NotInheritable Class CourseEditForm
         Me.CommentsTab.ResumeLayout(False)
         Me.CommentsTab.PerformLayout()
         CType(Me.CommentsMemo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PrimaryBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ThirdBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.FourthBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CourseBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LessonsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CertificatesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PaymentsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.CourseGroupBox.ResumeLayout(False)
         Me.CourseGroupBox.PerformLayout()
         CType(Me.StudentIdEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1066,11 +1066,11 @@ Partial Public NotInheritable Class CourseEditForm
         CType(Me.StudentNameEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PaymentGroupBox.ResumeLayout(False)
         Me.PaymentGroupBox.PerformLayout()
-        CType(Me.EmployeeLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReceptionistLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.CourseTypeLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BalanceEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TotalAmountEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.AmountEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TotalPaymentsEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PriceEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnrollmentDateEdit.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnrollmentDateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ValidationProvider, System.ComponentModel.ISupportInitialize).EndInit()

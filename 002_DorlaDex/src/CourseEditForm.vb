@@ -35,10 +35,10 @@ Partial Public NotInheritable Class CourseEditForm
     Friend WithEvents RemoveLessonButton As System.Windows.Forms.Button
     Friend WithEvents EditLessonButton As System.Windows.Forms.Button
     Friend WithEvents AddLessonButton As System.Windows.Forms.Button
-    Friend WithEvents PrimaryBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents SecondBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents ThirdBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents FourthBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CourseBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents LessonsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CertificatesBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PaymentsBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents FreeFormCommentsLabel As System.Windows.Forms.Label
     Friend WithEvents ScreenLabel As System.Windows.Forms.Label
     Friend WithEvents CloseButton As System.Windows.Forms.Button
@@ -98,11 +98,11 @@ Partial Public NotInheritable Class CourseEditForm
     Friend WithEvents CourseIdEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents CourseIdLabel As System.Windows.Forms.Label
     Friend WithEvents PaymentGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents EmployeeLookUp As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents ReceptionistLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents CourseTypeLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents BalanceEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TotalAmountEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents AmountEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TotalPaymentsEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PriceEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents EnrollmentDateEdit As DevExpress.XtraEditors.DateEdit
     Friend WithEvents InfoLabel7 As System.Windows.Forms.Label
     Friend WithEvents InfoLabel6 As System.Windows.Forms.Label
@@ -132,29 +132,29 @@ Partial Public NotInheritable Class CourseEditForm
         ' set the course business object as the data source for the data binding
         CurrentCourse = objCourse
 
-        ' PrimaryBindingSource holds the course itself, and each sub-list gets its own source. The
+        ' CourseBindingSource holds the course itself, and each sub-list gets its own source. The
         ' numbering is not in tab order: Second holds lessons, Third holds certificates and Fourth
         ' holds payments.
-        PrimaryBindingSource.DataSource = CurrentCourse
-        SecondBindingSource.DataSource = CurrentCourse.Lessons
-        FourthBindingSource.DataSource = CurrentCourse.Payments
-        ThirdBindingSource.DataSource = CurrentCourse.Certificates
+        CourseBindingSource.DataSource = CurrentCourse
+        LessonsBindingSource.DataSource = CurrentCourse.Lessons
+        PaymentsBindingSource.DataSource = CurrentCourse.Payments
+        CertificatesBindingSource.DataSource = CurrentCourse.Certificates
 
         ' The list is filled once per form, so employees added while the form is open do not
         ' appear until it is opened again.
-        Me.EmployeeLookUp.Properties.DataSource = EmployeeList.GetEmployeeList()
+        Me.ReceptionistLookUp.Properties.DataSource = EmployeeList.GetEmployeeList()
 
         ' setup employee dropdown home properties
-        Me.EmployeeLookUp.EditValue = "AssignedToPerson"
-        Me.EmployeeLookUp.Properties.DisplayMember = "Name"
+        Me.ReceptionistLookUp.EditValue = "AssignedToPerson"
+        Me.ReceptionistLookUp.Properties.DisplayMember = "Name"
         ' ValueMember must name a property of the list items whose type matches
         ' ReceptionistID. Otherwise the bound id never matches a row and the drop-down shows
         ' blank. The binding below uses OnPropertyChanged, so the course is updated as soon as a
         ' choice is made, not when the editor loses focus.
-        Me.EmployeeLookUp.Properties.ValueMember = "Id"
+        Me.ReceptionistLookUp.Properties.ValueMember = "Id"
 
         ' setup the bindings for the lookupedit
-        Me.EmployeeLookUp.DataBindings.Add("EditValue", Me.PrimaryBindingSource, "ReceptionistID", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.ReceptionistLookUp.DataBindings.Add("EditValue", Me.CourseBindingSource, "ReceptionistID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         ' This follows the same order as the employee drop-down: data source first, then display
         ' and value members, then the binding. With that order, the bound CourseTypeID resolves to
@@ -169,7 +169,7 @@ Partial Public NotInheritable Class CourseEditForm
         Me.CourseTypeLookUp.Properties.ValueMember = "Key"
 
         ' setup the bindings for the lookupedit
-        Me.CourseTypeLookUp.DataBindings.Add("EditValue", Me.PrimaryBindingSource, "CourseTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.CourseTypeLookUp.DataBindings.Add("EditValue", Me.CourseBindingSource, "CourseTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'setup the course sub-lists
         InitializeCourseLists()
