@@ -7,15 +7,15 @@ Imports DevExpress.XtraEditors.DXErrorProvider
 Public Class AppointmentDaySelect
     Private anInstructors As Integer()
 
-    Private Sub SchedulateDaySelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AppointmentDaySelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' lista istruttori
         Dim i As Integer = 0
-        Dim sched As EmployeesRO = EmployeesRO.GetEmployeesRO(EmployeeType.Instructor)
-        For i = 0 To sched.Count - 1
+        Dim instructors As EmployeesRO = EmployeesRO.GetEmployeesRO(EmployeeType.Instructor)
+        For i = 0 To instructors.Count - 1
             ' Item text must begin with the EmployeeID, because the OK handler reads the ID back
             ' from it.
-            chkListboxInstructors.Items.Add(sched(i).EmployeeID & " - " & sched(i).FirstName.Trim & " " & sched(i).LastName.Trim, CheckState.Unchecked)
+            chkListboxInstructors.Items.Add(instructors(i).EmployeeID & " - " & instructors(i).FirstName.Trim & " " & instructors(i).LastName.Trim, CheckState.Unchecked)
         Next
 
     End Sub

@@ -4,15 +4,15 @@ Public Class AppointmentWeekSelect
 
     Private Sub AppointmentWeekSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim count As Integer = 0
-        Dim towork As EmployeesRO
+        Dim instructors As EmployeesRO
 
-        towork = EmployeesRO.GetEmployeesRO(EmployeeType.Instructor)
+        instructors = EmployeesRO.GetEmployeesRO(EmployeeType.Instructor)
 
         ' cargarmos el listBox con los instructores disponibles.
-        For count = 0 To (towork.Count - 1)
+        For count = 0 To (instructors.Count - 1)
             ' Keep EmployeeID first in the item text, because btnOK_Click recovers it with Val,
             ' which reads only the leading number.
-            chkListboxInstructors.Items.Add((CStr(towork.Item(count).EmployeeID)) & " " & towork.Item(count).FirstName.Trim & " " & towork.Item(count).LastName.Trim, CheckState.Unchecked)
+            chkListboxInstructors.Items.Add((CStr(instructors.Item(count).EmployeeID)) & " " & instructors.Item(count).FirstName.Trim & " " & instructors.Item(count).LastName.Trim, CheckState.Unchecked)
         Next
 
     End Sub

@@ -28,13 +28,13 @@ Partial Class VoidDateSelect
         '
         Me.EndDateLabel = New System.Windows.Forms.Label
 
-        'StartDate
+        'StartDateEdit
         '
-        Me.StartDate = New DevExpress.XtraEditors.DateEdit
+        Me.StartDateEdit = New DevExpress.XtraEditors.DateEdit
 
-        'EndDate
+        'EndDateEdit
         '
-        Me.EndDate = New DevExpress.XtraEditors.DateEdit
+        Me.EndDateEdit = New DevExpress.XtraEditors.DateEdit
 
         'OkButton
         '
@@ -43,8 +43,8 @@ Partial Class VoidDateSelect
         'CancelButton
         '
         Me.CancelButton = New System.Windows.Forms.Button
-        DirectCast(Me.StartDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        DirectCast(Me.EndDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.StartDateEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.EndDateEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'StartDateLabel
@@ -65,23 +65,23 @@ Partial Class VoidDateSelect
         Me.EndDateLabel.TabIndex = 1
         Me.EndDateLabel.Text = "End Date:"
         '
-        'StartDate
+        'StartDateEdit
         '
-        Me.StartDate.EditValue = Nothing
-        Me.StartDate.Location = New System.Drawing.Point(74, 8)
-        Me.StartDate.Name = "dtStartDate"
-        Me.StartDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.StartDate.Size = New System.Drawing.Size(133, 20)
-        Me.StartDate.TabIndex = 2
+        Me.StartDateEdit.EditValue = Nothing
+        Me.StartDateEdit.Location = New System.Drawing.Point(74, 8)
+        Me.StartDateEdit.Name = "dtStartDate"
+        Me.StartDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.StartDateEdit.Size = New System.Drawing.Size(133, 20)
+        Me.StartDateEdit.TabIndex = 2
         '
-        'EndDate
+        'EndDateEdit
         '
-        Me.EndDate.EditValue = Nothing
-        Me.EndDate.Location = New System.Drawing.Point(74, 34)
-        Me.EndDate.Name = "dtEndDate"
-        Me.EndDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.EndDate.Size = New System.Drawing.Size(133, 20)
-        Me.EndDate.TabIndex = 3
+        Me.EndDateEdit.EditValue = Nothing
+        Me.EndDateEdit.Location = New System.Drawing.Point(74, 34)
+        Me.EndDateEdit.Name = "dtEndDate"
+        Me.EndDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.EndDateEdit.Size = New System.Drawing.Size(133, 20)
+        Me.EndDateEdit.TabIndex = 3
         '
         'OkButton
         '
@@ -114,8 +114,8 @@ Partial Class VoidDateSelect
         Me.ClientSize = New System.Drawing.Size(322, 62)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.CancelButton)
-        Me.Controls.Add(Me.EndDate)
-        Me.Controls.Add(Me.StartDate)
+        Me.Controls.Add(Me.EndDateEdit)
+        Me.Controls.Add(Me.StartDateEdit)
         Me.Controls.Add(Me.EndDateLabel)
         Me.Controls.Add(Me.StartDateLabel)
         Me.MaximizeBox = False
@@ -123,8 +123,8 @@ Partial Class VoidDateSelect
         Me.Name = "VoidDateSelect"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Void Date Selection"
-        DirectCast(Me.StartDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        DirectCast(Me.EndDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        DirectCast(Me.StartDateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        DirectCast(Me.EndDateEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -132,8 +132,8 @@ Partial Class VoidDateSelect
 
     Friend WithEvents StartDateLabel As System.Windows.Forms.Label
     Friend WithEvents EndDateLabel As System.Windows.Forms.Label
-    Friend WithEvents StartDate As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents EndDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents StartDateEdit As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents EndDateEdit As DevExpress.XtraEditors.DateEdit
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
 

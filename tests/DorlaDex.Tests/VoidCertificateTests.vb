@@ -37,8 +37,8 @@ Public Class VoidCertificateTests
         End Using
         Using d As New VoidDateSelect
             d.Show()
-            d.StartDate.EditValue = #3/1/2025#
-            d.EndDate.EditValue = #4/30/2025#
+            d.StartDateEdit.EditValue = #3/1/2025#
+            d.EndDateEdit.EditValue = #4/30/2025#
             d.OkButton.PerformClick()
         End Using
         Dim rows As VoidCertificateList = CType(ViewerData(), VoidCertificateList)
