@@ -17,25 +17,25 @@ Public NotInheritable Class LessonEditForm
 
         'Bind to Instructor Name control
         LessonBindingSource.DataSource = mLesson
-        Dim cmbInstructorName As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit = _
+        Dim instructorLookup As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit = _
          DirectCast(lkuInstructor.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
-        cmbInstructorName.DataSource = EmployeeList.GetEmployeeList()
+        instructorLookup.DataSource = EmployeeList.GetEmployeeList()
         ' This is only a placeholder; the binding added below replaces it with the lesson's
         ' InstructorID.
         lkuInstructor.EditValue = "-1"
-        cmbInstructorName.DisplayMember = "Name"
-        cmbInstructorName.ValueMember = "Id"
+        instructorLookup.DisplayMember = "Name"
+        instructorLookup.ValueMember = "Id"
         ' OnPropertyChanged writes the choice into the lesson at once, so CurrentItemChanged
         ' re-checks validity while the user is still picking.
         lkuInstructor.DataBindings.Add("EditValue", LessonBindingSource, "InstructorID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'Bind to lesson Name control
-        Dim cmbLessonTypeName As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit = _
+        Dim lessonTypeLookup As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit = _
          DirectCast(lkuLessonType.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
-        cmbLessonTypeName.DataSource = AppointmentTypes.GetList()
+        lessonTypeLookup.DataSource = AppointmentTypes.GetList()
         lkuLessonType.EditValue = "-1"
-        cmbLessonTypeName.DisplayMember = "Value"
-        cmbLessonTypeName.ValueMember = "Key"
+        lessonTypeLookup.DisplayMember = "Value"
+        lessonTypeLookup.ValueMember = "Key"
         lkuLessonType.DataBindings.Add("EditValue", LessonBindingSource, "LessonTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
 
         'set control states for authorization
@@ -70,7 +70,7 @@ Public NotInheritable Class LessonEditForm
     ''' <summary>
     ''' Keeps OK enabled only while the lesson passes its rules, re-checked after every bound edit.
     ''' </summary>
-    Private Sub CslaDataSource_CurrentItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LessonBindingSource.CurrentItemChanged
+    Private Sub LessonBindingSource_CurrentItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LessonBindingSource.CurrentItemChanged
         OKButton.Enabled = Student.CanEditObject() AndAlso mLesson.IsValid
     End Sub
 

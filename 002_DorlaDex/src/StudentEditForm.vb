@@ -136,7 +136,7 @@ Public NotInheritable Class StudentEditForm
 
     End Sub
 
-    Private Sub btnSave__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
+    Private Sub ApplyButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
 
         ApplySave(True)
 
@@ -160,13 +160,13 @@ Public NotInheritable Class StudentEditForm
 
     End Sub
 
-    Private Sub StudentDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub StudentEditForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Dim CultureInfo As String = System.Globalization.CultureInfo.CurrentCulture.EnglishName
+        Dim cultureName As String = System.Globalization.CultureInfo.CurrentCulture.EnglishName
 
         ' EnglishName must match one of these strings exactly. Any other culture name falls
         ' through to the common settings.
-        If CultureInfo = "Singapore" Then
+        If cultureName = "Singapore" Then
 
             'Settings For Singapore
 
@@ -182,7 +182,7 @@ Public NotInheritable Class StudentEditForm
             ' out of the bound value.
             Me.txtZipcode.Properties.Mask.EditMask = "^[0-9]*$"
 
-        ElseIf CultureInfo = "Philippines" Then
+        ElseIf cultureName = "Philippines" Then
 
             'Setting For Philippines
 
@@ -192,7 +192,7 @@ Public NotInheritable Class StudentEditForm
             Me.txtZipcode.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
             Me.txtZipcode.Properties.Mask.EditMask = "^[0-9]*$"
 
-        ElseIf CultureInfo = "United States" Then
+        ElseIf cultureName = "United States" Then
 
             'Setting for USA
 

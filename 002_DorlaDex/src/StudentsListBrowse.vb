@@ -11,10 +11,10 @@ Public Class StudentsListBrowse
         ' AddRange; RowIndex -1 is the header.
         If e.ColumnIndex = 0 And e.RowIndex > -1 Then
             Me.WindowState = FormWindowState.Minimized
-            Dim yy As Integer
-            yy = CInt(StudentsGrid.Rows(e.RowIndex).Cells(0).Value)
+            Dim studentID As Integer
+            studentID = CInt(StudentsGrid.Rows(e.RowIndex).Cells(0).Value)
 
-            My.Forms.MainForm.ShowEditStudent(yy)
+            My.Forms.MainForm.ShowEditStudent(studentID)
 
         End If
 
