@@ -86,7 +86,7 @@ Partial Public NotInheritable Class CourseEditForm
     ''' </summary>
     Private Sub LoadLessons()
 
-        Dim FirstCycle As Boolean = True
+        Dim shadeRow As Boolean = True
 
 
         Me.LessonsListView.Items.Clear()
@@ -94,14 +94,14 @@ Partial Public NotInheritable Class CourseEditForm
 
             Dim LsnItem As New ListViewItem
 
-            ' FirstCycle flips on every row, so rows 0, 2 and 4 are coloured and rows 1, 3 and 5
+            ' shadeRow flips on every row, so rows 0, 2 and 4 are coloured and rows 1, 3 and 5
             ' are white.
-            If FirstCycle Then
+            If shadeRow Then
                 LsnItem.BackColor = Color.LightBlue
-                FirstCycle = False
+                shadeRow = False
             Else
                 LsnItem.BackColor = Color.White
-                FirstCycle = True
+                shadeRow = True
             End If
 
             With currentCourse.Lessons(i)
@@ -133,38 +133,38 @@ Partial Public NotInheritable Class CourseEditForm
     End Sub
 
     Private Sub LoadCertificates()
-        Dim FirstCycle As Boolean = True
+        Dim shadeRow As Boolean = True
 
 
         Me.CertificatesListView.Items.Clear()
         For i As Integer = 0 To CurrentCourse.Certificates.Count - 1
 
-            Dim LsnItem As New ListViewItem
+            Dim certificateItem As New ListViewItem
 
-            If FirstCycle Then
-                LsnItem.BackColor = Color.LightGray
-                FirstCycle = False
+            If shadeRow Then
+                certificateItem.BackColor = Color.LightGray
+                shadeRow = False
             Else
-                LsnItem.BackColor = Color.White
-                FirstCycle = True
+                certificateItem.BackColor = Color.White
+                shadeRow = True
             End If
 
             With CurrentCourse.Certificates(i)
 
-                LsnItem.Text = .CertificateID
-                LsnItem.SubItems.Add(.CourseID)
+                certificateItem.Text = .CertificateID
+                certificateItem.SubItems.Add(.CourseID)
 
-                LsnItem.SubItems.Add(Format(.DateIssued.Date, "Short Date"))
+                certificateItem.SubItems.Add(Format(.DateIssued.Date, "Short Date"))
 
-                LsnItem.SubItems.Add(.CertificateType)
-                LsnItem.SubItems.Add(.CertificateNumber.ToString)
+                certificateItem.SubItems.Add(.CertificateType)
+                certificateItem.SubItems.Add(.CertificateNumber.ToString)
 
 
-                Me.CertificatesListView.Items.Add(LsnItem)
+                Me.CertificatesListView.Items.Add(certificateItem)
 
 
             End With
-            LsnItem = Nothing
+            certificateItem = Nothing
 
 
         Next
@@ -174,37 +174,37 @@ Partial Public NotInheritable Class CourseEditForm
 
     Private Sub LoadPayments()
 
-        Dim FirstCycle As Boolean = True
+        Dim shadeRow As Boolean = True
 
         Me.PaymentsListView.Items.Clear()
 
         For i As Integer = 0 To CurrentCourse.Payments.Count - 1
 
-            Dim LsnItem As New ListViewItem
+            Dim paymentItem As New ListViewItem
 
-            If FirstCycle Then
-                LsnItem.BackColor = Color.LemonChiffon
-                FirstCycle = False
+            If shadeRow Then
+                paymentItem.BackColor = Color.LemonChiffon
+                shadeRow = False
             Else
-                LsnItem.BackColor = Color.White
-                FirstCycle = True
+                paymentItem.BackColor = Color.White
+                shadeRow = True
             End If
 
             With CurrentCourse.Payments(i)
 
-                LsnItem.Text = .PaymentID
-                LsnItem.SubItems.Add(.Employee)
-                LsnItem.SubItems.Add(.PaymentType)
-                LsnItem.SubItems.Add(Format(.PaymentDate.ToString, "Short Date"))
-                LsnItem.SubItems.Add(.PaymentAmount)
-                LsnItem.SubItems.Add(.Note)
+                paymentItem.Text = .PaymentID
+                paymentItem.SubItems.Add(.Employee)
+                paymentItem.SubItems.Add(.PaymentType)
+                paymentItem.SubItems.Add(Format(.PaymentDate.ToString, "Short Date"))
+                paymentItem.SubItems.Add(.PaymentAmount)
+                paymentItem.SubItems.Add(.Note)
 
 
-                Me.PaymentsListView.Items.Add(LsnItem)
+                Me.PaymentsListView.Items.Add(paymentItem)
 
 
             End With
-            LsnItem = Nothing
+            paymentItem = Nothing
 
         Next
 
@@ -258,14 +258,14 @@ Partial Public NotInheritable Class CourseEditForm
     Private Sub EditLessonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditLessonButton.Click
 
         Dim LsnEdit As LessonEditForm
-        Dim sl As Long
+        Dim selectedIndex As Long
 
         If Me.LessonsListView.SelectedIndices.Count > 0 Then
 
             ' The selected row index is used directly as the collection index. This works only
             ' while the list mirrors the collection order.
-            sl = Me.LessonsListView.SelectedIndices.Item(0)
-            Dim selLesson As Lesson = currentCourse.Lessons(sl)
+            selectedIndex = Me.LessonsListView.SelectedIndices.Item(0)
+            Dim selLesson As Lesson = currentCourse.Lessons(selectedIndex)
 
             LsnEdit = New LessonEditForm(selLesson)
 
@@ -295,9 +295,9 @@ Partial Public NotInheritable Class CourseEditForm
 
     Private Sub AddCertificateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCertificateButton.Click
 
-        Dim csertEdit As New CertificateEdit
+        Dim certificateDialog As New CertificateEdit
 
-        csertEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        certificateDialog.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
         ' The new certificate is added to the collection here. Its name and IDs are filled from
         ' the course before the dialog opens.
@@ -306,9 +306,9 @@ Partial Public NotInheritable Class CourseEditForm
         currentCertificate.StudentName = currentCourse.FullName
         currentCertificate.StudentID = currentCourse.StudentID
         currentCertificate.CourseID = currentCourse.CourseID
-        csertEdit.Child = currentCertificate
+        certificateDialog.Child = currentCertificate
         ' OK commits the edit on the whole course, and any other result drops the new certificate.
-        If csertEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If certificateDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             currentCourse.ApplyEdit()
         Else
             currentCourse.Certificates.Remove(currentCertificate)
@@ -329,12 +329,12 @@ Partial Public NotInheritable Class CourseEditForm
             Return
         End If
 
-        Dim csertEdit As New CertificateEdit
-        csertEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Dim certificateDialog As New CertificateEdit
+        certificateDialog.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
-        Dim sl As Long = Me.CertificatesListView.SelectedIndices.Item(0)
-        csertEdit.Child = currentCourse.Certificates(sl)
-        csertEdit.ShowDialog()
+        Dim selectedIndex As Long = Me.CertificatesListView.SelectedIndices.Item(0)
+        certificateDialog.Child = currentCourse.Certificates(selectedIndex)
+        certificateDialog.ShowDialog()
         LoadCertificates()
 
     End Sub
@@ -415,9 +415,9 @@ Partial Public NotInheritable Class CourseEditForm
 
         PayEdit.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
-        Dim sl As Long = Me.PaymentsListView.SelectedIndices.Item(0)
+        Dim selectedIndex As Long = Me.PaymentsListView.SelectedIndices.Item(0)
 
-        PayEdit.Child = currentCourse.Payments(sl)
+        PayEdit.Child = currentCourse.Payments(selectedIndex)
         PayEdit.ShowDialog()
         LoadPayments()
 
@@ -461,12 +461,12 @@ Partial Public NotInheritable Class CourseEditForm
     ''' </summary>
     Private Sub UpdateButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CourseBindingSource.CurrentItemChanged
 
-        Dim bv As Boolean = False
-        bv = currentCourse.IsValid
+        Dim isValid As Boolean = False
+        isValid = currentCourse.IsValid
 
-        Me.OkButton.Enabled = bv
-        Me.ApplyButton.Enabled = bv
-        Me.CancelButton.Enabled = bv
+        Me.OkButton.Enabled = isValid
+        Me.ApplyButton.Enabled = isValid
+        Me.CancelButton.Enabled = isValid
 
     End Sub
 
