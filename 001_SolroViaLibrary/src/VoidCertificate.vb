@@ -224,7 +224,7 @@ Public Class VoidCertificate
             Throw New System.Security.SecurityException("User not authorized to view a Void Certificate")
         End If
 
-        ' The fetch does not check whether a row was found before reading it.
+        ' An id with no row makes the fetch raise a DataException.
         Return DirectCast(DataPortal.Fetch(New Criteria(id)), VoidCertificate)
 
     End Function
