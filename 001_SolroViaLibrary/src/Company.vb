@@ -69,15 +69,15 @@ Public Class Company
                 ' case. For example "mAIN sTREET" becomes "mAIN sTREET", "main street", "Main
                 ' Street" or "MAIN STREET".
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mCompanyName = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mCompanyName = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mCompanyName = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mCompanyName = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("CompanyName")
@@ -96,15 +96,15 @@ Public Class Company
             If value Is Nothing Then value = String.Empty
             If Not mContactName.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mContactName = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mContactName = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mContactName = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mContactName = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("ContactName")
@@ -122,15 +122,15 @@ Public Class Company
             If value Is Nothing Then value = String.Empty
             If Not mAddress1.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mAddress1 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mAddress1 = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mAddress1 = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mAddress1 = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("Address1")
@@ -148,15 +148,15 @@ Public Class Company
             If value Is Nothing Then value = String.Empty
             If Not mAddress2.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mAddress2 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mAddress2 = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mAddress2 = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mAddress2 = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("Address2")
@@ -174,15 +174,15 @@ Public Class Company
             If value Is Nothing Then value = String.Empty
             If Not mCity.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mCity = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mCity = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mCity = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mCity = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("City")
@@ -278,15 +278,15 @@ Public Class Company
             If value Is Nothing Then value = String.Empty
             If Not mDrivingSchoolLicense.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mDrivingSchoolLicense = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mDrivingSchoolLicense = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mDrivingSchoolLicense = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mDrivingSchoolLicense = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("DrivingSchoolLicense")
@@ -337,15 +337,15 @@ Public Class Company
             If value Is Nothing Then value = String.Empty
             If Not mTrafficSchoolLicense.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         'even though it's the same it's still necessary 
                         'to assign it to the private variable when casing is none.
                         mTrafficSchoolLicense = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mTrafficSchoolLicense = value.ToLower()
-                    Case 3
+                    Case CasingType.UpperCase
                         mTrafficSchoolLicense = value.ToUpper()
-                    Case 2
+                    Case CasingType.ProperCase
                         mTrafficSchoolLicense = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("TrafficSchoolLicense")

@@ -92,13 +92,13 @@ Public Class DmvAppointment
                 ' capitalises each word, 3 upper-cases it. State, Zipcode and phone numbers do not
                 ' use it.
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mAddress1 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mAddress1 = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mAddress1 = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mAddress1 = StrConv(value, VbStrConv.ProperCase)
                 End Select
 
@@ -117,13 +117,13 @@ Public Class DmvAppointment
             If value Is Nothing Then value = String.Empty
             If Not Me.mAddress2.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mAddress2 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mAddress2 = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mAddress2 = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mAddress2 = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("Address2")
@@ -141,13 +141,13 @@ Public Class DmvAppointment
             If value Is Nothing Then value = String.Empty
             If Not Me.mCity.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mCity = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mCity = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mCity = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mCity = StrConv(value, VbStrConv.ProperCase)
                 End Select
 
@@ -197,13 +197,13 @@ Public Class DmvAppointment
             If value Is Nothing Then value = String.Empty
             If Not Me.mXstreet.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mXstreet = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mXstreet = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mXstreet = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mXstreet = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("XStreet")
@@ -311,13 +311,13 @@ Public Class DmvAppointment
 
             If Not Me.mPickupAddress1.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mPickupAddress1 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mPickupAddress1 = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mPickupAddress1 = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mPickupAddress1 = StrConv(value, VbStrConv.ProperCase)
                 End Select
 
@@ -337,13 +337,13 @@ Public Class DmvAppointment
 
             If Not Me.mPickupAddress2.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mPickupAddress2 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mPickupAddress2 = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mPickupAddress2 = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mPickupAddress2 = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("PickupAddress2")
@@ -361,13 +361,13 @@ Public Class DmvAppointment
             If value Is Nothing Then value = String.Empty
             If Not Me.mPickupCity.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mPickupCity = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mPickupCity = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mPickupCity = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mPickupCity = StrConv(value, VbStrConv.ProperCase)
                 End Select
 
@@ -416,13 +416,13 @@ Public Class DmvAppointment
             If value Is Nothing Then value = String.Empty
             If Not Me.mPickupXstreet.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         Me.mPickupXstreet = value
-                    Case 1
+                    Case CasingType.LowerCase
                         Me.mPickupXstreet = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         Me.mPickupXstreet = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         Me.mPickupXstreet = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 Me.PropertyHasChanged("PickupXStreet")

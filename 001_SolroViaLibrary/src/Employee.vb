@@ -98,13 +98,13 @@ Public Class Employee
                 ' "SMITH" stored, assigning "smith" counts as a change, is stored as "SMITH"
                 ' again and still marks the object dirty.
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mFirstName = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mFirstName = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mFirstName = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mFirstName = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("FirstName")
@@ -122,13 +122,13 @@ Public Class Employee
             If value Is Nothing Then value = String.Empty
             If Not mMiddleName.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mMiddleName = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mMiddleName = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mMiddleName = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mMiddleName = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("MiddleName")
@@ -146,13 +146,13 @@ Public Class Employee
             If value Is Nothing Then value = String.Empty
             If Not mLastName.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mLastName = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mLastName = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mLastName = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mLastName = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("LastName")
@@ -170,13 +170,13 @@ Public Class Employee
             If value Is Nothing Then value = String.Empty
             If Not mAddress1.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mAddress1 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mAddress1 = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mAddress1 = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mAddress1 = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("Address1")
@@ -194,13 +194,13 @@ Public Class Employee
             If value Is Nothing Then value = String.Empty
             If Not mAddress2.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mAddress2 = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mAddress2 = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mAddress2 = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mAddress2 = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("Address2")
@@ -218,13 +218,13 @@ Public Class Employee
             If value Is Nothing Then value = String.Empty
             If Not mCity.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mCity = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mCity = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mCity = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mCity = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("City")
@@ -466,13 +466,13 @@ Public Class Employee
             If value Is Nothing Then value = String.Empty
             If Not mEmergencyContact.Equals(value) Then
                 Select Case mCasing
-                    Case 0
+                    Case CasingType.None
                         mEmergencyContact = value
-                    Case 1
+                    Case CasingType.LowerCase
                         mEmergencyContact = value.ToLower
-                    Case 3
+                    Case CasingType.UpperCase
                         mEmergencyContact = value.ToUpper
-                    Case 2
+                    Case CasingType.ProperCase
                         mEmergencyContact = StrConv(value, VbStrConv.ProperCase)
                 End Select
                 PropertyHasChanged("EmergencyContact")

@@ -66,13 +66,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mFirstName.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mFirstName = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mFirstName = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mFirstName = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mFirstName = Value
                 End Select
                 ' Only position 10 holds the first name, as one upper-case letter, so the chosen
@@ -100,13 +100,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mMiddleName.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mMiddleName = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mMiddleName = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mMiddleName = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mMiddleName = Value
                 End Select
                 PropertyHasChanged("MiddleName")
@@ -124,13 +124,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mLastName.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mLastName = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mLastName = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mLastName = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mLastName = Value
                 End Select
                 ' The last name fills five characters at position 5. It is upper-cased, cut or
@@ -218,13 +218,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mAddress1.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mAddress1 = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mAddress1 = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mAddress1 = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mAddress1 = Value
                 End Select
                 ' Address1 fills seven characters at position 11 under the same rule as the last
@@ -257,13 +257,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mAddress2.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mAddress2 = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mAddress2 = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mAddress2 = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mAddress2 = Value
                 End Select
                 PropertyHasChanged("Address2")
@@ -281,13 +281,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mCity.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mCity = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mCity = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mCity = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mCity = Value
                 End Select
                 PropertyHasChanged("City")
@@ -344,13 +344,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mXStreet.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mXStreet = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mXStreet = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mXStreet = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mXStreet = Value
                 End Select
                 PropertyHasChanged("XStreet")
@@ -384,13 +384,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mPermit.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mPermit = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mPermit = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mPermit = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mPermit = Value
                 End Select
                 PropertyHasChanged("Permit")
@@ -501,13 +501,13 @@ Public Class Student
             If (Value Is Nothing) Then Value = String.Empty
             If Not mStudentSource.Equals(Value) Then
                 Select Case mCasing
-                    Case 1
+                    Case CasingType.LowerCase
                         mStudentSource = Value.ToLower
-                    Case 2
+                    Case CasingType.ProperCase
                         mStudentSource = StrConv(Value, VbStrConv.ProperCase)
-                    Case 3
+                    Case CasingType.UpperCase
                         mStudentSource = Value.ToUpper
-                    Case 0
+                    Case CasingType.None
                         mStudentSource = Value
                 End Select
                 PropertyHasChanged("StudentSource")

@@ -15,7 +15,7 @@ Public NotInheritable Class DmvAppointmentEditForm
         InitializeComponent()
 
         Me.mDMV = appointment
-        Me.mDMV.Casing = 2
+        Me.mDMV.Casing = CasingType.ProperCase
         Me.AppointmentBindingSource.DataSource = Me.mDMV
 
         ' ApoitmentStatus Combobox Load

@@ -12,7 +12,7 @@ Public Class EmployeeEdit
         ' emp must not be Nothing, because the next line dereferences it.
         mEmployee = emp
 
-        mEmployee.Casing = 2
+        mEmployee.Casing = CasingType.ProperCase
 
         EmployeeSource.DataSource = mEmployee
 

@@ -12,7 +12,7 @@ Public NotInheritable Class StudentEditForm
     Public Sub New(ByVal obj As Student)
         InitializeComponent()
         Me.mStudent = obj
-        Me.mStudent.Casing = 2
+        Me.mStudent.Casing = CasingType.ProperCase
         Me.StudentBindingSource.DataSource = Me.mStudent
         Me.lkuStudentType.Properties.DataSource = SolroVia.Library.StudentTypeList.GetList
         Me.lkuStudentType.EditValue = Constants.STUDENT_NEW

@@ -26,7 +26,7 @@ Public NotInheritable Class TrafficSchoolForm
         mTrafficSchool = TrafficSchool
 
         ' set the character casing
-        mTrafficSchool.Casing = 2
+        mTrafficSchool.Casing = CasingType.ProperCase
 
         '  binding Upload File & Training Instructor Fields
 
