@@ -253,9 +253,7 @@ Public Class Course
             CanReadProperty("Balance", True)
             ' Price minus all payments. With a price of 500 and payments of 200 the balance is
             ' 300. It goes negative when payments exceed the price.
-            Dim bal As Decimal = (mPrice - Me.TotalPayments)
-
-            Return bal
+            Return mPrice - Me.TotalPayments
         End Get
     End Property
 

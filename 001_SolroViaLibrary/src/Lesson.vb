@@ -293,9 +293,7 @@ Public Class Lesson
             CanReadProperty(True)
             Dim Start As Date = FormatDateTime(mStartTime, DateFormat.ShortTime)
             Dim End1 As Date = FormatDateTime(mEndTime, DateFormat.ShortTime)
-            'Asign de timespan to dur
-            Dim dur As String = FormatDuration(Start, End1)
-            Return dur
+            Return FormatDuration(Start, End1)
         End Get
     End Property
 

@@ -99,9 +99,7 @@ Public Class LessonInfo
             CanReadProperty(True)
             Dim Start As Date = Format(mStartTime.ToString, "Short time")
             Dim End1 As Date = Format(mEndTime.ToString, "Short time")
-            'Asign de timespan to dur
-            Dim dur As String = FormatDuration(Start, End1)
-            Return dur
+            Return FormatDuration(Start, End1)
         End Get
     End Property
 

@@ -138,7 +138,7 @@ Public Class Student
                 ' "ABXXX" and an empty name gives "XXXXX".
                 Dim mLastNameMatchcode As String = sMatchcode.ToString.Substring(5, 5)
                 Dim mLastNameCode As String
-                mLastNameCode = mLastName.Substring(0, mLastName.Length).ToUpper
+                mLastNameCode = mLastName.ToUpper
                 If mLastName.Length < 5 Then
                     Dim mPlaceholderX As String = New String("X"c, 5 - mLastName.Length)
                     mLastNameCode += mPlaceholderX
@@ -232,7 +232,7 @@ Public Class Student
                 ' seven characters.
                 Dim mAddress1Match As String = sMatchcode.ToString.Substring(11, 7)
                 Dim mAddress1Matchcode As String
-                mAddress1Matchcode = mAddress1.Substring(0, mAddress1.Length).ToUpper
+                mAddress1Matchcode = mAddress1.ToUpper
                 If mAddress1.Length < 7 Then
                     Dim mPlaceholderX As String = New String("X"c, 7 - mAddress1.Length)
                     mAddress1Matchcode += mPlaceholderX
@@ -361,8 +361,7 @@ Public Class Student
     Public Property Matchcode() As String
         Get
             CanReadProperty("Matchcode", True)
-            Dim sOriginalCode As String = mMatchcode
-            Return sOriginalCode
+            Return mMatchcode
         End Get
         Set(ByVal Value As String)
             CanWriteProperty("Matchcode", True)
@@ -1141,9 +1140,9 @@ Public Class Student
     ''' row would otherwise match its code.
     ''' </summary>
     Private Shared Function ExistOnDatabase(Of T As Student)(ByVal target As T, ByVal e As Csla.Validation.RuleArgs) As Boolean
-        Dim mStudent As Student = DirectCast(target, Student)
+        Dim mStudent As Student = target
         If mStudent.IsNew Then
-            Dim bExists As Boolean = Exists(DirectCast(target, Student).Matchcode)
+            Dim bExists As Boolean = Exists(mStudent.Matchcode)
             ' An Error severity breaks the rule, so IsValid turns False and the record cannot be
             ' saved until its match code changes.
             If bExists Then
@@ -1248,8 +1247,8 @@ Public Class Student
                     cm.Parameters.AddWithValue("@StudentID", mStudentID)
                     ' Same pattern as the match-code lookup: no course row gives 0 and False, and
                     ' only the first matching CourseID is read.
-                    Dim iStudentID As Integer = CInt(cm.ExecuteScalar)
-                    mHasCourse = iStudentID > 0
+                    Dim iCourseID As Integer = CInt(cm.ExecuteScalar)
+                    mHasCourse = iCourseID > 0
                 End Using
             End Using
         End Sub

@@ -961,8 +961,7 @@ Imports Csla.Validation
     End Function
 
     Public Shared Function CanDeleteObject() As Boolean
-        Dim result As Boolean = True
-        Return result
+        Return True
     End Function
 
     Public Shared Function CanEditObject() As Boolean
@@ -1330,7 +1329,7 @@ Imports Csla.Validation
     Private Shared Function ValidDate(Of T As TrafficSchool)( _
        ByVal target As T, ByVal e As Csla.Validation.RuleArgs) As Boolean
         'Get Target Object'
-        Dim gTarget = DirectCast(target, TrafficSchool)
+        Dim gTarget As TrafficSchool = target
         'If Validation Requirements Met, Return True, Otherwise'
         If gTarget.IsNew = True Then
             ' Only DOB and FirstClassDate are registered for this rule, so only those names

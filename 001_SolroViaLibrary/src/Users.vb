@@ -89,8 +89,7 @@ Imports CSLA
             Throw New System.Security.SecurityException( _
               "User not authorized to save Users")
         End If
-        Dim result As Users = MyBase.Save()
-        Return result
+        Return MyBase.Save()
     End Function
 #End Region
 

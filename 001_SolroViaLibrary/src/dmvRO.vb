@@ -84,13 +84,13 @@ Public Class dmvRO
   Public ReadOnly Property Dob() As DateTime
     Get
       CanReadProperty("Dob", True)
-      Return CType(_dob.Date, DateTime)
+      Return _dob.Date
     End Get
   End Property
   Public ReadOnly Property DobString() As String
     Get
       CanReadProperty("DobString", True)
-      Return CType(_dob.Text, String)
+      Return _dob.Text
     End Get
   End Property
 
@@ -125,13 +125,13 @@ Public Class dmvRO
   Public ReadOnly Property ExpireDate() As DateTime
     Get
       CanReadProperty("ExpireDate", True)
-      Return CType(_expireDate.Date, DateTime)
+      Return _expireDate.Date
     End Get
   End Property
   Public ReadOnly Property ExpireDateString() As String
     Get
       CanReadProperty("ExpireDateString", True)
-      Return CType(_expireDate.Text, String)
+      Return _expireDate.Text
     End Get
   End Property
 
@@ -212,13 +212,13 @@ Public Class dmvRO
   Public ReadOnly Property AppointmentDate() As DateTime
     Get
       CanReadProperty("AppointmentDate", True)
-      Return CType(_appointmentDate.Date, DateTime)
+      Return _appointmentDate.Date
     End Get
   End Property
   Public ReadOnly Property AppointmentDateString() As String
     Get
       CanReadProperty("AppointmentDateString", True)
-      Return CType(_appointmentDate.Text, String)
+      Return _appointmentDate.Text
     End Get
   End Property
 

@@ -14,7 +14,7 @@ Public NotInheritable Class CompanyEditForm
 
         ' Cultures are matched by exact English display name; any culture not listed falls through
         ' to the unmasked Else branch.
-        Dim tmpCult As String = System.Globalization.CultureInfo.CurrentCulture.EnglishName.ToString
+        Dim tmpCult As String = System.Globalization.CultureInfo.CurrentCulture.EnglishName
         If tmpCult = "English (United States)" Then
             Me.telephone1TextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
             Me.telephone1TextEdit.Properties.Mask.EditMask = gUSAPhoneFormat

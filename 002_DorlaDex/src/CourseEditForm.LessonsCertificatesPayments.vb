@@ -28,20 +28,20 @@ Partial Public NotInheritable Class CourseEditForm
                 Me.CellPhoneEdit.Properties.MaxLength = 20
         End Select
         ' Until the course has been saved once, these buttons stay disabled.
-        Me.AddLessonButton.Enabled = IIf(Not currentCourse.IsNew, True, False)
-        Me.AddPaymentButton.Enabled = IIf(Not currentCourse.IsNew, True, False)
-        Me.AddCertificateButton.Enabled = IIf(Not currentCourse.IsNew, True, False)
+        Me.AddLessonButton.Enabled = Not currentCourse.IsNew
+        Me.AddPaymentButton.Enabled = Not currentCourse.IsNew
+        Me.AddCertificateButton.Enabled = Not currentCourse.IsNew
 
         'Lessons Control Variables
-        Me.EditLessonButton.Enabled = IIf(currentCourse.Lessons.Count <= 0, False, True)
-        Me.RemovePaymentButton.Enabled = IIf(currentCourse.Payments.Count <= 0, False, True)
-        Me.RemoveCertificateButton.Enabled = IIf(currentCourse.Certificates.Count <= 0, False, True)
+        Me.EditLessonButton.Enabled = currentCourse.Lessons.Count > 0
+        Me.RemovePaymentButton.Enabled = currentCourse.Payments.Count > 0
+        Me.RemoveCertificateButton.Enabled = currentCourse.Certificates.Count > 0
 
         ' Edit and delete buttons need at least one row in their list, so an empty collection
         ' disables them.
-        Me.RemoveLessonButton.Enabled = IIf(currentCourse.Lessons.Count <= 0, False, True)
-        Me.EditPaymentButton.Enabled = IIf(currentCourse.Payments.Count <= 0, False, True)
-        Me.EditCertificateButton.Enabled = IIf(currentCourse.Certificates.Count <= 0, False, True)
+        Me.RemoveLessonButton.Enabled = currentCourse.Lessons.Count > 0
+        Me.EditPaymentButton.Enabled = currentCourse.Payments.Count > 0
+        Me.EditCertificateButton.Enabled = currentCourse.Certificates.Count > 0
 
         ' The lists are filled before their columns are resized, because resizing measures the
         ' rows that are present.

@@ -149,16 +149,16 @@ Partial Public NotInheritable Class CourseEditForm
 	Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
 		Me.RunSave(True)
 		' These buttons open only once the course has been stored and IsNew is False.
-		Me.AddLessonButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
-		Me.AddPaymentButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
-		Me.AddCertificateButton.Enabled = CBool(IIf(Not Me.currentCourse.IsNew, True, False))
+		Me.AddLessonButton.Enabled = Not Me.currentCourse.IsNew
+		Me.AddPaymentButton.Enabled = Not Me.currentCourse.IsNew
+		Me.AddCertificateButton.Enabled = Not Me.currentCourse.IsNew
 		' An empty list disables its buttons; any count above zero enables them.
-		Me.EditLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.RemovePaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.RemoveCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
-		Me.RemoveLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.EditPaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.EditCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.EditLessonButton.Enabled = Me.currentCourse.Lessons.Count > 0
+		Me.RemovePaymentButton.Enabled = Me.currentCourse.Payments.Count > 0
+		Me.RemoveCertificateButton.Enabled = Me.currentCourse.Certificates.Count > 0
+		Me.RemoveLessonButton.Enabled = Me.currentCourse.Lessons.Count > 0
+		Me.EditPaymentButton.Enabled = Me.currentCourse.Payments.Count > 0
+		Me.EditCertificateButton.Enabled = Me.currentCourse.Certificates.Count > 0
 		' Lists reload so they show the saved instance's children.
 		Me.LoadLessons()
 		Me.LoadPayments()
@@ -169,12 +169,12 @@ Partial Public NotInheritable Class CourseEditForm
 		' Rolls back to the state at the last BeginEdit; the child counts may change, so the
 		' buttons are recomputed.
 		Me.currentCourse.CancelEdit()
-		Me.EditLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.RemovePaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.RemoveCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
-		Me.RemoveLessonButton.Enabled = IIf(Me.currentCourse.Lessons.Count <= 0, False, True)
-		Me.EditPaymentButton.Enabled = IIf(Me.currentCourse.Payments.Count <= 0, False, True)
-		Me.EditCertificateButton.Enabled = IIf(Me.currentCourse.Certificates.Count <= 0, False, True)
+		Me.EditLessonButton.Enabled = Me.currentCourse.Lessons.Count > 0
+		Me.RemovePaymentButton.Enabled = Me.currentCourse.Payments.Count > 0
+		Me.RemoveCertificateButton.Enabled = Me.currentCourse.Certificates.Count > 0
+		Me.RemoveLessonButton.Enabled = Me.currentCourse.Lessons.Count > 0
+		Me.EditPaymentButton.Enabled = Me.currentCourse.Payments.Count > 0
+		Me.EditCertificateButton.Enabled = Me.currentCourse.Certificates.Count > 0
 	End Sub
 
 	Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click

@@ -59,10 +59,7 @@ Public NotInheritable Class CourseTypesForm
 
         Try
             ' Clone so can save without invalidating existing object reference
-            Dim coursetypesTrial As CourseTypes = _cts.Clone()
-
-            ' Save trial, and perform the housekeeping
-            _cts = coursetypesTrial.Save()
+            _cts = _cts.Clone().Save()
             Close()
         Catch ex As Csla.DataPortalException
 

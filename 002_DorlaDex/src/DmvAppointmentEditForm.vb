@@ -69,7 +69,6 @@ Public NotInheritable Class DmvAppointmentEditForm
 
     Private Sub ApplyAuthorizationRules()
         Me.AuthorizationRules.ResetControlAuthorization()
-        Dim CanEdit As Boolean = Student.CanEditObject()
         ' The printouts read the saved appointment back by its id.
         Me.PrintReport1Button.Enabled = Not Me.mDMV.IsNew
         Me.PrintReport2Button.Enabled = Not Me.mDMV.IsNew
@@ -87,12 +86,12 @@ Public NotInheritable Class DmvAppointmentEditForm
             ' The save runs on a clone, so a failed save leaves mDMV and its edit state as they
             ' were. ApplyEdit commits the clone's pending edits first, because Save is called on
             ' the clone.
-            Dim appointmentClone As DmvAppointment = CType(Me.mDMV.Clone(), DmvAppointment)
+            Dim appointmentClone As DmvAppointment = Me.mDMV.Clone()
             appointmentClone.ApplyEdit()
             Try
                 ' Save returns a new object, so mDMV is replaced only when Save succeeds. On any
                 ' exception mDMV still holds the unsaved original.
-                Me.mDMV = CType(appointmentClone.Save(), DmvAppointment)
+                Me.mDMV = appointmentClone.Save()
                 ' start a new edit session
                 Me.mDMV.BeginEdit()
                 ' The binding source is pointed at the saved object only when rebind is True.

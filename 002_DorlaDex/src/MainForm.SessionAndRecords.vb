@@ -263,7 +263,7 @@ Partial Public Class MainForm
 		For Each ctl As Control In ContentPanel.Controls
 			If TypeOf ctl Is BaseUserControl Then
 				tsb = New ToolStripMenuItem()
-				tsb.Text = DirectCast(ctl, BaseUserControl).ToString
+				tsb.Text = ctl.ToString
 				tsb.Tag = ctl
 				AddHandler tsb.Click, New EventHandler(AddressOf ActivateDocumentFromMenu)
 				myCollection.Add(tsb)
@@ -349,8 +349,7 @@ Partial Public Class MainForm
 		Next
 		Using oWaitForm As New WaitCursorScope("Edit Student...")
 			Try
-				Dim st As Library.Student = Library.Student.GetStudent(StudentID)
-				AddChildForm(New StudentEditForm(st))
+				AddChildForm(New StudentEditForm(Library.Student.GetStudent(StudentID)))
 			Catch ex As Csla.DataPortalException
 				MessageBox.Show(ex.BusinessException.ToString, "Error Editing Student", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			Catch ex As Exception
@@ -414,8 +413,7 @@ Partial Public Class MainForm
 		Next
 		Using oWaitForm As New WaitCursorScope("Edit Employee...")
 			Try
-				Dim st As Library.Employee = Library.Employee.GetEmployee(EmployeeID)
-				AddChildForm(New EmployeeEdit(st))
+				AddChildForm(New EmployeeEdit(Library.Employee.GetEmployee(EmployeeID)))
 			Catch ex As Csla.DataPortalException
 				MessageBox.Show(ex.BusinessException.ToString, "Error Editing Student", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			Catch ex As Exception
@@ -492,8 +490,7 @@ Partial Public Class MainForm
 		Next
 		Using oWaitForm As New WaitCursorScope("Edit Course...")
 			Try
-				Dim st As Library.Course = Library.Course.GetCourse(CourseID)
-				AddChildForm(New CourseEditForm(st))
+				AddChildForm(New CourseEditForm(Library.Course.GetCourse(CourseID)))
 			Catch ex As Csla.DataPortalException
 				MessageBox.Show(ex.BusinessException.ToString, "Error Editing Student", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			Catch ex As Exception

@@ -38,14 +38,11 @@ Public Class ReportViewer
     Private Sub ReportViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim MyDataSource As New ReportDataSource
-        Dim sAdress As String
 
         ' With no company name, a message is shown and Load exits before any report is set up, so
         ' the form opens empty.
         If _company.CompanyName.Trim = String.Empty Then
-            sAdress = String.Empty
-
-            sAdress = CStr(MsgBox(My.Resources.CompanyMsgBox3, MsgBoxStyle.Exclamation, My.Resources.CompanyMsgBoxCaption))
+            MsgBox(My.Resources.CompanyMsgBox3, MsgBoxStyle.Exclamation, My.Resources.CompanyMsgBoxCaption)
             Exit Sub
         End If
 

@@ -140,7 +140,7 @@ Public NotInheritable Class StudentEditForm
 
         ApplySave(True)
 
-        Me.btnCreateCourse.Enabled = IIf(Me.mStudent.IsNew = False, True, False)
+        Me.btnCreateCourse.Enabled = Not Me.mStudent.IsNew
 
     End Sub
 
@@ -248,7 +248,7 @@ Public NotInheritable Class StudentEditForm
 
         ' A course can only be created for a student that has already been saved, because it needs
         ' the StudentID.
-        Me.btnCreateCourse.Enabled = IIf(Me.mStudent.IsNew = False, True, False)
+        Me.btnCreateCourse.Enabled = Not Me.mStudent.IsNew
 
     End Sub
 
@@ -267,7 +267,7 @@ Public NotInheritable Class StudentEditForm
         Me.OKButton.Enabled = Student.CanEditObject AndAlso Me.mStudent.IsValid
         Me.ApplyButton.Enabled = Student.CanEditObject AndAlso Me.mStudent.IsValid
 
-        Me.btnCreateCourse.Enabled = IIf(Me.mStudent.IsNew = False, True, False)
+        Me.btnCreateCourse.Enabled = Not Me.mStudent.IsNew
     End Sub
 
 #End Region

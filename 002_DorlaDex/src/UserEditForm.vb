@@ -30,8 +30,7 @@ Public Class UserEditForm
         UsersBindingSource.RaiseListChangedEvents = False
         UsersBindingSource.EndEdit()
         Try
-            Dim tempMList As Users = mList.Clone
-            mList = tempMList.Save
+            mList = mList.Clone.Save
             MyBase.Close()
         Catch ex As Csla.DataPortalException
             MessageBox.Show(ex.BusinessException.ToString, "Failed to save", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -28,8 +28,7 @@ Public Class UserEditor
         Try
             ' Save works on a clone so a failed save leaves the bound UserRoot unchanged; Save
             ' returns the saved object, so keep its result.
-            Dim tmp As SolroVia.Library.UserRoot = UserRoot.Clone
-            UserRoot = tmp.Save
+            UserRoot = UserRoot.Clone.Save
 
             Me.Close()
             MsgBox("Save complete.", MsgBoxStyle.Information, "Telmetra")

@@ -75,7 +75,7 @@ Public NotInheritable Class VoidCertificateForm
 
             'Create Clone of Void Certificate and apply an edit
             ' to end the current edit in progress
-            Dim cloneVoidCert As VoidCertificate = DirectCast(mVoidCertificate.Clone, VoidCertificate)
+            Dim cloneVoidCert As VoidCertificate = mVoidCertificate.Clone
             ' The save runs on a clone so a failed save leaves mVoidCertificate and its bound
             ' edits untouched; it is replaced only when Save returns.
             cloneVoidCert.ApplyEdit()
