@@ -29,6 +29,16 @@ Public Module AppConstants
     Public ReadOnly gApplicationName As String = My.Application.Info.Title
 
     ''' <summary>
+    ''' Lays the digits of a stored phone number out in the pattern; a number without digits is
+    ''' returned as stored.
+    ''' </summary>
+    Public Function FormatPhoneNumber(ByVal number As String, ByVal pattern As String) As String
+        Dim digits As String = System.Text.RegularExpressions.Regex.Replace(number, "\D", String.Empty)
+        If digits = String.Empty Then Return number
+        Return Format(CDbl(digits), pattern)
+    End Function
+
+    ''' <summary>
     ''' A key is a marker file; the empty key stands for no key, which is always free.
     ''' </summary>
     Public Function KeyExists(ByVal key As String) As Boolean

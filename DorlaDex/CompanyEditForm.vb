@@ -207,8 +207,9 @@ Public NotInheritable Class CompanyEditForm
     Private Sub Cancel_Button_Click(ByVal Sender As Object, ByVal e As System.EventArgs) _
         Handles cancelButton.Click
 
-        ' Cancel changes.
+        ' Cancel changes, then open a new edit level for the next Cancel or save.
         mCompany.CancelEdit()
+        mCompany.BeginEdit()
 
     End Sub
 

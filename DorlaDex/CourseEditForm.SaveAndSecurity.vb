@@ -51,9 +51,9 @@ Partial Public NotInheritable Class CourseEditForm
 
 		Dim canEdit As Boolean = False
 
-		' These later assignments win, so OkButton and ApplyButton end up following IsValid;
-		' CancelButton keeps the permission result.
-		canEdit = Me.currentCourse.IsValid
+		' OkButton and ApplyButton need both the permission and a valid course; CancelButton
+		' keeps the permission result.
+		canEdit = isAuthorized AndAlso Me.currentCourse.IsValid
 
 		Me.OkButton.Enabled = canEdit
 		Me.ApplyButton.Enabled = canEdit
@@ -166,9 +166,10 @@ Partial Public NotInheritable Class CourseEditForm
 	End Sub
 
 	Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-		' Rolls back to the state at the last BeginEdit; the child counts may change, so the
-		' buttons are recomputed.
+		' Rolls back to the state at the last BeginEdit and opens a new edit level, so a later
+		' Cancel or Apply meets one; the child counts may change, so the buttons are recomputed.
 		Me.currentCourse.CancelEdit()
+		Me.currentCourse.BeginEdit()
 		Me.EditLessonButton.Enabled = Me.currentCourse.Lessons.Count > 0
 		Me.RemovePaymentButton.Enabled = Me.currentCourse.Payments.Count > 0
 		Me.RemoveCertificateButton.Enabled = Me.currentCourse.Certificates.Count > 0

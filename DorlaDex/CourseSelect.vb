@@ -171,6 +171,8 @@ Public Class CourseSelect
                 Me.SearchTextEdit.ForeColor = Color.Gray
                 Me.SearchTextEdit.Text = My.Resources.ENTERTEXT_SEARCHFIELD
             Case 3
+                Me.SearchTextEdit.Visible = True
+                Me.EnrollmentDateEdit.Visible = False
                 Me.SearchTextEdit.Text = String.Empty
                 Me.SearchTextEdit.ForeColor = Color.Black
             Case 4

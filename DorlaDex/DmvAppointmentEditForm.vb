@@ -100,6 +100,15 @@ Public NotInheritable Class DmvAppointmentEditForm
                     ' rebind the saved object to the binding source
                     Me.AppointmentBindingSource.DataSource = Nothing
                     Me.AppointmentBindingSource.DataSource = Me.mDMV
+                    ' The lookups are bound to the object itself, so they are bound again to the saved one.
+                    Me.lkuAppointmentStatus.DataBindings.Clear()
+                    Me.lkuAppointmentStatus.DataBindings.Add("EditValue", Me.mDMV, "AppointmentStatusID", False, DataSourceUpdateMode.OnPropertyChanged)
+                    Me.PaymentMethodLookUp.DataBindings.Clear()
+                    Me.PaymentMethodLookUp.DataBindings.Add("EditValue", Me.mDMV, "PaymentTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
+                    Me.InstructorLookUp.DataBindings.Clear()
+                    Me.InstructorLookUp.DataBindings.Add("EditValue", Me.mDMV, "InstructorID", False, DataSourceUpdateMode.OnPropertyChanged)
+                    Me.ReceptionistLookUp.DataBindings.Clear()
+                    Me.ReceptionistLookUp.DataBindings.Add("EditValue", Me.mDMV, "ReceptionistID", False, DataSourceUpdateMode.OnPropertyChanged)
                     ApplyAuthorizationRules()
                 End If
             Catch ex As DataPortalException
@@ -128,8 +137,9 @@ Public NotInheritable Class DmvAppointmentEditForm
 
     Private Sub CancelEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         ' CancelEdit rolls back to the last edit level, such as the one TrySave opens after each
-        ' successful save.
+        ' successful save. A new edit level is opened for the next Cancel or save.
         Me.mDMV.CancelEdit()
+        Me.mDMV.BeginEdit()
     End Sub
 
     Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click

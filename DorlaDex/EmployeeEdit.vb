@@ -101,6 +101,11 @@ Public Class EmployeeEdit
                     ' DataSource first drops the bindings to the old instance.
                     EmployeeSource.DataSource = Nothing
                     EmployeeSource.DataSource = mEmployee
+                    ' The lists are bound to the object itself, so they are bound again to the saved one.
+                    EmployeeStatusList.DataBindings.Clear()
+                    EmployeeStatusList.DataBindings.Add("EditValue", mEmployee, "EmployeeStatusID", False, DataSourceUpdateMode.OnPropertyChanged)
+                    EmployeeTypeList.DataBindings.Clear()
+                    EmployeeTypeList.DataBindings.Add("EditValue", mEmployee, "EmployeeTypeID", False, DataSourceUpdateMode.OnPropertyChanged)
                     SetControlState()
                 End If
             Catch ex As Csla.DataPortalException
@@ -133,8 +138,9 @@ Public Class EmployeeEdit
 
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         ' Rolls back to the latest BeginEdit. After a save that is the one taken right after Save,
-        ' so saved values are not undone.
+        ' so saved values are not undone. A new edit level is opened for the next Cancel or save.
         Me.mEmployee.CancelEdit()
+        Me.mEmployee.BeginEdit()
     End Sub
 
     Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click

@@ -76,14 +76,14 @@ Public Class ReportViewer
                 Dim param2 As New ReportParameter("CompanyAdress", _company.FullAddress.Replace(vbCrLf, ", "))
                 Dim phonenumbers As String = String.Empty
                 ' Only these two culture names reformat the phones; every other culture prints
-                ' Telephone1 and Fax exactly as stored. CDbl raises InvalidCastException when
-                ' either value is empty or holds non-numeric characters such as dashes.
+                ' Telephone1 and Fax exactly as stored. Dashes, spaces and parentheses are dropped
+                ' before the digits are laid out; a value without digits is printed as stored.
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
                         ' The pattern fills digits from the right, so 1234567890 becomes "(123)
                         ' 456 - 7890". A seven-digit value such as 1234567 becomes "() 123 -
                         ' 4567".
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select
@@ -113,7 +113,7 @@ Public Class ReportViewer
                 Dim phonenumbers As String = String.Empty
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select
@@ -145,7 +145,7 @@ Public Class ReportViewer
                 Dim phonenumbers As String = String.Empty
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select
@@ -228,7 +228,7 @@ Public Class ReportViewer
                 Dim phonenumbers As String = String.Empty
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select
@@ -262,7 +262,7 @@ Public Class ReportViewer
                 Dim phonenumbers As String = String.Empty
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select
@@ -300,7 +300,7 @@ Public Class ReportViewer
                 Dim phonenumbers As String = String.Empty
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select
@@ -337,7 +337,7 @@ Public Class ReportViewer
                 Dim phonenumbers As String = String.Empty
                 Select Case CultureInfo.CurrentCulture.EnglishName
                     Case "Spanish (Mexico)", "Spanish (U.S.)"
-                        phonenumbers = "Tel. " & Format(CDbl(_company.Telephone1), "(###) ### - ####") & " - Fax " & Format(CDbl(_company.Fax), "(###) ### - ####")
+                        phonenumbers = "Tel. " & FormatPhoneNumber(_company.Telephone1, "(###) ### - ####") & " - Fax " & FormatPhoneNumber(_company.Fax, "(###) ### - ####")
                     Case Else
                         phonenumbers = "Tel. " & _company.Telephone1 & " - Fax " & _company.Fax
                 End Select

@@ -146,8 +146,10 @@ Public NotInheritable Class StudentEditForm
 
     Private Sub btnCancel__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
 
-        ' Cancel all changes by rejecting all changes
+        ' Cancel all changes by rejecting all changes, then open a new edit level for the next
+        ' Cancel or save.
         Me.mStudent.CancelEdit()
+        Me.mStudent.BeginEdit()
 
     End Sub
 

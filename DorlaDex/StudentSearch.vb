@@ -62,10 +62,10 @@ Public Class StudentSearch
             If data(j).Telephone = String.Empty Then
                 item.SubItems.Add("n/a")
             Else
-                ' Only these two culture names get the dashed format. Here the telephone must be
-                ' all digits because CDbl converts it, so "5551234567" shows as "555-123-4567".
+                ' Only these two culture names get the dashed format. Only the digits are used, so
+                ' "5551234567" and "(555) 123 4567" both show as "555-123-4567".
                 If System.Globalization.CultureInfo.CurrentCulture.EnglishName = "Spanish (Spain, Traditional Sort)" Or System.Globalization.CultureInfo.CurrentCulture.EnglishName = "Spanish (Mexico)" Then
-                    item.SubItems.Add(Format(CDbl(data(j).Telephone), "###-###-####"))
+                    item.SubItems.Add(FormatPhoneNumber(data(j).Telephone, "###-###-####"))
                 Else
                     item.SubItems.Add(data(j).Telephone)
                 End If

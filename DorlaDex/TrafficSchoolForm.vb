@@ -151,6 +151,11 @@ Public NotInheritable Class TrafficSchoolForm
                     ' their data
                     TrafficSchoolBindingSource.DataSource = Nothing
                     TrafficSchoolBindingSource.DataSource = mTrafficSchool
+                    ' The lookups are bound to the object itself, so they are bound again to the saved one.
+                    lkuInstructor.DataBindings.Clear()
+                    lkuInstructor.DataBindings.Add("EditValue", mTrafficSchool, "Instructor", False, DataSourceUpdateMode.OnPropertyChanged)
+                    lkuReceptionist.DataBindings.Clear()
+                    lkuReceptionist.DataBindings.Add("EditValue", mTrafficSchool, "Receptionist", False, DataSourceUpdateMode.OnPropertyChanged)
                     DoSecurity()
                 End If
 
@@ -189,8 +194,9 @@ Public NotInheritable Class TrafficSchoolForm
     ''' Rolls back to the last BeginEdit, which after an apply is the state just saved.
     ''' </summary>
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        ' cancel edits on object
+        ' cancel edits on object, then open a new edit level for the next Cancel or save
         mTrafficSchool.CancelEdit()
+        mTrafficSchool.BeginEdit()
     End Sub
 
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click

@@ -134,10 +134,11 @@ Partial Public Class MainForm
 
     Public Sub CreateDMVAppointment(ByVal StudentID As Integer)
         MsgBox("Creating DMV Appointment for StudentID " & StudentID, MsgBoxStyle.Information, Application.ProductName)
+        ' An unsaved new appointment already open for this student is brought to the front.
         For Each ctl As Control In ContentPanel.Controls
-            If TypeOf ctl Is CourseEditForm Then
-                Dim frm As CourseEditForm = DirectCast(ctl, CourseEditForm)
-                If frm.DataObject.CourseID.Equals(StudentID) Then
+            If TypeOf ctl Is DmvAppointmentEditForm Then
+                Dim frm As DmvAppointmentEditForm = DirectCast(ctl, DmvAppointmentEditForm)
+                If frm.GetAppointment().IsNew AndAlso frm.GetAppointment().StudentID.Equals(StudentID) Then
                     ActivateChildForm(frm)
                     Exit Sub
                 End If

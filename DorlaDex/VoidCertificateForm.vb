@@ -93,6 +93,11 @@ Public NotInheritable Class VoidCertificateForm
 
                     'Update Data Source
                     Me.VoidCertificateBindingSource.DataSource = mVoidCertificate
+                    ' The lookups are bound to the object itself, so they are bound again to the saved one.
+                    Me.lkuCertificateType.DataBindings.Clear()
+                    Me.lkuCertificateType.DataBindings.Add("EditValue", mVoidCertificate, "CertificateType", False, DataSourceUpdateMode.OnPropertyChanged)
+                    Me.lkuVoidedBy.DataBindings.Clear()
+                    Me.lkuVoidedBy.DataBindings.Add("EditValue", mVoidCertificate, "VoidBy", False, DataSourceUpdateMode.OnPropertyChanged)
                     ApplyAuthorization()
                 End If
             Catch ex As Csla.DataPortalException
@@ -124,8 +129,10 @@ Public NotInheritable Class VoidCertificateForm
 
     Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
 
-        ' Reverts to the snapshot from the last BeginEdit.
+        ' Reverts to the snapshot from the last BeginEdit and opens a new one for the next Cancel
+        ' or save.
         mVoidCertificate.CancelEdit()
+        mVoidCertificate.BeginEdit()
 
     End Sub
 

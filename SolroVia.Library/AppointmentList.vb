@@ -197,7 +197,7 @@ Imports CSLA
         ' With no instructor terms, neither WHERE nor ORDER BY is added, so every info
         ' comes back unfiltered and unsorted.
         If Len(WhereData) > 0 Then
-            strSQL = strSQL & " WHERE (" & WhereData & ") and (" & WhereClause & ") Order By StartDate, Employees.LastName, Appointments.Label;"
+            strSQL = strSQL & " WHERE (" & WhereData & ")" & IIf(Len(WhereClause) > 0, " and (" & WhereClause & ")", "") & " Order By StartDate, Employees.LastName, Appointments.Label;"
         End If
         RaiseListChangedEvents = False
         Using cn = New SqlServerCe.SqlCeConnection(SolroVia.Library.Database.SolroViaDBConnection)
@@ -260,7 +260,7 @@ Imports CSLA
             WhereClause = "convert(nvarchar(10), StartDate,101) Between Convert(nvarchar(10),  '" & Format(CDate(StartDate), "MM/dd/yyyy") & "', 101)" & " and " & "Convert(nvarchar(10),  '" & Format(CDate(EndDate), "MM/dd/yyyy") & "', 101)"
         End If
         If Len(WhereData) > 0 Then
-            strSQL = strSQL & " WHERE (" & WhereData & ") and (" & WhereClause & ")  Order by StartDate, Employees.LastName, Appointments.Label;"
+            strSQL = strSQL & " WHERE (" & WhereData & ")" & IIf(Len(WhereClause) > 0, " and (" & WhereClause & ")", "") & "  Order by StartDate, Employees.LastName, Appointments.Label;"
         End If
         RaiseListChangedEvents = False
         Using cn = New SqlServerCe.SqlCeConnection(SolroVia.Library.Database.SolroViaDBConnection)

@@ -162,10 +162,9 @@ Public Class CourseList
         Fetch("")
     End Sub
     Private Sub DataPortal_Fetch(ByVal criteria As EnrollmentCriteria)
-        ' ToString uses the current culture and includes the time of day, such as "3/1/2014
-        ' 12:00:00 AM" under en-US. Matching rows therefore depend on how the database converts
-        ' that text to a date.
-        EnrollmentFetch(criteria.Enrollment.ToString)
+        ' The day is passed as yyyyMMdd text, the form style 112 gives, so neither the culture
+        ' nor a stored time of day changes which rows match.
+        EnrollmentFetch(Format(criteria.Enrollment, "yyyyMMdd"))
     End Sub
     Private Sub DataPortal_Fetch(ByVal criteria As CourseNumberCriteria)
         CourseFetch(criteria.CourseNumber)
@@ -190,7 +189,7 @@ Public Class CourseList
                                        "Students.Zipcode FROM CourseTypes RIGHT OUTER JOIN " & _
                                        "Courses ON CourseTypes.CourseTypeID = Courses.CourseTypeID LEFT OUTER JOIN " & _
                                        "Students ON Courses.StudentID = Students.StudentID " & _
-                                       "WHERE (Courses.EnrollmentDate ='" & EnrollmentDate & "')"
+                                       "WHERE (CONVERT(nvarchar(8), Courses.EnrollmentDate, 112) = @EnrollmentDate)"
 
         ' Turns change notification off so that adding many rows does not raise a ListChanged
         ' event for each one. It is turned back on once the list is filled.
@@ -201,6 +200,7 @@ Public Class CourseList
                 cm.CommandText = sqlcommand
                 cm.CommandType = CommandType.Text
                 cm.Connection = connection
+                cm.Parameters.AddWithValue("@EnrollmentDate", EnrollmentDate)
                 Using dr As New SafeDataReader(cm.ExecuteReader)
                     ' The list is read-only outside this loop, and Add is rejected on a read-only
                     ' list. The flag is therefore lifted only while rows are added.

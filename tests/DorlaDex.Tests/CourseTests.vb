@@ -56,11 +56,11 @@ Public Class CourseTests
     End Sub
 
     <Fact>
-    Public Sub CoursePickerShowsEnrollmentDateOrNothing()
+    Public Sub CoursePickerShowsAndFindsEnrollmentDate()
         Dim s As Student = Student.NewStudent()
         s.FirstName = "Ann" : s.LastName = "Lee" : s.Zipcode = "12345" : s.Address1 = "1 Main St" : s.HomePhone = "5550001234"
         s = s.Save()
-        For Each enrolled As String In {CStr(#3/5/2025#), ""}
+        For Each enrolled As String In {CStr(#3/5/2025 10:30:00 AM#), ""}
             Dim c As Course = Course.NewCourse(s.StudentID)
             c.ReceptionistID = 1 : c.CourseTypeID = 1 : c.EnrollmentDate = enrolled
             c.Save()
@@ -68,6 +68,13 @@ Public Class CourseTests
         Using sel As New CourseSelect
             sel.Show()
             Assert.Equal({"05-03-2025", ""}, sel.CourseListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderByDescending(Function(t) t).ToArray())
+            sel.SearchTypeCombo.SelectedIndex = 1
+            sel.EnrollmentDateEdit.EditValue = #3/5/2025#
+            sel.FindButton.PerformClick()
+            Assert.Single(sel.CourseListView.Items)
+            sel.SearchTypeCombo.SelectedIndex = 3
+            Assert.True(sel.SearchTextEdit.Visible)
+            Assert.False(sel.EnrollmentDateEdit.Visible)
         End Using
     End Sub
 

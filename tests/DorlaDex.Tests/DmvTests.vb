@@ -31,8 +31,17 @@ Public Class DmvTests
         Assert.Equal(ann, back.InstructorID)
         Assert.Equal(40D, back.Due)
         Assert.Equal("1 MAIN ST", back.PickupAddress1.ToUpper())
+        Dim c As Company = Company.GetCompany()
+        c.Telephone1 = "555-123-4567"
+        c.Save()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         Dim g As New DmvAppointmentEditForm(back)
-        Host(g, Sub() g.PrintReport1Button.PerformClick())
+        Try
+            Host(g, Sub() g.PrintReport1Button.PerformClick())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal(back.DMVAppointmentID, CType(ViewerData(), DmvAppointment).DMVAppointmentID)
         Using l As New DmvListBrowse
             l.Show()

@@ -74,4 +74,18 @@ Public Class EmployeeTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EmployeeTypeChangedAfterApplyIsSaved()
+        Dim ee As New EmployeeEdit(Employee.NewEmployee())
+        Host(ee, Sub()
+                     Put(ee, ee.FirstNameBox, "Ann")
+                     Put(ee, ee.LastNameBox, "Teach")
+                     Put(ee, ee.EmployeeTypeList, CInt(EmployeeType.Instructor))
+                     ee.ApplyButton.PerformClick()
+                     Put(ee, ee.EmployeeTypeList, CInt(EmployeeType.Receptionist))
+                     ee.OkButton.PerformClick()
+                 End Sub)
+        Assert.Equal(CInt(EmployeeType.Receptionist), Employee.GetEmployee(ee.GetEmployee().EmployeeID).EmployeeTypeID)
+    End Sub
+
 End Class

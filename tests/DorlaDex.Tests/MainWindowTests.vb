@@ -63,6 +63,21 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub DmvAppointmentOpensForTheStudentBesideACourseWithTheSameNumber()
+        Dim s As Student = Student.NewStudent()
+        s.FirstName = "Ann" : s.LastName = "Lee" : s.Zipcode = "12345" : s.Address1 = "1 Main St" : s.HomePhone = "5550001234"
+        s = s.Save()
+        Dim c As Course = Course.NewCourse(s.StudentID)
+        c.ReceptionistID = 1 : c.CourseTypeID = 1
+        Assert.Equal(s.StudentID, c.Save().CourseID)
+        Using f As New MainForm, t As Timer = Answer(DialogResult.OK)
+            f.ShowEditCourse(s.StudentID)
+            f.CreateDMVAppointment(s.StudentID)
+            Assert.Equal(s.StudentID, Assert.Single(f.ContentPanel.Controls.OfType(Of DmvAppointmentEditForm)()).GetAppointment().StudentID)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BackupCopiesTheDatabaseNextToIt()
         Dim db As String = Mid(SolroVia.Library.Database.SolroViaDBConnection, Len("Data Source=") + 1).Replace("\", "/")
         Dim folder As String = db.Substring(0, db.LastIndexOf("/"c) + 1)

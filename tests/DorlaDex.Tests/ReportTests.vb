@@ -79,6 +79,18 @@ Public Class ReportTests
             d.btnOK.PerformClick()
         End Using
         Assert.Equal(2, CType(ViewerData(), AppointmentList).Count)
+        Using d As New AppointmentDaySelect
+            d.Show()
+            d.chkListboxInstructors.SetItemChecked(d.chkListboxInstructors.FindString(ann & " - "), True)
+            d.btnOK.PerformClick()
+        End Using
+        Assert.Equal(2, CType(ViewerData(), AppointmentList).Count)
+        Using d As New AppointmentWeekSelect
+            d.Show()
+            d.chkListboxInstructors.SetItemChecked(d.chkListboxInstructors.FindString(bob & " "), True)
+            d.btnOK.PerformClick()
+        End Using
+        Assert.Equal("Lesson 1", Assert.Single(CType(ViewerData(), AppointmentList)).Subject)
     End Sub
 
 End Class

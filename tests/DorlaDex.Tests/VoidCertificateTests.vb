@@ -47,6 +47,28 @@ Public Class VoidCertificateTests
     End Sub
 
     <Fact>
+    Public Sub VoidCertificateCancelledTwiceThenAppliedKeepsLaterEdits()
+        Dim ann As Integer = SaveEmployee("Ann", "Teach", EmployeeType.Instructor)
+        Dim bob As Integer = SaveEmployee("Bob", "Teach", EmployeeType.Instructor)
+        Dim f As New VoidCertificateForm(VoidCertificate.NewVoidCertificate())
+        Host(f, Sub()
+                    Put(f, f.txtCertificateNumber, "A100")
+                    f.Cancel_Button.PerformClick()
+                    Put(f, f.txtCertificateNumber, "B200")
+                    f.Cancel_Button.PerformClick()
+                    Assert.Equal("", f.GetVoidCertificate().CertificateNumber)
+                    Put(f, f.lkuCertificateType, 1000)
+                    Put(f, f.txtCertificateNumber, "C300")
+                    Put(f, f.dtDateVoided, #2/1/2025#)
+                    Put(f, f.lkuVoidedBy, ann)
+                    f.ApplyButton.PerformClick()
+                    Put(f, f.lkuVoidedBy, bob)
+                    f.OKButton.PerformClick()
+                End Sub)
+        Assert.Equal(bob, VoidCertificate.GetVoidCertificate(f.GetVoidCertificate().VoidCertificateID).VoidBy)
+    End Sub
+
+    <Fact>
     Public Sub VoidCertificatePickerStaysOpenUntilARowIsPicked()
         Dim id As Integer = SaveVoid("A100", #2/1/2025#, SaveEmployee("Ann", "Teach", EmployeeType.Instructor))
         Dim warned As Boolean = False
