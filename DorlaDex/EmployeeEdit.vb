@@ -167,10 +167,10 @@ Public Class EmployeeEdit
 
                 Me.DriverLicenseBox.Properties.MaxLength = 14
                 Me.StateBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-                Me.StateBox.Properties.Mask.EditMask = "d5"
+                Me.StateBox.Properties.Mask.EditMask = "\d{5}"
 
                 Me.ZipcodeBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-                Me.ZipcodeBox.Properties.Mask.EditMask = "d6"
+                Me.ZipcodeBox.Properties.Mask.EditMask = "\d{6}"
                 Me.ZipcodeBox.Properties.Mask.SaveLiteral = False
 
             Case "English (Canada)"
@@ -178,7 +178,7 @@ Public Class EmployeeEdit
                 Me.DriverLicenseBox.Properties.MaxLength = 20
 
                 Me.ZipcodeBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-                Me.ZipcodeBox.Properties.Mask.EditMask = "d5"
+                Me.ZipcodeBox.Properties.Mask.EditMask = "\d{5}"
                 Me.ZipcodeBox.Properties.Mask.SaveLiteral = False
 
             Case "English (United States)"
@@ -216,7 +216,7 @@ Public Class EmployeeEdit
                 Me.ZipcodeBox.Properties.Mask.SaveLiteral = False
 
                 Me.ZipcodeBox.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-                Me.ZipcodeBox.Properties.Mask.EditMask = "d5"
+                Me.ZipcodeBox.Properties.Mask.EditMask = "\d{5}"
 
 
 

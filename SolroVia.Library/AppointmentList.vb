@@ -254,10 +254,10 @@ Imports CSLA
         Next
 
         If Len(StartDate) > 0 Then
-            ' Between compares the MM/dd/yyyy strings character by character, not as dates.
-            ' EndDate is only parsed when StartDate is non-empty, and it must then parse under
-            ' CDate.
-            WhereClause = "convert(nvarchar(10), StartDate,101) Between Convert(nvarchar(10),  '" & Format(CDate(StartDate), "MM/dd/yyyy") & "', 101)" & " and " & "Convert(nvarchar(10),  '" & Format(CDate(EndDate), "MM/dd/yyyy") & "', 101)"
+            ' Between compares yyyyMMdd strings (style 112), which sort in date order, so the time
+            ' of day is ignored. EndDate is only parsed when StartDate is non-empty, and it must
+            ' then parse under CDate.
+            WhereClause = "convert(nvarchar(8), StartDate,112) Between Convert(nvarchar(8),  '" & Format(CDate(StartDate), "yyyyMMdd") & "', 112)" & " and " & "Convert(nvarchar(8),  '" & Format(CDate(EndDate), "yyyyMMdd") & "', 112)"
         End If
         If Len(WhereData) > 0 Then
             strSQL = strSQL & " WHERE (" & WhereData & ")" & IIf(Len(WhereClause) > 0, " and (" & WhereClause & ")", "") & "  Order by StartDate, Employees.LastName, Appointments.Label;"

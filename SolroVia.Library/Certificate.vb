@@ -340,8 +340,8 @@ Partial Public Class Certificate
         Using cm As SqlCeCommand = cn.CreateCommand
             cm.CommandType = CommandType.Text
             cm.CommandText = "INSERT INTO Certificates(CourseID, StudentId, CertificateTypeID, CertificateStatusID, StudentName, DateIssued," & _
-        "CertificateNumber, Note, EntryDate) " & _
-        "Values(@CourseID,@StudentId,@CertificateTypeID, @CertificateStatusID,@StudentName,@DateIssued,@CertificateNumber,@Note,@EntryDate)"
+        "CertificateNumber, Note, ReplacedBy, ReplaceNumber, EntryDate) " & _
+        "Values(@CourseID,@StudentId,@CertificateTypeID, @CertificateStatusID,@StudentName,@DateIssued,@CertificateNumber,@Note,@ReplacedBy,@ReplaceNumber,@EntryDate)"
 
 
             AddInsertParameters(cm, parent)
@@ -369,6 +369,8 @@ Partial Public Class Certificate
         cm.Parameters.AddWithValue("@DateIssued", mDateIssued.DBValue)
         cm.Parameters.AddWithValue("@CertificateNumber", mCertificateNumber)
         cm.Parameters.AddWithValue("@Note", mNote)
+        cm.Parameters.AddWithValue("@ReplacedBy", mReplacedBy)
+        cm.Parameters.AddWithValue("@ReplaceNumber", mReplaceNumber)
         ' EntryDate is stamped from the local clock at save time, not from a property.
         cm.Parameters.AddWithValue("@EntryDate", DateTime.Now)
     End Sub
@@ -394,7 +396,7 @@ Partial Public Class Certificate
             cm.CommandType = CommandType.Text
             cm.CommandText = "UPDATE Certificates " & _
                             "Set CourseID=@CourseID,StudentID=@StudentId,CertificateTypeID=@CertificateTypeID,CertificateStatusID=@CertificateStatusID,StudentName=@StudentName,DateIssued=@DateIssued," & _
-                            "CertificateNumber=@CertificateNumber,Note=@Note,ChangeDate=@ChangeDate " & _
+                            "CertificateNumber=@CertificateNumber,Note=@Note,ReplacedBy=@ReplacedBy,ReplaceNumber=@ReplaceNumber,ChangeDate=@ChangeDate " & _
                             "Where CertificateID=@CertificateID"
             AddUpdateParameters(cm, parent)
             cm.ExecuteNonQuery()
@@ -411,6 +413,8 @@ Partial Public Class Certificate
         cm.Parameters.AddWithValue("@DateIssued", mDateIssued.DBValue)
         cm.Parameters.AddWithValue("@CertificateNumber", mCertificateNumber)
         cm.Parameters.AddWithValue("@Note", mNote)
+        cm.Parameters.AddWithValue("@ReplacedBy", mReplacedBy)
+        cm.Parameters.AddWithValue("@ReplaceNumber", mReplaceNumber)
         ' ChangeDate is stamped from the local clock at save time.
         cm.Parameters.AddWithValue("@ChangeDate", DateTime.Now)
 

@@ -649,7 +649,9 @@ Public Class Company
     Private Sub FetchObject(ByVal dr As Csla.Data.SafeDataReader)
         ' Only the first row of the result is loaded. The query has no filter, so any other rows
         ' in Company are ignored.
-        dr.Read()
+        If Not dr.Read() Then
+            Throw New DataException("Company not found")
+        End If
         mCompanyID = dr.GetInt32("CompanyID")
         mCompanyName = dr.GetString("CompanyName")
         mContactName = dr.GetString("ContactName")

@@ -56,7 +56,7 @@ Public Class ReportTests
         Dim ann As Integer = SaveEmployee("Ann", "Teach", EmployeeType.Instructor)
         Dim bob As Integer = SaveEmployee("Bob", "Teach", EmployeeType.Instructor)
         Dim list As Appointments = Appointments.GetAppointments()
-        For Each a In {New With {.Who = ann, .Day = #7/1/2025 10:00:00 AM#}, New With {.Who = ann, .Day = #7/3/2025 10:00:00 AM#}, New With {.Who = bob, .Day = #7/1/2025 11:00:00 AM#}}
+        For Each a In {New With {.Who = ann, .Day = #1/1/2026 10:00:00 AM#}, New With {.Who = ann, .Day = #12/30/2025 10:00:00 AM#}, New With {.Who = bob, .Day = #1/1/2026 11:00:00 AM#}}
             Dim apt As Appointment = list.AddNew()
             apt.ResourceID = a.Who
             apt.StartDate = a.Day
@@ -67,15 +67,15 @@ Public Class ReportTests
         Using d As New AppointmentDaySelect
             d.Show()
             d.chkListboxInstructors.SetItemChecked(d.chkListboxInstructors.FindString(ann & " - "), True)
-            d.dtSelect.EditValue = #7/1/2025#
+            d.dtSelect.EditValue = #1/1/2026#
             d.btnOK.PerformClick()
         End Using
         Assert.Equal("Lesson 1", Assert.Single(CType(ViewerData(), AppointmentList)).Subject)
         Using d As New AppointmentWeekSelect
             d.Show()
             d.chkListboxInstructors.SetItemChecked(d.chkListboxInstructors.FindString(ann & " "), True)
-            d.dtStartDate.EditValue = #7/1/2025#
-            d.dtEndDate.EditValue = #7/7/2025#
+            d.dtStartDate.EditValue = #12/29/2025#
+            d.dtEndDate.EditValue = #1/4/2026#
             d.btnOK.PerformClick()
         End Using
         Assert.Equal(2, CType(ViewerData(), AppointmentList).Count)

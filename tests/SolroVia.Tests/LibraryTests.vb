@@ -51,6 +51,9 @@ Public Class LibraryTests
     Public Sub FetchErrorReachesCallerAsDataPortalException()
         Dim ex As Csla.DataPortalException = Assert.Throws(Of Csla.DataPortalException)(Function() Student.GetStudent(424242))
         Assert.NotNull(ex.BusinessException)
+        Company.DeleteCompany(1000)
+        ex = Assert.Throws(Of Csla.DataPortalException)(Function() Company.GetCompany())
+        Assert.IsType(Of DataException)(ex.BusinessException)
     End Sub
 
     <Fact>
@@ -66,11 +69,15 @@ Public Class LibraryTests
         Dim p As Payment = c.Payments.AddNew()
         p.PaymentDate = Date.Today
         p.PaymentAmount = 25D
+        Dim ct As Certificate = c.Certificates.AddNew()
+        ct.CertificateTypeID = 1000
+        ct.ReplaceNumber = "R-1"
         Assert.True(c.IsDirty)
         c = c.Save()
         Dim f As Course = Course.GetCourse(c.CourseID)
         Assert.Single(f.Lessons)
         Assert.Single(f.Payments)
+        Assert.Equal("R-1", Assert.Single(f.Certificates).ReplaceNumber)
         Assert.Equal(2, f.CourseStatusID)
         Assert.False(f.IsDirty)
         Dim st As Statistics = Statistics.GetStatistics()
@@ -82,8 +89,10 @@ Public Class LibraryTests
         lastYear.PaymentDate = Date.Today.AddYears(-1)
         lastYear.PaymentAmount = 40D
         f.Lessons.RemoveAt(0)
+        f.Certificates(0).ReplacedBy = 5
         f.Save()
         Assert.Empty(Appointments.GetAppointments(7))
+        Assert.Equal(5, Course.GetCourse(c.CourseID).Certificates(0).ReplacedBy)
         Assert.Equal(25D, Statistics.GetStatistics().TodayPayments)
     End Sub
 
